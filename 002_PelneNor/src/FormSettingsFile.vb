@@ -1,0 +1,7 @@
+Public Class FormSettingsFile
+    Private Sub Fontsize_wqso_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Fixed path, not read from settings; nothing checks that it exists.
+        TextBox1.Text = "C:\BKHAMLOG\settings"
+        Me.Label1.Text = "C:\BKHAMLOG\settings"
+    End Sub
+End Class

@@ -1,0 +1,304 @@
+Imports System.Net
+Imports System.IO
+Imports System.Text
+Imports System.Text.RegularExpressions
+
+Partial Public Class Formwork
+    Inherits System.Windows.Forms.Form
+
+    Private Delegate Sub HrdLogow()
+    ''' <summary>
+    ''' Posts one record to the HRDLog endpoint. It is skipped when hrdcodeC is empty. Every
+    ''' failure, including an HTTP error status, ends in the message box below instead of
+    ''' propagating.
+    ''' </summary>
+    Private Sub HrdLog()
+        Try
+
+
+            If hrdcodeC = "" Then Exit Sub
+            ' Worked example: "123456" becomes "12.3456", "12345" becomes "12.345" and "1234"
+            ' becomes "1.234". For any other length stg keeps the value from the previous upload.
+            ' A Nothing timekKk throws here.
+            If timekKk.Length = 6 Then
+                stg = timekKk.Insert(2, ".")
+            ElseIf timekKk.Length = 5 Then
+                stg = timekKk.Insert(2, ".")
+            ElseIf timekKk.Length = 4 Then
+                stg = timekKk.Insert(1, ".")
+            End If
+
+
+            ' Both "-" and "/" separators are removed, so "YYYY-MM-DD" and "YYYY/MM/DD" both
+            ' become "YYYYMMDD".
+            Dim strda As String = Regex.Replace(qso_date.Text, "-", "/")
+            cvVV = Regex.Replace(strda, "/", "")
+            ' Each field is written as <name:length>value, where length is the character count of
+            ' value. For example, "CQ" gives "<name:2>CQ". An empty or Nothing value gives length
+            ' 0 and no text, so the field is still sent.
+            QSOADIF = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strS + ":" + Convert.ToString(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strf + ":" + Convert.ToString(Len(Convert.ToString(stg))) + ">" + Convert.ToString(stg) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rst_sent.Text))) + ">" + Convert.ToString(rst_sent.Text) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rst_rcvd.Text))) + ">" + Convert.ToString(rst_rcvd.Text) + "<" + strg + ":" + Convert.ToString(Len(Convert.ToString(WORKinfo.GRIDSQUARE.Text))) + ">" + Convert.ToString(WORKinfo.GRIDSQUARE.Text) + "<" + strdx + ":" + Convert.ToString(Len(Convert.ToString(WORKinfo.dxcc.Text))) + ">" + Convert.ToString(WORKinfo.dxcc.Text) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
+            Dim strHRD As String
+
+            strFormData = "Callsign=" & Uri.EscapeUriString(strcallbk) +
+                  "&Code=" & Uri.EscapeUriString(hrdcodeC) +
+                     "&App=" & Uri.EscapeUriString("PelneNor") +
+            "&ADIFData=" & Uri.EscapeUriString(QSOADIF)
+
+
+            ' This is a process-wide setting, so it also applies to every later request in the
+            ' application, including Clublog, which never sets it itself.
+            ServicePointManager.Expect100Continue = False
+
+            strHRD = strFormData
+
+            Dim cookieJar As New CookieContainer()
+            Dim encoding As UTF8Encoding = New UTF8Encoding
+            Dim data As Byte() = encoding.GetBytes(strHRD)
+            Dim request As HttpWebRequest = WebRequest.Create("https://robot.hrdLog.net/newentry.aspx")
+
+            request.Method = "POST"
+            request.KeepAlive = True
+            request.CookieContainer = cookieJar
+            request.ContentType = "application/x-www-form-urlencoded"
+            request.Referer = "https://robot.hrdLog.net/newentry.aspx"
+            request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
+            ' ContentLength must be the UTF-8 byte count, not the string length, or the request
+            ' body is cut short or the send fails.
+            request.ContentLength = data.Length
+            Dim stream As Stream = request.GetRequestStream
+            stream.Write(data, 0, data.Length)
+            stream.Close()
+            ' The reply body is read and then ignored. Only an error status, which GetResponse
+            ' raises as a WebException, reaches the catch.
+            Dim response As HttpWebResponse = request.GetResponse
+            cookieJar.Add(response.Cookies)
+            ' Each upload replaces logincookie with its own jar, so it holds the cookies of
+            ' whichever upload finished last.
+            logincookie = cookieJar
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream)
+            Dim Data1 = sr.ReadToEnd()
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+
+    End Sub
+
+    Private Delegate Sub Clublogow()
+    ''' <summary>
+    ''' Invoke runs Clublog on the UI thread, so the worker thread only waits and the UI is blocked
+    ''' while the request is sent. Exceptions thrown inside Clublog come back through Invoke to this
+    ''' catch.
+    ''' </summary>
+    Private Sub BackgroundWorker3_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker3.DoWork
+        Try
+
+            ' Because all uploads run through Invoke on the single UI thread, they execute one at
+            ' a time. The shared fields stg, cvVV and adif are therefore never written by two
+            ' uploads at once.
+            Me.Invoke(New Clublogow(AddressOf Clublog))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub Clublog()
+        ' Only the exact string "Y" enables the upload. Any other value, including "y" or an empty
+        ' setting, skips it silently.
+        If My.Settings.Clublogrtf = "Y" Then
+            Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
+            cvVV = Regex.Replace(strdx, "/", "")
+            ' Clublog receives fewer fields than HRDLog: no frequency, reports, grid or dxcc.
+            adif = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strS + ":" + Convert.ToString(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
+            Dim strclublog As String
+            strFormData = "email=" & Uri.EscapeUriString(clublogEX) + "&password=" & Uri.EscapeUriString(clublogPX) + "&callsign=" & Uri.EscapeUriString(strcallbk) + "&api=" & Uri.EscapeUriString("YOUR_CLUBLOG_API_KEY") + "&adif=" & Uri.EscapeUriString(adif)
+            strclublog = strFormData
+
+            Dim cookieJar As New CookieContainer()
+            Dim encoding As UTF8Encoding = New UTF8Encoding
+            Dim data As Byte() = encoding.GetBytes(strclublog)
+            Dim request As HttpWebRequest = WebRequest.Create("https://clublog.org/realtime.php")
+
+            request.Method = "POST"
+            request.KeepAlive = True
+            request.CookieContainer = cookieJar
+            request.ContentType = "application/x-www-form-urlencoded"
+            request.Referer = "https://clublog.org/realtime.php"
+            request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
+            request.ContentLength = data.Length
+            Dim stream As Stream = request.GetRequestStream
+            stream.Write(data, 0, data.Length)
+            stream.Close()
+            Dim response As HttpWebResponse = request.GetResponse
+            cookieJar.Add(response.Cookies)
+            logincookie = cookieJar
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream)
+            Dim Data1 = sr.ReadToEnd()
+
+
+        End If
+    End Sub
+
+    Private Delegate Sub Eqslow()
+    Private Sub BackgroundWorker4_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker4.DoWork
+        Try
+
+            Me.Invoke(New Eqslow(AddressOf Eqsl))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    Private Sub Eqsl()
+        If My.Settings.Eqslrtf = "Y" Then
+            Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
+            cvVV = Regex.Replace(strdx, "/", "")
+
+            ' The declared lengths count characters. The 6 in PROGRAMID spans "PELNENOR" plus the
+            ' space after it, and the 4 covers "1.00". The whole body goes out as raw form text,
+            ' and only the user name and password are escaped.
+            adif = "ADIFData=Test upload <PROGRAMID:6>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rst_sent.Text))) + ">" + Convert.ToString(rst_sent.Text) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rst_rcvd.Text))) + ">" + Convert.ToString(rst_rcvd.Text) + "<" + strMSG + ":" + Convert.ToString(Len(Convert.ToString(eqslQSLMSGC))) + ">" + Convert.ToString(eqslQSLMSGC) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>" + "&EQSL_USER=" + Uri.EscapeUriString(eqslux) + "&EQSL_PSWD=" + Uri.EscapeUriString(eqslpx) + ""
+            ServicePointManager.Expect100Continue = False
+
+            Dim stradif As String
+
+
+            stradif = adif
+
+            Dim cookieJar As New CookieContainer()
+            Dim encoding As UTF8Encoding = New UTF8Encoding
+            Dim data As Byte() = encoding.GetBytes(stradif)
+            Dim request As HttpWebRequest = WebRequest.Create("https://www.eqsl.cc/qslcard/importADIF.cfm")
+
+            request.Method = "POST"
+            request.KeepAlive = True
+            request.CookieContainer = cookieJar
+            request.ContentType = "application/x-www-form-urlencoded"
+            request.Referer = "https://www.eqsl.cc/qslcard/importADIF.cfm"
+            request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
+            request.ContentLength = data.Length
+            Dim stream As Stream = request.GetRequestStream
+            stream.Write(data, 0, data.Length)
+            stream.Close()
+            Dim response As HttpWebResponse = request.GetResponse
+            cookieJar.Add(response.Cookies)
+            logincookie = cookieJar
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream)
+            Dim Data1 = sr.ReadToEnd()
+
+        End If
+
+    End Sub
+
+    Private Delegate Sub Hamqthow()
+    Private Sub BackgroundWorker5_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker5.DoWork
+        Try
+
+            Me.Invoke(New Hamqthow(AddressOf Hamqth))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    Private Sub Hamqth()
+        If My.Settings.Hamqthrtf = "Y" Then
+            ' The same conversion as in HrdLog, e.g. "1234" becomes "1.234". Here a Nothing
+            ' timekKk throws out to the catch in BackgroundWorker5_DoWork.
+            If timekKk.Length = 6 Then
+                stg = timekKk.Insert(2, ".")
+            ElseIf timekKk.Length = 5 Then
+                stg = timekKk.Insert(2, ".")
+            ElseIf timekKk.Length = 4 Then
+                stg = timekKk.Insert(1, ".")
+            End If
+
+            Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
+            cvVV = Regex.Replace(strdx, "/", "")
+            adif = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strf + ":" + Convert.ToString(Len(Convert.ToString(stg))) + ">" + Convert.ToString(stg) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
+            Dim strhanqth As String
+            ' HamQTH takes its credentials, callsign and record as separate form fields.
+            ' cmd=insert adds the record.
+            strFormData = "u=" & Uri.EscapeUriString(hamqthux) + "&p=" & Uri.EscapeUriString(hamqthpx) + "&c=" & Uri.EscapeUriString(strcallbk) + "&adif=" & Uri.EscapeUriString(adif) + "&prg=" & Uri.EscapeUriString("PelneNor") + "&cmd=" & Uri.EscapeUriString("insert")
+            ServicePointManager.Expect100Continue = False
+
+            strhanqth = strFormData
+
+            Dim cookieJar As New CookieContainer()
+            Dim encoding As UTF8Encoding = New UTF8Encoding
+            Dim data As Byte() = encoding.GetBytes(strhanqth)
+            Dim request As HttpWebRequest = WebRequest.Create("https://www.hamqth.com/qso_realtime.php")
+
+            request.Method = "POST"
+            request.KeepAlive = True
+            request.CookieContainer = cookieJar
+            request.ContentType = "application/x-www-form-urlencoded"
+            request.Referer = "https://www.hamqth.com/qso_realtime.php"
+            request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
+            request.ContentLength = data.Length
+            Dim stream As Stream = request.GetRequestStream
+            stream.Write(data, 0, data.Length)
+            stream.Close()
+            Dim response As HttpWebResponse = request.GetResponse
+            cookieJar.Add(response.Cookies)
+            logincookie = cookieJar
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream)
+            Dim Data1 = sr.ReadToEnd()
+
+        End If
+    End Sub
+
+    Private Delegate Sub Socialhamssow()
+    Private Sub BackgroundWorker6_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker6.DoWork
+        Try
+
+            Me.Invoke(New Socialhamssow(AddressOf Socialhams))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    Private Sub Socialhams()
+        If My.Settings.socialhamsrtf = "Y" Then
+            Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
+            cvVV = Regex.Replace(strdx, "/", "")
+            ' This uses the same header layout as the eQSL body, with the record in adif_rt_import
+            ' and the credentials appended as SH_USERNAME and SH_PWD.
+            adif = "adif_rt_import=Test upload <PROGRAMID:6>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rst_sent.Text))) + ">" + Convert.ToString(rst_sent.Text) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rst_rcvd.Text))) + ">" + Convert.ToString(rst_rcvd.Text) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>" + "&SH_USERNAME=" + Uri.EscapeUriString(socialhamsUC) + "&SH_PWD=" + Uri.EscapeUriString(socialhamsPC) + ""
+
+            ServicePointManager.Expect100Continue = False
+
+            Dim stradif As String
+
+
+            stradif = adif
+
+            Dim cookieJar As New CookieContainer()
+            Dim encoding As UTF8Encoding = New UTF8Encoding
+            Dim data As Byte() = encoding.GetBytes(stradif)
+            Dim request As HttpWebRequest = WebRequest.Create("https://www.socialhams.net/m/logbook/adif/realtime")
+
+            request.Method = "POST"
+            request.KeepAlive = True
+            request.CookieContainer = cookieJar
+            request.ContentType = "application/x-www-form-urlencoded"
+            request.Referer = "https://www.socialhams.net/m/logbook/adif/realtime"
+            request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
+            request.ContentLength = data.Length
+            Dim stream As Stream = request.GetRequestStream
+            stream.Write(data, 0, data.Length)
+            stream.Close()
+            Dim response As HttpWebResponse = request.GetResponse
+            cookieJar.Add(response.Cookies)
+            logincookie = cookieJar
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream)
+            Dim Data1 = sr.ReadToEnd()
+
+        End If
+    End Sub
+
+    Public Delegate Sub SetTextCallback(newString As String)
+    Public Delegate Sub ShowRigParamsDelegate()
+    Public Delegate Sub ShowRigStatusDelegate()
+    Private Delegate Sub checkstatus1()
+    Public Delegate Sub checkstatusDelADD()
+    Private Delegate Sub checkstatusDelgetRefreshData()
+    Private Delegate Sub qrzcomsow()
+
+End Class
