@@ -1,0 +1,49 @@
+Imports System.Reflection
+
+' Test helpers: a fresh data folder per test, and a watcher that closes the program's message boxes
+' and records their text.
+Public Module Harness
+    Public ReadOnly Messages As New List(Of String)
+    Private WithEvents Watcher As Timer
+
+    Public Function RepoDir() As String
+        Dim d = New DirectoryInfo(Path.GetDirectoryName(GetType(Harness).Assembly.Location))
+        While Not File.Exists(Path.Combine(d.FullName, "test.sh"))
+            d = d.Parent
+        End While
+        Return d.FullName
+    End Function
+
+    ' Lays the reference data into a new folder and makes it the working folder, as start.sh does.
+    Public Function NewDataFolder() As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "pelnenor-" & Guid.NewGuid().ToString("N"))
+        Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(RepoDir(), "002_PelneNor/data/setup.sh") & """ """ & dir & """") With {.UseShellExecute = False})
+        p.WaitForExit()
+        Environment.CurrentDirectory = dir
+        Messages.Clear()
+        If Watcher Is Nothing Then
+            Watcher = New Timer With {.Interval = 100}
+            Watcher.Start()
+        End If
+        Return dir
+    End Function
+
+    Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim t = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(CStr(t.GetValue(f)))
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    ' Lets the forms of this thread handle their pending messages for a while.
+    Public Sub Pump(Optional ms As Integer = 300)
+        Dim until = DateTime.Now.AddMilliseconds(ms)
+        While DateTime.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+End Module

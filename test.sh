@@ -1,0 +1,17 @@
+#!/usr/bin/env bash
+# Builds everything and runs the tests under Mono inside a virtual X display.
+set -eo pipefail
+cd "$(dirname "$0")"
+dotnet build PelneNor.slnx -nologo -v q
+out=002_PelneNor/tests/bin/Debug/net48
+runner="$(find ~/.nuget/packages/xunit.runner.console -path '*tools/net48/xunit.console.exe' | head -1)"
+set +e
+(cd "$out" && xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" PelneNor.Tests.dll -noshadow -parallel none -xml results.xml)
+rc=$?
+set -e
+python3 - "$out/results.xml" <<'PY'
+import sys, xml.etree.ElementTree as ET
+a = ET.parse(sys.argv[1]).getroot().find("assembly")
+print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {a.get('skipped')} skipped")
+PY
+exit $rc
