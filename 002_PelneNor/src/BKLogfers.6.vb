@@ -387,5 +387,4 @@ Partial Public Class BKLogfers
         End Function
     End Class
 
-    Private Delegate Sub checkstatusDelwelcam()
 End Class

@@ -26,7 +26,7 @@ Partial Public Class BKLogfers
     Friend WithEvents UpdatesToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents GalmevanToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents Label3 As Label
-    Friend WithEvents Timer1 As Timer
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents GetWindowTextToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents WSJTXFT4ToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator17 As ToolStripSeparator

@@ -859,7 +859,7 @@ Public Class BKPSKRTTY
         If System.IO.File.Exists(info) Then
             ' Doubling quotes lets the callsign sit inside a quoted SQLite identifier: a"b gives
             ' "DBa""b". The file path still uses the raw strcallbk.
-            Dim tableKey As String = Replace(strcallbk, """", """""")
+            Dim tableKey As String = Strings.Replace(strcallbk, """", """""")
             conx = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\DB{0}.s3db; version=3;Pooling=True;Synchronous=Off;journal mode=Memory", strcallbk))
             cmdx = New SQLiteCommand(String.Format("INSERT INTO ""DB{0}""(CALLop,qso_date,timek,bands,modes,Lfullname,station_callsign,dxcc,cqz,ituz,rst_sent,rst_rcvd,lotw_qsl_sent,lotw_qsl_rcvd,eqsl_qsl_sent,eqsl_qsl_rcvd,qsl_sent,qsl_rcvd,qsl_sent_date,country,qth,LAT,LON,GRIDSQUARE,Lqslmgr,PFX,freq,DateNumber,iota,bk_qsl_sent,time_on,state,operato,nameop,Continent,clublog_qsl_sent,hamqth_qsl_sent) Values (@CALLop,@qso_date,@timek,@bands,@modes,@Lfullname,@station_callsign,@dxcc,@cqz,@ituz,@rst_sent,@rst_rcvd,@lotw_qsl_sent,@lotw_qsl_rcvd,@eqsl_qsl_sent,@eqsl_qsl_rcvd,@qsl_sent,@qsl_rcvd,@qsl_sent_date,@country,@qth,@LAT,@LON,@GRIDSQUARE,@Lqslmgr,@PFX,@freq,@DateNumber,@iota,@bk_qsl_sent,@time_on,@state,@operato,@nameop,@Continent,@clublog_qsl_sent,@hamqth_qsl_sent)", tableKey))
             cmdx.Connection = conx

@@ -97,7 +97,7 @@ Public Class FormclublogUpload
                                         Dim sVARz As String
                                         ' Builds yyyyMMdd with zero padding; month 3 and day 7
                                         ' become "03" and "07".
-                                        sVARz = Year(CDate(pw)).ToString() & StrDup(2 - Len(Month(CDate(pw)).ToString()), "0") & Month(CDate(pw)).ToString() & StrDup(2 - Len(Day(CDate(pw)).ToString()), "0") & Day(CDate(pw)).ToString()
+                                        sVARz = Year(CDate(pw)).ToString() & StrDup(2 - Len(Month(CDate(pw)).ToString()), "0") & Month(CDate(pw)).ToString() & StrDup(2 - Len(DateAndTime.Day(CDate(pw)).ToString()), "0") & DateAndTime.Day(CDate(pw)).ToString()
                                         pw = sVARz
                                     End If
                                     ' Empty and null cells are left out, so a record carries only
@@ -253,7 +253,7 @@ Public Class FormclublogUpload
                                     Dim pw As Object = DataGridView1(j, i).Value
                                     If IsDate(pw) Then
                                         Dim sVARz As String
-                                        sVARz = Year(CDate(pw)).ToString() & StrDup(2 - Len(Month(CDate(pw)).ToString()), "0") & Month(CDate(pw)).ToString() & StrDup(2 - Len(Day(CDate(pw)).ToString()), "0") & Day(CDate(pw)).ToString()
+                                        sVARz = Year(CDate(pw)).ToString() & StrDup(2 - Len(Month(CDate(pw)).ToString()), "0") & Month(CDate(pw)).ToString() & StrDup(2 - Len(DateAndTime.Day(CDate(pw)).ToString()), "0") & DateAndTime.Day(CDate(pw)).ToString()
                                         pw = sVARz
                                     End If
                                     If Len(Convert.ToString(pw)) > "0" Then
@@ -371,7 +371,7 @@ Public Class FormclublogUpload
                                     Dim pw As Object = DataGridView1(j, i).Value
                                     If IsDate(pw) Then
                                         Dim sVARz As String
-                                        sVARz = Year(CDate(pw)).ToString() & StrDup(2 - Len(Month(CDate(pw)).ToString()), "0") & Month(CDate(pw)).ToString() & StrDup(2 - Len(Day(CDate(pw)).ToString()), "0") & Day(CDate(pw)).ToString()
+                                        sVARz = Year(CDate(pw)).ToString() & StrDup(2 - Len(Month(CDate(pw)).ToString()), "0") & Month(CDate(pw)).ToString() & StrDup(2 - Len(DateAndTime.Day(CDate(pw)).ToString()), "0") & DateAndTime.Day(CDate(pw)).ToString()
                                         pw = sVARz
                                     End If
                                     If Len(Convert.ToString(pw)) > "0" Then

@@ -90,7 +90,7 @@ Public Class FormeQSLUpload
                                 ' Date values are written as year, two-digit month and two-digit
                                 ' day with no separators. StrDup pads a one-digit month or day, so
                                 ' month 3 becomes "03".
-                                Dim Dattime As String = Year(val).ToString & StrDup((2 - Len(Month(val).ToString)), "0") & Month(val).ToString & StrDup((2 - Len(Day(val).ToString)), "0") & Day(val).ToString
+                                Dim Dattime As String = Year(val).ToString & StrDup((2 - Len(Month(val).ToString)), "0") & Month(val).ToString & StrDup((2 - Len(DateAndTime.Day(val).ToString)), "0") & DateAndTime.Day(val).ToString
                                 val = Dattime
                             End If
                             ' Null and empty values produce no tag at all. Convert.ToString turns
@@ -215,7 +215,7 @@ Public Class FormeQSLUpload
                             For j As Integer = 0 To DataGridView1.ColumnCount - 1
                                 Dim val As Object = DataGridView1(j, i).Value
                                 If IsDate(val) Then
-                                    Dim Dattime As String = Year(val).ToString & StrDup((2 - Len(Month(val).ToString)), "0") & Month(val).ToString & StrDup((2 - Len(Day(val).ToString)), "0") & Day(val).ToString
+                                    Dim Dattime As String = Year(val).ToString & StrDup((2 - Len(Month(val).ToString)), "0") & Month(val).ToString & StrDup((2 - Len(DateAndTime.Day(val).ToString)), "0") & DateAndTime.Day(val).ToString
                                     val = Dattime
                                 End If
                                 If Len(Convert.ToString(val)) = "0" Then Continue For
@@ -306,7 +306,7 @@ Public Class FormeQSLUpload
                             For j As Integer = 0 To DataGridView1.ColumnCount - 1
                                 Dim val As Object = DataGridView1(j, i).Value
                                 If IsDate(val) Then
-                                    Dim Dattime As String = Year(val).ToString & StrDup((2 - Len(Month(val).ToString)), "0") & Month(val).ToString & StrDup((2 - Len(Day(val).ToString)), "0") & Day(val).ToString
+                                    Dim Dattime As String = Year(val).ToString & StrDup((2 - Len(Month(val).ToString)), "0") & Month(val).ToString & StrDup((2 - Len(DateAndTime.Day(val).ToString)), "0") & DateAndTime.Day(val).ToString
                                     val = Dattime
                                 End If
                                 If Len(Convert.ToString(val)) = "0" Then Continue For

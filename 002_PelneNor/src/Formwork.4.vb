@@ -11,7 +11,7 @@ Partial Public Class Formwork
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         Try
             ' Nothing happens, not even a message, while the cluster socket is not connected.
-            If FormDXclustbk.Winsock1.State = Winsock2005DLL.WinsockStates.Connected Then
+            If FormDXclustbk.Winsock1.State = Winsock2005DLL.WinsockStates.States_Connected Then
                 If CheckInternetConnection() Then
                     frmDXspot.Show()
                     ' The displayed length decides how many leading digits become the spot

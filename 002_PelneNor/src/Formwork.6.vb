@@ -141,6 +141,12 @@ Partial Public Class Formwork
 
 
     End Sub
+    ''' <summary>
+    ''' The UTC date the logged QSO row gets, as yyyy/MM/dd (qso_date; DateNumber drops the "/").
+    ''' </summary>
+    Private Function GetBkd() As String
+        Return DateTime.UtcNow.ToString("yyyy/MM/dd", Globalization.CultureInfo.GetCultureInfo("en-US"))
+    End Function
     Private Sub Addinfoqso()
         Try
 

@@ -165,7 +165,7 @@ Partial Public Class FormworkDXcontest
     Private RadioTypeC As String
     Private CIVAC As String
     Private Combomix As String
-    Private Continentx As String
+    Private Continentx1 As String
 
     Public MODEESC As String
 
@@ -185,7 +185,7 @@ Partial Public Class FormworkDXcontest
     Dim conx As SQLiteConnection
     Dim cmdx As SQLiteCommand
     Private cmdxx As SQLiteCommand
-    Private ReadOnly R As ResizeControls
+    Private ReadOnly R As New ResizeControls
 
     Private rrr As String
     Private rrr1 As String

@@ -128,7 +128,7 @@ Public Class FrmExport
                         ' Every cell that IsDate accepts is rewritten as yyyyMMdd, not only
                         ' DateNumber. Month and day are padded to two digits: month 3 gives
                         ' StrDup(1, "0") & "3" = "03".
-                        acell = CStr(Year(CDate(value))) & StrDup(2 - Len(CStr(Month(CDate(value)))), "0") & CStr(Month(CDate(value))) & StrDup(2 - Len(CStr(Day(CDate(value)))), "0") & CStr(Day(CDate(value)))
+                        acell = CStr(Year(CDate(value))) & StrDup(2 - Len(CStr(Month(CDate(value)))), "0") & CStr(Month(CDate(value))) & StrDup(2 - Len(CStr(DateAndTime.Day(CDate(value)))), "0") & CStr(DateAndTime.Day(CDate(value)))
                         value = acell
                     End If
 

@@ -1,0 +1,2 @@
+Public Class BKCWSEND
+End Class

@@ -1,0 +1,2 @@
+Public Class FormBKdxclasteractivity
+End Class

@@ -1,0 +1,2 @@
+Public Class FormDXCONTESTactivity
+End Class

@@ -1,0 +1,2 @@
+Public Class FormDXCONTESTcqz
+End Class

@@ -1,0 +1,2 @@
+Public Class FormDXCONTESTitu
+End Class

@@ -1,0 +1,2 @@
+Public Class FormDXclust
+End Class

@@ -1,0 +1,2 @@
+Public Class FormDXcontestinfodxclaster
+End Class

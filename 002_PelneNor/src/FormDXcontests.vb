@@ -1,0 +1,2 @@
+Public Class FormDXcontests
+End Class

@@ -1,0 +1,4 @@
+Public Class FormDXcontestsQTCsend
+    Public Opcllom As String
+    Public Opencontest As String
+End Class

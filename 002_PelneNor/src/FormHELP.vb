@@ -1,0 +1,2 @@
+Public Class FormHELP
+End Class

@@ -1,0 +1,2 @@
+Public Class FormJTDXcall
+End Class

@@ -1,0 +1,2 @@
+Public Class FormPelneNorTHANKS
+End Class

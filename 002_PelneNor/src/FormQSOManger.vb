@@ -1,0 +1,2 @@
+Public Class FormQSOManger
+End Class

@@ -1,0 +1,2 @@
+Public Class FormSPC
+End Class

@@ -1,0 +1,2 @@
+Public Class FormWSJTadf
+End Class

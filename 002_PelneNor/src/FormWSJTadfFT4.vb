@@ -1,0 +1,2 @@
+Public Class FormWSJTadfFT4
+End Class

@@ -1,0 +1,2 @@
+Public Class FormWSJTcall
+End Class

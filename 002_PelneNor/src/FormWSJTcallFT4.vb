@@ -1,0 +1,2 @@
+Public Class FormWSJTcallFT4
+End Class

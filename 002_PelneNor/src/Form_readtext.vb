@@ -1,0 +1,2 @@
+Public Class Form_readtext
+End Class

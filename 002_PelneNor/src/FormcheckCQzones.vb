@@ -1,0 +1,2 @@
+Public Class FormcheckCQzones
+End Class

@@ -1,0 +1,2 @@
+Public Class FormcheckITUzones
+End Class

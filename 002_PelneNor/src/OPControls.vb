@@ -1,0 +1,2 @@
+Public Class OPControls
+End Class

@@ -1,0 +1,2 @@
+Public Class frmHandles
+End Class
