@@ -2,6 +2,8 @@
 # Builds everything and runs the tests under Mono inside a virtual X display.
 set -eo pipefail
 cd "$(dirname "$0")"
+# Mono keeps user settings under XDG_DATA_HOME: each run starts from the defaults.
+export XDG_DATA_HOME="$(mktemp -d)"
 dotnet build PelneNor.slnx -nologo -v q
 out=002_PelneNor/tests/bin/Debug/net48
 runner="$(find ~/.nuget/packages/xunit.runner.console -path '*tools/net48/xunit.console.exe' | head -1)"

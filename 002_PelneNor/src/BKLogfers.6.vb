@@ -63,7 +63,7 @@ Partial Public Class BKLogfers
             ' The update check is skipped with no message when there is no connection; request or
             ' read errors show only a message box.
             If CheckInternetConnection() = True Then
-                Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/autoUpdater/version.txt")
+                Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(My.Settings.UpdateUrl & "version.txt")
 
                 Dim response As System.Net.HttpWebResponse = request.GetResponse
 

@@ -6,7 +6,7 @@ Imports AxMMVARILib
 Imports System.Text.RegularExpressions
 Imports System.ComponentModel
 Public Class FormBKoqrs
-    Private ReadOnly connection As New MySqlConnection("Server=mysql.example;Database=your_database;Uid=your_user;Pwd=your_password")
+    Private ReadOnly connection As New MySqlConnection(My.Settings.OqrsMySql)
     Private ReadOnly conx As New SQLiteConnection("Data Source= C:\bklogdata\BKoqrs.s3db")
     Private ReadOnly nonqueryCommand As SQLiteCommand = conx.CreateCommand
     Private ReadOnly Smtp_Server As New Net.Mail.SmtpClient
@@ -442,7 +442,7 @@ Public Class FormBKoqrs
             ' With EnableSsl on port 587, SmtpClient upgrades the connection using STARTTLS.
             Smtp_Server.Port = 587
             Smtp_Server.EnableSsl = True
-            Smtp_Server.Host = "mail.contact.example"
+            Smtp_Server.Host = My.Settings.OqrsSmtpHost
 
             ' MailAddress throws on a malformed address. The Catch below shows it in a message
             ' box.

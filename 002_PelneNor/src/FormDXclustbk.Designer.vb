@@ -327,7 +327,7 @@ Partial Class FormDXclustbk
         Me.THTH.Name = "THTH"
         Me.THTH.Size = New System.Drawing.Size(98, 21)
         Me.THTH.TabIndex = 2
-        Me.THTH.Text = "dxcluster.example"
+        Me.THTH.Text = My.Settings.ClusterHost
         '
         'modes
         '

@@ -17,7 +17,7 @@ Public Class FormSPCsend
                 SmtpMail.Credentials = New NetworkCredential("error@mail.example", "YOUR_SMTP_PASSWORD")
                 SmtpMail.Port = 587
                 SmtpMail.EnableSsl = True
-                SmtpMail.Host = "mail.example"
+                SmtpMail.Host = My.Settings.SpcSmtpHost
                 ' ==================
                 ' From
                 MailMsg.From = New MailAddress("error@mail.example")

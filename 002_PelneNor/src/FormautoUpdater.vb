@@ -40,7 +40,7 @@ Public Class FormautoUpdater
 
         If CheckInternetConnection() Then
             Button1.Enabled = True
-            src = GetSrcc("http://updates.example/autoUpdater/version.txt")
+            src = GetSrcc(My.Settings.UpdateUrl & "version.txt")
             If src.Contains(UpdaterN) Then
                 MsgBox("The latest updates have already been installed")
 
@@ -53,8 +53,8 @@ Public Class FormautoUpdater
                     If System.IO.File.Exists(String.Format("{0}\Downloads\{1}.txt", System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src)) Then
                         System.IO.File.Delete(String.Format("{0}\Downloads\{1}.txt", System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src))
                     End If
-                    My.Computer.Network.DownloadFile(String.Format("http://updates.example/autoUpdater/{0}/download.exe", src.Replace(" ", String.Empty)), String.Format("{0}\Downloads\{1}.exe", System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src))
-                    My.Computer.Network.DownloadFile(String.Format("http://updates.example/autoUpdater/{0}/Note.txt", src.Replace(" ", String.Empty)), String.Format("{0}\Downloads\{1}.txt", System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src))
+                    My.Computer.Network.DownloadFile(String.Format(My.Settings.UpdateUrl & "{0}/download.exe", src.Replace(" ", String.Empty)), String.Format("{0}\Downloads\{1}.exe", System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src))
+                    My.Computer.Network.DownloadFile(String.Format(My.Settings.UpdateUrl & "{0}/Note.txt", src.Replace(" ", String.Empty)), String.Format("{0}\Downloads\{1}.txt", System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src))
 
                 Catch ex As Exception
                     MsgBox("Updated file not found...")

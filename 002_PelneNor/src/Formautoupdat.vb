@@ -109,7 +109,7 @@ Public Class Formautoupdat
                 MessageBox.Show("Please Close the WSJT-X QSO FT8 MODE before")
             Else
 
-                src = GetSrcc("http://updates.example/autoUpdater/version.txt")
+                src = GetSrcc(My.Settings.UpdateUrl & "version.txt")
 
 
                 Dim downloadsDir As String = Path.GetFullPath(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))

@@ -115,7 +115,7 @@ Public Class Formeqsldown
 
             End If
             cv = Regex.Replace(eqsld.Text, "/", String.Empty)
-            link = String.Format("https://www.eqsl.cc/qslcard/DownloadInBox.cfm?UserName={0}&Password={1}&QTHNickname={2}&RcvdSince={3}", eqslu.Text, eqslp.Text, eqslq.Text, cv)
+            link = String.Format(My.Settings.EqslUrl & "DownloadInBox.cfm?UserName={0}&Password={1}&QTHNickname={2}&RcvdSince={3}", eqslu.Text, eqslp.Text, eqslq.Text, cv)
             Dim wc As WebClient = New WebClient
             wc.Encoding = Encoding.UTF8
             Using wb As WebClient = wc
@@ -124,7 +124,7 @@ Public Class Formeqsldown
                 Dim response As String = wb.DownloadString(link)
                 Dim attach As String = Regex.Match(response, "downloadedfiles/.+?\.adi", RegexOptions.IgnoreCase).Value
                 If attach <> String.Empty Then
-                    Dim data As Byte() = wb.DownloadData("https://www.eqsl.cc/qslcard/" & attach)
+                    Dim data As Byte() = wb.DownloadData(My.Settings.EqslUrl & attach)
                     System.IO.File.WriteAllBytes("C:\BKHAMLOG\" & Path.GetFileName(attach), data)
                     lblAttach.Text = String.Format("C:\BKHAMLOG\{0}", Path.GetFileName(attach))
                 End If

@@ -26,7 +26,7 @@ Public Class Formlotwdownload
                 Using WC As New Net.WebClient()
                     '   https://developer.mozilla.org/fr/docs/Web/Security/Server_Side_TLS
                     System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls12
-                    WC.DownloadFile(String.Format("https://lotw.arrl.org/lotwuser/lotwreport.adi?login={0}&password={1}&qso_query=1&qso_qslsince={2}", lotwname.Text, lotwpas.Text, lotwdatelast), "C:\BKHAMLOG\lotwreport.adi")
+                    WC.DownloadFile(String.Format(My.Settings.LotwUrl & "?login={0}&password={1}&qso_query=1&qso_qslsince={2}", lotwname.Text, lotwpas.Text, lotwdatelast), "C:\BKHAMLOG\lotwreport.adi")
                 End Using
                 lblAttach.Text = "C:\BKHAMLOG\lotwreport.adi"
                 txt = My.Computer.FileSystem.ReadAllText(lblAttach.Text)

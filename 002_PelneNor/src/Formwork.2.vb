@@ -46,7 +46,7 @@ err1:
                 Exit Sub
             End If
             Dim url As String
-            url = $"https://ssl.qrzcq.com/xml?s={Label18.Text}&callsign={calls.Text}&agent=PELNENOR"
+            url = $"{My.Settings.QrzcqUrl}?s={Label18.Text}&callsign={calls.Text}&agent=PELNENOR"
             Dim reader As XmlReader
             ' DOCTYPE declarations in the response are skipped rather than processed.
             reader = New XmlTextReader(url) With {.DtdProcessing = DtdProcessing.Ignore}
@@ -111,7 +111,7 @@ err1:
         If CheckInternetConnection() = True Then
             Dim url As String
 
-            url = $"https://ssl.qrzcq.com/xml?username={qrzcqu}&password={qrzcqp}&agent=PELNENOR"
+            url = $"{My.Settings.QrzcqUrl}?username={qrzcqu}&password={qrzcqp}&agent=PELNENOR"
             Dim reader As XmlReader
             reader = New XmlTextReader(url) With {.DtdProcessing = DtdProcessing.Ignore}
 
@@ -146,7 +146,7 @@ err1:
             End If
             Dim url As String
             ' Label17 carries the session id set by DohamqthLogin.
-            url = $"https://www.hamqth.com/xml.php?id={Label17.Text}&callsign={calls.Text}&prg=PELNENOR"
+            url = $"{My.Settings.HamqthUrl}xml.php?id={Label17.Text}&callsign={calls.Text}&prg=PELNENOR"
             Dim reader As XmlReader
             reader = New XmlTextReader(url) With {.DtdProcessing = DtdProcessing.Ignore}
 
@@ -202,7 +202,7 @@ err1:
         If CheckInternetConnection() = True Then
             Dim url As String
 
-            url = $"https://www.hamqth.com/xml.php?u={hamqthu}&p={hamqthp}"
+            url = $"{My.Settings.HamqthUrl}xml.php?u={hamqthu}&p={hamqthp}"
             Dim reader As XmlReader
             reader = New XmlTextReader(url) With {.DtdProcessing = DtdProcessing.Ignore}
 

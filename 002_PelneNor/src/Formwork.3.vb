@@ -33,7 +33,7 @@ Partial Public Class Formwork
             Dim url As String
             ' The session key in LKey comes from DoLogin. Until DoLogin has filled it, the request
             ' carries an empty key.
-            url = String.Format("https://xmldata.qrz.com/xml/current/?s={0};callsign={1}", LKey.Text, Me.calls.Text)
+            url = String.Format(My.Settings.QrzXmlUrl & "?s={0};callsign={1}", LKey.Text, Me.calls.Text)
             Dim reader As XmlReader
             ' Any DTD in the reply is skipped rather than processed.
             reader = New XmlTextReader(url) With {.DtdProcessing = DtdProcessing.Ignore}
@@ -96,7 +96,7 @@ pooto:
             Dim url As String
             ' TLS 1.2 is added to the protocols already enabled, not set in place of them.
             System.Net.ServicePointManager.SecurityProtocol = System.Net.ServicePointManager.SecurityProtocol Or System.Net.SecurityProtocolType.Tls12
-            url = String.Format("https://xmldata.qrz.com/xml/current/?username={0};password={1};agent=PELNENOR", username, password)
+            url = String.Format(My.Settings.QrzXmlUrl & "?username={0};password={1};agent=PELNENOR", username, password)
             Dim reader As XmlReader
             reader = New XmlTextReader(url) With {.DtdProcessing = DtdProcessing.Ignore}
             While (reader.Read())

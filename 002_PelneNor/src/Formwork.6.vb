@@ -638,12 +638,12 @@ Partial Public Class Formwork
                 'post data
                 Dim utfForm As Text.UTF8Encoding = New Text.UTF8Encoding()
                 Dim contentForm As Byte() = utfForm.GetBytes(postData)
-                Dim reqForm As HttpWebRequest = HttpWebRequest.Create("https://logbook.qrz.com/api")
+                Dim reqForm As HttpWebRequest = HttpWebRequest.Create(My.Settings.QrzLogbookUrl)
                 reqForm.Method = "POST"
                 reqForm.KeepAlive = True
                 reqForm.CookieContainer = CaC
                 reqForm.ContentType = "application/x-www-form-urlencoded"
-                reqForm.Referer = "https://logbook.qrz.com/api"
+                reqForm.Referer = My.Settings.QrzLogbookUrl
                 reqForm.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
                 reqForm.ContentLength = contentForm.Length
 

@@ -54,13 +54,13 @@ Partial Public Class Formwork
             Dim cookieJar As New CookieContainer()
             Dim encoding As UTF8Encoding = New UTF8Encoding
             Dim data As Byte() = encoding.GetBytes(strHRD)
-            Dim request As HttpWebRequest = WebRequest.Create("https://robot.hrdLog.net/newentry.aspx")
+            Dim request As HttpWebRequest = WebRequest.Create(My.Settings.HrdlogUrl)
 
             request.Method = "POST"
             request.KeepAlive = True
             request.CookieContainer = cookieJar
             request.ContentType = "application/x-www-form-urlencoded"
-            request.Referer = "https://robot.hrdLog.net/newentry.aspx"
+            request.Referer = My.Settings.HrdlogUrl
             request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
             ' ContentLength must be the UTF-8 byte count, not the string length, or the request
             ' body is cut short or the send fails.
@@ -117,13 +117,13 @@ Partial Public Class Formwork
             Dim cookieJar As New CookieContainer()
             Dim encoding As UTF8Encoding = New UTF8Encoding
             Dim data As Byte() = encoding.GetBytes(strclublog)
-            Dim request As HttpWebRequest = WebRequest.Create("https://clublog.org/realtime.php")
+            Dim request As HttpWebRequest = WebRequest.Create(My.Settings.ClublogUrl)
 
             request.Method = "POST"
             request.KeepAlive = True
             request.CookieContainer = cookieJar
             request.ContentType = "application/x-www-form-urlencoded"
-            request.Referer = "https://clublog.org/realtime.php"
+            request.Referer = My.Settings.ClublogUrl
             request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
             request.ContentLength = data.Length
             Dim stream As Stream = request.GetRequestStream
@@ -167,13 +167,13 @@ Partial Public Class Formwork
             Dim cookieJar As New CookieContainer()
             Dim encoding As UTF8Encoding = New UTF8Encoding
             Dim data As Byte() = encoding.GetBytes(stradif)
-            Dim request As HttpWebRequest = WebRequest.Create("https://www.eqsl.cc/qslcard/importADIF.cfm")
+            Dim request As HttpWebRequest = WebRequest.Create(My.Settings.EqslUrl & "importADIF.cfm")
 
             request.Method = "POST"
             request.KeepAlive = True
             request.CookieContainer = cookieJar
             request.ContentType = "application/x-www-form-urlencoded"
-            request.Referer = "https://www.eqsl.cc/qslcard/importADIF.cfm"
+            request.Referer = My.Settings.EqslUrl & "importADIF.cfm"
             request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
             request.ContentLength = data.Length
             Dim stream As Stream = request.GetRequestStream
@@ -224,13 +224,13 @@ Partial Public Class Formwork
             Dim cookieJar As New CookieContainer()
             Dim encoding As UTF8Encoding = New UTF8Encoding
             Dim data As Byte() = encoding.GetBytes(strhanqth)
-            Dim request As HttpWebRequest = WebRequest.Create("https://www.hamqth.com/qso_realtime.php")
+            Dim request As HttpWebRequest = WebRequest.Create(My.Settings.HamqthUrl & "qso_realtime.php")
 
             request.Method = "POST"
             request.KeepAlive = True
             request.CookieContainer = cookieJar
             request.ContentType = "application/x-www-form-urlencoded"
-            request.Referer = "https://www.hamqth.com/qso_realtime.php"
+            request.Referer = My.Settings.HamqthUrl & "qso_realtime.php"
             request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
             request.ContentLength = data.Length
             Dim stream As Stream = request.GetRequestStream
@@ -272,13 +272,13 @@ Partial Public Class Formwork
             Dim cookieJar As New CookieContainer()
             Dim encoding As UTF8Encoding = New UTF8Encoding
             Dim data As Byte() = encoding.GetBytes(stradif)
-            Dim request As HttpWebRequest = WebRequest.Create("https://www.socialhams.net/m/logbook/adif/realtime")
+            Dim request As HttpWebRequest = WebRequest.Create(My.Settings.SocialhamsUrl)
 
             request.Method = "POST"
             request.KeepAlive = True
             request.CookieContainer = cookieJar
             request.ContentType = "application/x-www-form-urlencoded"
-            request.Referer = "https://www.socialhams.net/m/logbook/adif/realtime"
+            request.Referer = My.Settings.SocialhamsUrl
             request.UserAgent = "Mozilla/5.0 (Windows; U; Windows NT 6.1; ru; rv:1.9.2.3) Gecko/20100401 Firefox/4.0 (.NET CLR 3.5.30729)"
             request.ContentLength = data.Length
             Dim stream As Stream = request.GetRequestStream

@@ -21,7 +21,7 @@ Partial Public Class FormworkDXcontest
         If CheckInternetConnection() = True Then
             ' An empty callsign returns before any request is made.
             If callss.Text = String.Empty Then Exit Sub
-            Dim LoginUrl As String = String.Format("https://ssl.qrzcq.com/xml?s={0}&callsign={1}&agent=PELNENOR", Label16.Text, callss.Text)
+            Dim LoginUrl As String = String.Format(My.Settings.QrzcqUrl & "?s={0}&callsign={1}&agent=PELNENOR", Label16.Text, callss.Text)
             ' Ignore skips any DTD in the reply instead of processing it or failing on it.
             Dim verbindung As Xml.XmlReader = New Xml.XmlTextReader(LoginUrl) With {.DtdProcessing = Xml.DtdProcessing.Ignore}
             While verbindung.Read()
@@ -56,7 +56,7 @@ Partial Public Class FormworkDXcontest
     Public Sub DoqrzcqLogin()
         On Error GoTo 1
         If CheckInternetConnection() = True Then
-            Dim LoginUrl As String = String.Format("https://ssl.qrzcq.com/xml?username={0}&password={1}&agent=PELNENOR", qrzcqu, qrzcqp)
+            Dim LoginUrl As String = String.Format(My.Settings.QrzcqUrl & "?username={0}&password={1}&agent=PELNENOR", qrzcqu, qrzcqp)
             Dim verbindung As Xml.XmlReader = New Xml.XmlTextReader(LoginUrl) With {.DtdProcessing = Xml.DtdProcessing.Ignore}
             While verbindung.Read()
                 Select Case verbindung.NodeType
@@ -82,7 +82,7 @@ Partial Public Class FormworkDXcontest
         On Error GoTo 1
         If CheckInternetConnection() = True Then
             If callss.Text = String.Empty Then Exit Sub
-            Dim LoginUrl As String = String.Format("https://www.hamqth.com/xml.php?id={0}&callsign={1}&prg=PELNENOR", Label17.Text, callss.Text)
+            Dim LoginUrl As String = String.Format(My.Settings.HamqthUrl & "xml.php?id={0}&callsign={1}&prg=PELNENOR", Label17.Text, callss.Text)
             Dim verbindung As Xml.XmlReader = New Xml.XmlTextReader(LoginUrl) With {.DtdProcessing = Xml.DtdProcessing.Ignore}
             While verbindung.Read()
                 Select Case verbindung.NodeType

@@ -83,7 +83,7 @@ Partial Public Class FormworkDXcontest
         On Error GoTo 1
         If CheckInternetConnection() = True Then
             If callss.Text = String.Empty Then Exit Sub
-            Dim url As String = String.Format("https://xmldata.qrz.com/xml/current/?s={0};callsign={1}", LKey.Text, callss.Text)
+            Dim url As String = String.Format(My.Settings.QrzXmlUrl & "?s={0};callsign={1}", LKey.Text, callss.Text)
             Dim verbindung As Xml.XmlReader = New Xml.XmlTextReader(url) With {.DtdProcessing = Xml.DtdProcessing.Ignore}
             While verbindung.Read()
                 If verbindung.NodeType = Xml.XmlNodeType.Element AndAlso verbindung.Name = "fname" Then

@@ -115,7 +115,7 @@ Public Class frmDebug
                     ' STARTTLS.
                     SmtpServer.Port = 587
                     SmtpServer.EnableSsl = True
-                    SmtpServer.Host = "mail.support.example"
+                    SmtpServer.Host = My.Settings.ErrorSmtpHost
                     mail.From = New System.Net.Mail.MailAddress("error@support.example")
                     mail.[To].Add("error@support.example")
                     mail.Subject = "PelneNor ERROR"

@@ -1855,6 +1855,186 @@ Namespace My
             End Set
         End Property
         
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://xmldata.qrz.com/xml/current/")>  _
+        Public Property QrzXmlUrl() As String
+            Get
+                Return CType(Me("QrzXmlUrl"),String)
+            End Get
+            Set
+                Me("QrzXmlUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://ssl.qrzcq.com/xml")>  _
+        Public Property QrzcqUrl() As String
+            Get
+                Return CType(Me("QrzcqUrl"),String)
+            End Get
+            Set
+                Me("QrzcqUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.hamqth.com/")>  _
+        Public Property HamqthUrl() As String
+            Get
+                Return CType(Me("HamqthUrl"),String)
+            End Get
+            Set
+                Me("HamqthUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://logbook.qrz.com/api")>  _
+        Public Property QrzLogbookUrl() As String
+            Get
+                Return CType(Me("QrzLogbookUrl"),String)
+            End Get
+            Set
+                Me("QrzLogbookUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://robot.hrdLog.net/newentry.aspx")>  _
+        Public Property HrdlogUrl() As String
+            Get
+                Return CType(Me("HrdlogUrl"),String)
+            End Get
+            Set
+                Me("HrdlogUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://clublog.org/realtime.php")>  _
+        Public Property ClublogUrl() As String
+            Get
+                Return CType(Me("ClublogUrl"),String)
+            End Get
+            Set
+                Me("ClublogUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.eqsl.cc/qslcard/")>  _
+        Public Property EqslUrl() As String
+            Get
+                Return CType(Me("EqslUrl"),String)
+            End Get
+            Set
+                Me("EqslUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.socialhams.net/m/logbook/adif/realtime")>  _
+        Public Property SocialhamsUrl() As String
+            Get
+                Return CType(Me("SocialhamsUrl"),String)
+            End Get
+            Set
+                Me("SocialhamsUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://lotw.arrl.org/lotwuser/lotwreport.adi")>  _
+        Public Property LotwUrl() As String
+            Get
+                Return CType(Me("LotwUrl"),String)
+            End Get
+            Set
+                Me("LotwUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example/autoUpdater/")>  _
+        Public Property UpdateUrl() As String
+            Get
+                Return CType(Me("UpdateUrl"),String)
+            End Get
+            Set
+                Me("UpdateUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("mail.support.example")>  _
+        Public Property ErrorSmtpHost() As String
+            Get
+                Return CType(Me("ErrorSmtpHost"),String)
+            End Get
+            Set
+                Me("ErrorSmtpHost") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("mail.example")>  _
+        Public Property SpcSmtpHost() As String
+            Get
+                Return CType(Me("SpcSmtpHost"),String)
+            End Get
+            Set
+                Me("SpcSmtpHost") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("mail.contact.example")>  _
+        Public Property OqrsSmtpHost() As String
+            Get
+                Return CType(Me("OqrsSmtpHost"),String)
+            End Get
+            Set
+                Me("OqrsSmtpHost") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("dxcluster.example")>  _
+        Public Property ClusterHost() As String
+            Get
+                Return CType(Me("ClusterHost"),String)
+            End Get
+            Set
+                Me("ClusterHost") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Server=mysql.example;Database=your_database;Uid=your_user;Pwd=your_password")>  _
+        Public Property OqrsMySql() As String
+            Get
+                Return CType(Me("OqrsMySql"),String)
+            End Get
+            Set
+                Me("OqrsMySql") = value
+            End Set
+        End Property
+        
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("1.52")>  _
