@@ -316,7 +316,7 @@ Partial Public Class BKLogfers
 
             Dim cmd153 As SQLiteCommand
             cmd153 = con.CreateCommand()
-            cmd153.CommandText = String.Format("ALTER TABLE info{0} Add WSJTPath VARCHAR(50) DEFAULT 'C:\WSJT\wsjtx\bin\wsjtx.exe' NULL", strcallbk)
+            cmd153.CommandText = String.Format("ALTER TABLE info{0} Add WSJTPath VARCHAR(50) DEFAULT 'C:\WSJT\wsjtx\bin' NULL", strcallbk)
             Try
 
 

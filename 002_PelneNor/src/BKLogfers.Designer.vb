@@ -370,7 +370,7 @@ Partial Class BKLogfers
         Me.WorldMapToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
         Me.WorldMapToolStripMenuItem.Name = "WorldMapToolStripMenuItem"
         Me.WorldMapToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
-            Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
+            Or System.Windows.Forms.Keys.M), System.Windows.Forms.Keys)
         Me.WorldMapToolStripMenuItem.Size = New System.Drawing.Size(217, 22)
         Me.WorldMapToolStripMenuItem.Text = "World &Map"
         '

@@ -11,8 +11,8 @@ Public Class FormclublogUpload
     ReadOnly ver As String = My.Settings.VERSION
 
     'SQLite
-    Private ReadOnly con As New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\DB{0}.s3db; version=3;Pooling=True;Synchronous=Off;journal mode=Memory", strcallbk))
-    Private ReadOnly cnn As New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\settings\info{0}.s3db", strcallbk))
+    Private ReadOnly con As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\DB{0}.s3db; version=3;Pooling=True;Synchronous=Off;journal mode=Memory", strcallbk))
+    Private ReadOnly cnn As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", strcallbk))
     Dim InsertedCount As Integer = 0
     ''' <summary>
     ''' Bound to con; its command text and parameters are set in Load.

@@ -41,7 +41,7 @@ Public Class Formeqsldown
 
         cmdInsert.Parameters("@eqsl_qsl_rcvd").Value = "Y"
 
-        cmdInsert.Parameters("@CALLop").Value = DataGridView1.Rows(i).Cells(1).Value
+        cmdInsert.Parameters("@CALLop").Value = DataGridView1.Rows(i).Cells(0).Value
         cmdInsert.Parameters("@DateNumber").Value = DataGridView1.Rows(i).Cells(2).Value
         cmdInsert.Parameters("@time_on").Value = DataGridView1.Rows(i).Cells(3).Value
         cmdInsert.ExecuteNonQuery()

@@ -123,7 +123,8 @@ Module Http
             If m IsNot Nothing AndAlso m >= since Then
                 a.Item3("QSL_RCVD") = "Y"
                 a.Item3("QSLRDATE") = m.Insert(6, "-").Insert(4, "-")
-                r &= Adif(a.Item3, vbLf)
+                a.Item3("time_on") = V(a.Item3, "time_on").PadRight(6, "0"c)
+                r &= Adif(a.Item3, vbCrLf)
             End If
         Next
         Return r
