@@ -1,19 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FormcheckITUzones
-    Inherits System.Windows.Forms.Form
-
-    <System.Diagnostics.DebuggerNonUserCode()> _
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        Try
-            If disposing AndAlso components IsNot Nothing Then
-                components.Dispose()
-            End If
-        Finally
-            MyBase.Dispose(disposing)
-        End Try
-    End Sub
-
-    Private components As System.ComponentModel.IContainer
+    Inherits FormcheckCQzones
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -21,11 +8,8 @@ Partial Class FormcheckITUzones
         '
         'FormcheckITUzones
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(400, 300)
         Me.Name = "FormcheckITUzones"
-        Me.Text = "Check ITU Zones"
+        Me.Text = "ITU Zones Update"
         Me.ResumeLayout(False)
 
     End Sub

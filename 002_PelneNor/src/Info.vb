@@ -2,8 +2,8 @@ Imports System.Data.SQLite
 Imports System.Text.RegularExpressions
 ''' <summary>
 ''' Edit window for one logged contact. The caller fills the text boxes, including the hidden ones,
-''' before the form is shown; Edit and Remove act on the row whose Qso_id is in the hidden Qso_id
-''' box.
+''' before the form is shown, and Load reads the columns the caller's list lacks from the row; Edit
+''' and Remove act on the row whose Qso_id is in the hidden Qso_id box.
 ''' </summary>
 Public Class Info
     Private ReadOnly R As New ResizeControls
@@ -22,6 +22,15 @@ Public Class Info
     ''' leaves both boxes of the pair unchecked.
     ''' </summary>
     Private Sub Info_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Using c As SQLiteConnection = Getdbcall(), cmd As New SQLiteCommand(String.Format("SELECT station_callsign, bk_qsl_sent, Continent FROM DB{0} WHERE Qso_id=@Qso_id", strcallbk), c)
+            cmd.Parameters.AddWithValue("@Qso_id", Qso_id.Text)
+            c.Open()
+            Using r As SQLiteDataReader = cmd.ExecuteReader()
+                If r.Read() Then
+                    station_callsign.Text = r(0).ToString() : bk_qsl_sent.Text = r(1).ToString() : Continent.Text = r(2).ToString()
+                End If
+            End Using
+        End Using
         If qsl_sent.Text = "Y" Then
             CheckBox1.Checked = True
         ElseIf qsl_sent.Text = "N" Then
@@ -98,8 +107,8 @@ Public Class Info
     ''' </summary>
     Private Sub CmdEdit_Click(sender As Object, e As EventArgs) Handles cmdEdit.Click
         ' Strips separators for the numeric columns. For example, time "12:34" becomes "1234", and
-        ' a date written with dashes loses them the same way.
-        Dim DateNumber As String = Regex.Replace(qso_date.Text, "-", String.Empty)
+        ' the date "2023/05/07" or "2023-05-07" becomes "20230507".
+        Dim DateNumber As String = Regex.Replace(qso_date.Text, "[/-]", String.Empty)
         Dim time As String = Regex.Replace(time_on.Text, ":", String.Empty)
         ' Each flag starts empty. If neither box of a pair is checked, an empty string is written,
         ' which clears any earlier Y or N in that column.
@@ -140,12 +149,12 @@ Public Class Info
                 connSelectUZ.Open()
             End If
             Dim cmdSelectUZ As SQLiteCommand = connSelectUZ.CreateCommand
-            ' timek receives the stripped time and time_on the raw text. operato and nameop repeat
+            ' timek receives the raw text and time_on the stripped time. operato and nameop repeat
             ' station_callsign and Lfullname, so those column pairs are always written equal here.
-            cmdSelectUZ.CommandText = String.Format("update DB{0} set CALLop=@CALLop,qso_date=@qso_date  ,timek=@timek  ,bands=@bands ,modes=@modes  ,Lfullname=@Lfullname  ,station_callsign=@station_callsign  ,dxcc=@dxcc  ,cqz=@cqz  ,ituz=@ituz  ,rst_sent=@rst_sent  ,rst_rcvd=@rst_rcvd  ,lotw_qsl_sent=@lotw_qsl_sent  ,lotw_qsl_rcvd=@lotw_qsl_rcvd  ,eqsl_qsl_sent=@eqsl_qsl_sent  ,eqsl_qsl_rcvd=@eqsl_qsl_rcvd  ,qsl_sent=@qsl_sent ,qsl_rcvd=@qsl_rcvd  ,qsl_sent_date=@qsl_sent_date  ,qsl_print=@qsl_print  ,country=@country  ,qth=@qth  ,LAT=@LAT  ,LON=@LON  ,GRIDSQUARE=@GRIDSQUARE  ,Lqslmgr=@Lqslmgr ,PFX=@PFX  ,freq=@freq  ,DateNumber=@DateNumber  ,iota=@iota  ,bk_qsl_sent=@bk_qsl_sent,time_on=@time_on  ,state=@state  ,operato=@operato ,nameop=@nameop  ,Continent=@Continent where Qso_id=@Qso_id", strcallbk)
+            cmdSelectUZ.CommandText = String.Format("update DB{0} set CALLop=@CALLop,qso_date=@qso_date  ,timek=@timek  ,bands=@bands ,modes=@modes  ,Lfullname=@Lfullname  ,station_callsign=@station_callsign  ,dxcc=@dxcc  ,cqz=@cqz  ,ituz=@ituz  ,rst_sent=@rst_sent  ,rst_rcvd=@rst_rcvd  ,lotw_qsl_sent=@lotw_qsl_sent  ,lotw_qsl_rcvd=@lotw_qsl_rcvd  ,eqsl_qsl_sent=@eqsl_qsl_sent  ,eqsl_qsl_rcvd=@eqsl_qsl_rcvd  ,qsl_sent=@qsl_sent ,qsl_rcvd=@qsl_rcvd  ,qsl_sent_date=@qsl_sent_date  ,qsl_print=@qsl_print  ,country=@country  ,qth=@qth  ,LAT=@LAT  ,LON=@LON  ,GRIDSQUARE=@GRIDSQUARE  ,Lqslmgr=@Lqslmgr ,PFX=@PFX  ,freq=@freq  ,DateNumber=@DateNumber  ,iota=@iota  ,bk_qsl_sent=@bk_qsl_sent,time_on=@time_on  ,state=@state  ,operato=@operato ,nameop=@nameop  ,Continent=@Continent,submode=@submode where Qso_id=@Qso_id", strcallbk)
             cmdSelectUZ.Parameters.Add("@CALLop", DbType.AnsiStringFixedLength).Value = calls.Text
             cmdSelectUZ.Parameters.Add("@qso_date", DbType.AnsiStringFixedLength).Value = qso_date.Text
-            cmdSelectUZ.Parameters.Add("@timek", DbType.AnsiStringFixedLength).Value = time
+            cmdSelectUZ.Parameters.Add("@timek", DbType.AnsiStringFixedLength).Value = time_on.Text
             cmdSelectUZ.Parameters.Add("@bands", DbType.AnsiStringFixedLength).Value = bands.Text
             cmdSelectUZ.Parameters.Add("@modes", DbType.AnsiStringFixedLength).Value = modes.Text
             cmdSelectUZ.Parameters.Add("@Lfullname", DbType.AnsiStringFixedLength).Value = Lfullname.Text
@@ -174,11 +183,12 @@ Public Class Info
             cmdSelectUZ.Parameters.Add("@DateNumber", DbType.AnsiStringFixedLength).Value = DateNumber
             cmdSelectUZ.Parameters.Add("@iota", DbType.AnsiStringFixedLength).Value = iota.Text
             cmdSelectUZ.Parameters.Add("@bk_qsl_sent", DbType.AnsiStringFixedLength).Value = bk_qsl_sent.Text
-            cmdSelectUZ.Parameters.Add("@time_on", DbType.AnsiStringFixedLength).Value = time_on.Text
+            cmdSelectUZ.Parameters.Add("@time_on", DbType.AnsiStringFixedLength).Value = time
             cmdSelectUZ.Parameters.Add("@state", DbType.AnsiStringFixedLength).Value = state.Text
             cmdSelectUZ.Parameters.Add("@operato", DbType.AnsiStringFixedLength).Value = station_callsign.Text
             cmdSelectUZ.Parameters.Add("@nameop", DbType.AnsiStringFixedLength).Value = Lfullname.Text
             cmdSelectUZ.Parameters.Add("@Continent", DbType.AnsiStringFixedLength).Value = Continent.Text
+            cmdSelectUZ.Parameters.Add("@submode", DbType.AnsiStringFixedLength).Value = submode.Text
             cmdSelectUZ.Parameters.Add("@Qso_id", DbType.AnsiStringFixedLength).Value = Qso_id.Text
             cmdSelectUZ.ExecuteNonQuery()
             connSelectUZ.Close()

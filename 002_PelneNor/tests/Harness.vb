@@ -16,6 +16,9 @@ Public Module Harness
 
     ' Lays the reference data into a new folder and makes it the working folder, as start.sh does.
     Public Function NewDataFolder() As String
+        ' Mono posts every BackgroundWorker completion through a control made on the first thread that creates one:
+        ' make it on the test thread, not on the program's start thread, which ends.
+        Dim first As New Control()
         Dim dir = Path.Combine(Path.GetTempPath(), "pelnenor-" & Guid.NewGuid().ToString("N"))
         Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(RepoDir(), "002_PelneNor/data/setup.sh") & """ """ & dir & """") With {.UseShellExecute = False})
         p.WaitForExit()
