@@ -38,7 +38,8 @@ Public Class BKChoose
                 ElseIf CheckmmvariX = "Y" Then
                     BKPSKRTTY.MdiParent = BKLogfers
                     BKPSKRTTY.Show()
-                    Formrtty.Close()
+                    ' Only an open Formrtty is closed: Mono cannot make its MMTTY (AxHost) controls.
+                    My.Forms.m_Formrtty?.Close()
                     BKCWSEND.Close()
                 End If
             End If
@@ -79,7 +80,7 @@ Public Class BKChoose
                 BKCWSEND.MdiParent = BKLogfers
                 BKCWSEND.Show()
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -134,7 +135,7 @@ Public Class BKChoose
                     My.Settings.Save()
                     BKPSKRTTY.MdiParent = BKLogfers
                     BKPSKRTTY.Show()
-                    Formrtty.Close()
+                    My.Forms.m_Formrtty?.Close()
                     BKCWSEND.Close()
                 ElseIf dxcontestx = "no" Then
                     Formwork.ComboBox1.Text = "PSK31"
@@ -144,7 +145,7 @@ Public Class BKChoose
                     My.Settings.Save()
                     BKPSKRTTY.MdiParent = BKLogfers
                     BKPSKRTTY.Show()
-                    Formrtty.Close()
+                    My.Forms.m_Formrtty?.Close()
                     BKCWSEND.Close()
                 End If
             End If
@@ -168,7 +169,7 @@ Public Class BKChoose
                     My.Settings.Save()
                     BKPSKRTTY.MdiParent = BKLogfers
                     BKPSKRTTY.Show()
-                    Formrtty.Close()
+                    My.Forms.m_Formrtty?.Close()
                     BKCWSEND.Close()
                 ElseIf dxcontestx = "no" Then
                     Formwork.ComboBox1.Text = "PSK125"
@@ -178,7 +179,7 @@ Public Class BKChoose
                     My.Settings.Save()
                     BKPSKRTTY.MdiParent = BKLogfers
                     BKPSKRTTY.Show()
-                    Formrtty.Close()
+                    My.Forms.m_Formrtty?.Close()
                     BKCWSEND.Close()
                 End If
             End If
@@ -201,7 +202,7 @@ Public Class BKChoose
                     My.Settings.Save()
                     BKPSKRTTY.MdiParent = BKLogfers
                     BKPSKRTTY.Show()
-                    Formrtty.Close()
+                    My.Forms.m_Formrtty?.Close()
                     BKCWSEND.Close()
                 ElseIf dxcontestx = "no" Then
                     ' Unlike PSK31 and PSK125, "no" here sets both the contest form and Formwork.
@@ -215,7 +216,7 @@ Public Class BKChoose
                     My.Settings.Save()
                     BKPSKRTTY.MdiParent = BKLogfers
                     BKPSKRTTY.Show()
-                    Formrtty.Close()
+                    My.Forms.m_Formrtty?.Close()
                     BKCWSEND.Close()
                 End If
             End If

@@ -40,12 +40,8 @@ Public Class Formmap
         Public wSecond As Short
         Public wMilliseconds As Short
     End Structure
-    Private Declare Sub GetSystemTime Lib "kernel32" (ByRef lpSystemTime As SYSTEMTIME)
     Public Function GMTNow() As Date
-        Dim st As New SYSTEMTIME
-        GetSystemTime(st)
-        ' The date is built from the kernel32 UTC fields, so milliseconds are dropped.
-        Return CDate(String.Format("{0}-{1}-{2} {3}:{4}:{5}", st.wYear, st.wMonth, st.wDay, st.wHour, st.wMinute, st.wSecond))
+        Return DateTime.UtcNow
     End Function
 
     Private ReadOnly Property ComputeHeight As Double

@@ -66,16 +66,16 @@ err1:
                         End If
 
                         If reader.Name = "locator" Then
-                            WORKinfo.GRIDSQUARE.Text = reader.ReadInnerXml
+                            wkinfo.GRIDSQUARE.Text = reader.ReadInnerXml
                         End If
                         If reader.Name = "qsl_via" Then
-                            WORKinfo.Lqslmgr.Text = reader.ReadInnerXml
+                            wkinfo.Lqslmgr.Text = reader.ReadInnerXml
                         End If
                         If reader.Name = "latitude" Then
-                            WORKinfo.LAT.Text = reader.ReadInnerXml
+                            wkinfo.LAT.Text = reader.ReadInnerXml
                         End If
                         If reader.Name = "longitude" Then
-                            WORKinfo.LON.Text = reader.ReadInnerXml
+                            wkinfo.LON.Text = reader.ReadInnerXml
 
                         End If
                         If reader.Name = "state" Then
@@ -165,17 +165,17 @@ err1:
                             Me.qth.Text = reader.ReadInnerXml
                         End If
                         If reader.Name = "grid" Then
-                            WORKinfo.GRIDSQUARE.Text = reader.ReadInnerXml
+                            wkinfo.GRIDSQUARE.Text = reader.ReadInnerXml
 
                         End If
                         If reader.Name = "qsl_via" Then
-                            WORKinfo.Lqslmgr.Text = reader.ReadInnerXml
+                            wkinfo.Lqslmgr.Text = reader.ReadInnerXml
                         End If
                         If reader.Name = "latitude" Then
-                            WORKinfo.LAT.Text = reader.ReadInnerXml
+                            wkinfo.LAT.Text = reader.ReadInnerXml
                         End If
                         If reader.Name = "longitude" Then
-                            WORKinfo.LON.Text = reader.ReadInnerXml
+                            wkinfo.LON.Text = reader.ReadInnerXml
 
                         End If
                 End Select

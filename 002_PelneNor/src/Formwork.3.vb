@@ -22,6 +22,7 @@ Partial Public Class Formwork
     Inherits System.Windows.Forms.Form
 
     Private WithEvents LKey As System.Windows.Forms.Label
+    Private wkinfo As WORKinfo
 
     Private Sub Countup()
         On Error GoTo pooto
@@ -56,23 +57,23 @@ Partial Public Class Formwork
                         End If
 
                         If (reader.Name = "grid") Then
-                            WORKinfo.GRIDSQUARE.Text = reader.ReadInnerXml.ToString
+                            wkinfo.GRIDSQUARE.Text = reader.ReadInnerXml.ToString
                         End If
 
                         If (reader.Name = "qslmgr") Then
-                            WORKinfo.Lqslmgr.Text = reader.ReadInnerXml.ToString
+                            wkinfo.Lqslmgr.Text = reader.ReadInnerXml.ToString
                         End If
 
                         If (reader.Name = "lat") Then
-                            WORKinfo.LAT.Text = reader.ReadInnerXml.ToString
+                            wkinfo.LAT.Text = reader.ReadInnerXml.ToString
                         End If
 
                         If (reader.Name = "lon") Then
-                            WORKinfo.LON.Text = reader.ReadInnerXml.ToString
+                            wkinfo.LON.Text = reader.ReadInnerXml.ToString
                         End If
 
                         If (reader.Name = "iota") Then
-                            WORKinfo.Liota.Text = reader.ReadInnerXml.ToString
+                            wkinfo.Liota.Text = reader.ReadInnerXml.ToString
                         End If
 
                 End Select
@@ -121,6 +122,9 @@ pooto:
                 ' The timer is stopped before the lookups, so each start gives one round of
                 ' lookups. Without a connection it keeps running and tries again on the next tick.
                 Timer2.Stop()
+                ' The look-ups run on their own threads, where WORKinfo names that thread's own
+                ' (hidden) form, so they are given this thread's one.
+                wkinfo = WORKinfo
                 If qrzcqcomc = "Y" Then
                     GetqrzcqCallsign()
                 End If
@@ -162,7 +166,7 @@ pooto:
         End Try
     End Sub
 
-    Private Sub OmniRigEngine_ParamsChange(ByVal RigNumber As String, ByVal Params As String)
+    Private Sub OmniRigEngine_ParamsChange(ByVal RigNumber As String, ByVal Params As String) Handles OmniRigEngine.ParamsChange
         On Error Resume Next
         ' Events for the rig not selected are ignored. The String rig number is converted for the
         ' comparison with the Integer.
@@ -173,7 +177,7 @@ pooto:
         End If
     End Sub
 
-    Private Sub OmniRigEngine_StatusChange(ByVal RigNumber As String)
+    Private Sub OmniRigEngine_StatusChange(ByVal RigNumber As String) Handles OmniRigEngine.StatusChange
         On Error Resume Next
         If RigNumber = OurRigNo Then
             Me.Invoke(New ShowRigStatusDelegate(AddressOf ShowRigStatus))
@@ -184,9 +188,9 @@ pooto:
         Try
             If OmniRigC = "Y" Then
                 If Rig Is Nothing Then Exit Sub
-                NumericUpDown1.Text = Rig.GetRxFrequency
+                NumericUpDown1.Value = Rig.GetRxFrequency
                 Label8.Text = Rig.GetTxFrequency
-                NumericUpDown1.Text = Rig.Freq
+                NumericUpDown1.Value = Rig.Freq
                 ' The TX frequency is saved on every parameter change so it persists between
                 ' sessions.
                 My.Settings.SFRQS2 = Label8.Text

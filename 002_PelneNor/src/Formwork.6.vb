@@ -166,6 +166,8 @@ Partial Public Class Formwork
             End If
 
             Dim dddddd As String = GetBkd()
+            ' The uploads read the date from this box, which otherwise keeps the day the window opened.
+            qso_date.Text = dddddd
             ' Both values come from the same GetBkd text: DateNumber only loses "/" characters,
             ' and qso_date only has "-" turned into "/".
             Dim RemoveSlach As String = Regex.Replace(dddddd, "/", String.Empty) 'remove "/" from date
@@ -234,9 +236,13 @@ Partial Public Class Formwork
             End If
 
 
-            ' The callsign is copied here because ClearTextbox empties the box before the uploads
-            ' read it.
+            ' The callsign, reports, grid and DXCC are copied here because ClearTextbox and the report
+            ' reset below change them before the uploads read them.
             ccaall = calls.Text
+            rstsent = rst_sent.Text
+            rstrcvd = rst_rcvd.Text
+            gridsq = WORKinfo.GRIDSQUARE.Text
+            dxccno = WORKinfo.dxcc.Text
 
             ' Uploads only start when a connection is found, and each service's worker only starts
             ' if it is idle. A contact saved while that service's previous upload is still running

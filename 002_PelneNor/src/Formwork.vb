@@ -94,6 +94,7 @@ Partial Public Class Formwork
 
     Dim stg As String
     Dim ccaall As String
+    Dim rstsent, rstrcvd, gridsq, dxccno As String
     Dim a3call As String
 
     Private strFormData As String

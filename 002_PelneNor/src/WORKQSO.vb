@@ -12,9 +12,9 @@ Public Class WORKQSO
     ''' items.
     ''' </summary>
     Private Sub Checkstatusgetinfolast()
-        Dim Config As String = String.Format("C:\RENMEDOR\DB{0}.s3db", strcallbk)
+        Dim Config As String = String.Format("C:\BKHAMLOG\DB{0}.s3db", strcallbk)
         If IO.File.Exists(Config) = True Then
-            Dim conStringget = (String.Format("Data Source= C:\RENMEDOR\DB{0}.s3db", strcallbk))
+            Dim conStringget = (String.Format("Data Source= C:\BKHAMLOG\DB{0}.s3db", strcallbk))
             Using DB = New SQLiteConnection(conStringget)
                 ' The SELECT column order fixes the grid indexes used below, in
                 ' TextBox1_TextChanged, in CheckstatusgetRefreshData and in the double-click
@@ -125,7 +125,7 @@ Public Class WORKQSO
         Dim filepatch As String = GetSavePatinfoh()
         If IO.File.Exists(filepatch) = True Then
 
-            Using DBinfomix = New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\settings\info{0}.s3db", strcallbk))
+            Using DBinfomix = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", strcallbk))
                 Dim commandinfo = New SQLiteCommand(String.Format("SELECT * FROM info{0} ORDER BY id", strcallbk), DBinfomix)
                 Dim sqlReader As SQLiteDataReader
                 If DBinfomix.State <> ConnectionState.Open Then
@@ -150,12 +150,12 @@ Public Class WORKQSO
     ''' </summary>
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         Formwork.calls.Text = TextBox1.Text
-        Dim Config As String = String.Format("C:\RENMEDOR\DB{0}.s3db", strcallbk)
+        Dim Config As String = String.Format("C:\BKHAMLOG\DB{0}.s3db", strcallbk)
         If IO.File.Exists(Config) = True Then
             ' Only three or more characters start a search. With one or two, the grid keeps its
             ' last contents.
             If TextBox1.TextLength > 2 Then
-                Dim conStringgetx = (String.Format("Data Source= C:\RENMEDOR\DB{0}.s3db", strcallbk))
+                Dim conStringgetx = (String.Format("Data Source= C:\BKHAMLOG\DB{0}.s3db", strcallbk))
                 Using DB = New SQLiteConnection(conStringgetx)
                     Dim sqlgetx = String.Format("SELECT Qso_id,CALLop ,qso_date ,timek ,bands ,modes ,Lfullname,qsl_rcvd,qsl_sent,eqsl_qsl_rcvd,lotw_qsl_rcvd,freq  FROM DB{0} Where CALLop like @CALLop order by qso_date DESC , timek desc", strcallbk)
                     Dim dataAdapter = New SQLiteDataAdapter(sqlgetx, DB)
@@ -247,13 +247,13 @@ Public Class WORKQSO
     ''' </summary>
     Private Sub Checkstatusgetaddinfosave()
         If CallSign.Text = String.Empty Then Return
-        ' Also stores compact copies of the date and time. The date loses its "-" separators and
-        ' the time loses its ":", so "12:34" becomes "1234".
-        Dim valueyear = Regex.Replace(qsoDate.Text, "-", String.Empty)
+        ' Also stores compact copies of the date and time. The date loses its "/" or "-" separators
+        ' and the time loses its ":", so "12:34" becomes "1234".
+        Dim valueyear = Regex.Replace(qsoDate.Text, "[-/]", String.Empty)
         Dim valueutc = Regex.Replace(UTC.Text, ":", String.Empty)
 
         Using DB = New SQLiteConnection
-            DB.ConnectionString = String.Format("Data Source= C:\RENMEDOR\DB{0}.s3db", strcallbk)
+            DB.ConnectionString = String.Format("Data Source= C:\BKHAMLOG\DB{0}.s3db", strcallbk)
             If DB.State <> ConnectionState.Open Then
                 DB.Open()
             End If
@@ -292,7 +292,7 @@ Public Class WORKQSO
     ''' then clears the edit fields (qsoid is kept).
     ''' </summary>
     Private Sub CheckstatusgetRefreshData()
-        Using DB = New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\DB{0}.s3db", strcallbk))
+        Using DB = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\DB{0}.s3db", strcallbk))
 
             Dim sql = String.Format("select Qso_id,CALLop ,qso_date ,timek ,bands ,modes ,Lfullname,qsl_rcvd,qsl_sent,eqsl_qsl_rcvd,lotw_qsl_rcvd,freq FROM DB{0} order by qso_date DESC , timek desc limit {1}", strcallbk, Combomix)
             Dim dataAdapter = New SQLiteDataAdapter(sql, DB)
@@ -350,7 +350,7 @@ Public Class WORKQSO
                 Return
         End Select
         Using DB = New SQLiteConnection
-            DB.ConnectionString = String.Format("Data Source= C:\RENMEDOR\DB{0}.s3db", strcallbk)
+            DB.ConnectionString = String.Format("Data Source= C:\BKHAMLOG\DB{0}.s3db", strcallbk)
             If DB.State <> ConnectionState.Open Then
                 DB.Open()
             End If
@@ -414,7 +414,7 @@ Public Class WORKQSO
     ''' Saves the window position and size into the settings row whose id is Getid.
     ''' </summary>
     Private Sub WORKQSO_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
-        Using DB = New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\settings\info{0}.s3db", strcallbk))
+        Using DB = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", strcallbk))
             Dim command = New SQLiteCommand(String.Format("UPDATE info{0} SET WORKQSOX=@WORKQSOX, WORKQSOY=@WORKQSOY, WORKQSOSizeWidth=@WORKQSOSizeWidth, WORKQSOSizeHeight=@WORKQSOSizeHeight WHERE id=@id ", strcallbk), DB)
             If DB.State <> ConnectionState.Open Then
                 DB.Open()

@@ -19,7 +19,7 @@ Public Class WORKinfo
     ''' <summary>
     ''' The file name is built when the form is constructed, so strcallbk must already be set.
     ''' </summary>
-    Dim cn As New SQLiteConnection("Data Source= C:\RENMEDOR\DB" & strcallbk & ".s3db")
+    Dim cn As New SQLiteConnection("Data Source= C:\BKHAMLOG\DB" & strcallbk & ".s3db")
     Private totalBlinkCount As Integer = 0
     Const maxNumberOfBlinksCount As Integer = 100000
 
@@ -42,7 +42,7 @@ Public Class WORKinfo
     Dim OPLatitude As String
     Dim OPLongitude As String
     ReadOnly R As New ResizeControls
-    Public Property Con1 As SQLiteConnection = New SQLiteConnection((Convert.ToString("Data Source= C:\RENMEDOR\settings\info") & strcallbk) + ".s3db")
+    Public Property Con1 As SQLiteConnection = New SQLiteConnection((Convert.ToString("Data Source= C:\BKHAMLOG\settings\info") & strcallbk) + ".s3db")
 
     Private Declare Ansi Function record Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
@@ -156,7 +156,7 @@ Public Class WORKinfo
             btnWavRecStart.Visible = False
             Button1.Visible = True
 
-            If Not IO.Directory.Exists("C:\RENMEDOR\Record") Then IO.Directory.CreateDirectory("C:\RENMEDOR\Record")
+            If Not IO.Directory.Exists("C:\BKHAMLOG\Record") Then IO.Directory.CreateDirectory("C:\BKHAMLOG\Record")
 
             ' The MCI return codes are ignored, so a failed open or record never reaches the
             ' Catch.
@@ -205,13 +205,13 @@ Public Class WORKinfo
                 record(String.Format("save recsound  {0}  ", autoFileName), "", 0, 0)
                 record("close recsound", "", 0, 0)
 
-                Process.Start("C:\RENMEDOR\Record")
+                Process.Start("C:\BKHAMLOG\Record")
 
             Else
                 record(String.Format("save recsound  {0}  ", fullFileName), "", 0, 0)
                 record("close recsound", "", 0, 0)
 
-                Process.Start("C:\RENMEDOR\Record")
+                Process.Start("C:\BKHAMLOG\Record")
 
             End If
 

@@ -40,14 +40,15 @@ Partial Public Class Formwork
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                ' Only an open Formrtty is closed: Mono cannot make its MMTTY (AxHost) controls.
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 MOODCOO = "SSB"
 
             ElseIf ComboBox1.Text = "LSB" Then
                 FormDXclustbk.modes.Text = "LSB"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
@@ -58,7 +59,7 @@ Partial Public Class Formwork
             ElseIf ComboBox1.Text = "USB" Then
                 FormDXclustbk.modes.Text = "USB"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
@@ -69,7 +70,7 @@ Partial Public Class Formwork
             ElseIf ComboBox1.Text = "FT8" Then
                 FormDXclustbk.modes.Text = "FT8"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "-9"
                 rst_rcvd.Text = "-9"
@@ -79,7 +80,7 @@ Partial Public Class Formwork
             ElseIf ComboBox1.Text = "FT4" Then
                 FormDXclustbk.modes.Text = "FT4"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "-9"
                 rst_rcvd.Text = "-9"
@@ -107,7 +108,7 @@ Partial Public Class Formwork
             ElseIf ComboBox1.Text = "JT9" Or ComboBox1.Text = "JT65" Then
                 FormDXclustbk.modes.Text = "JT65"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "-10"
                 rst_rcvd.Text = "-10"
@@ -141,14 +142,14 @@ Partial Public Class Formwork
             ElseIf ComboBox1.Text = "PKT-FM" Then
                 FormDXclustbk.modes.Text = "PKT-FM"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "599"
                 rst_rcvd.Text = "599"
             ElseIf ComboBox1.Text = "FM-N" Then
                 FormDXclustbk.modes.Text = "FM-N"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "599"
                 rst_rcvd.Text = "599"
@@ -157,7 +158,7 @@ Partial Public Class Formwork
             ElseIf ComboBox1.Text = "AM-N" Then
                 FormDXclustbk.modes.Text = "AM-N"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "599"
                 rst_rcvd.Text = "599"
@@ -173,7 +174,7 @@ Partial Public Class Formwork
                 My.Settings.BKChoose = String.Empty
                 My.Settings.Save()
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
@@ -181,7 +182,7 @@ Partial Public Class Formwork
                 FormDXclustbk.modes.Text = "FM-D"
                 BKCWSEND.Close()
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
                 My.Settings.BKChoose = String.Empty
@@ -224,7 +225,7 @@ Partial Public Class Formwork
                 My.Settings.Save()
                 FormDXclustbk.modes.Text = "FM"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
@@ -232,7 +233,7 @@ Partial Public Class Formwork
             ElseIf ComboBox1.Text = "AM-D1" Then
                 FormDXclustbk.modes.Text = "AM"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
@@ -252,7 +253,7 @@ Partial Public Class Formwork
             ElseIf ComboBox1.Text = "FM-D2" Then
                 FormDXclustbk.modes.Text = "FM"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
@@ -264,7 +265,7 @@ Partial Public Class Formwork
                 My.Settings.Save()
                 FormDXclustbk.modes.Text = "AM"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
@@ -284,7 +285,7 @@ Partial Public Class Formwork
                 My.Settings.Save()
                 FormDXclustbk.modes.Text = "FM"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
@@ -293,14 +294,14 @@ Partial Public Class Formwork
                 My.Settings.Save()
                 FormDXclustbk.modes.Text = "AM"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "59"
                 rst_rcvd.Text = "59"
             ElseIf ComboBox1.Text = "C4FM" Then
                 FormDXclustbk.modes.Text = "C4FM"
                 BKPSKRTTY.Close()
-                Formrtty.Close()
+                My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
                 rst_sent.Text = "599"
                 rst_rcvd.Text = "599"

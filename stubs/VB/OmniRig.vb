@@ -1,8 +1,10 @@
-' Stands in for OmniRig, the COM rig-control server: each rig holds the frequency and mode set on it.
+' Stands in for OmniRig, the COM rig-control server: one server for all its clients, whose two rigs hold
+' the frequency and mode set on them and report each change.
 Imports System.Runtime.InteropServices
 
 Namespace OmniRig
     Public Enum RigParamX
+        PM_FREQ = &H2
         PM_CW_U = &H800000
         PM_CW_L = &H1000000
         PM_SSB_U = &H2000000
@@ -15,17 +17,45 @@ Namespace OmniRig
 
     <ComVisible(True), ProgId("OmniRig.OmniRigX")>
     Public Class OmniRigX
+        Private Shared ReadOnly rigs As RigX() = {New RigX(1), New RigX(2)}
+        Public Event ParamsChange(RigNumber As Integer, Params As Integer)
+        Public Event StatusChange(RigNumber As Integer)
+
+        Public Sub New()
+            For Each r In rigs
+                AddHandler r.Changed, Sub(n, p) RaiseEvent ParamsChange(n, p)
+            Next
+        End Sub
+
         Public ReadOnly Property InterfaceVersion As Integer = &H101
-        Public ReadOnly Property Rig1 As New RigX
-        Public ReadOnly Property Rig2 As New RigX
+        Public ReadOnly Property Rig1 As RigX = rigs(0)
+        Public ReadOnly Property Rig2 As RigX = rigs(1)
     End Class
 
     Public Class RigX
+        Private ReadOnly number As Integer
+        Private _mode As RigParamX = RigParamX.PM_SSB_U
+        Friend Event Changed(RigNumber As Integer, Params As Integer)
+
+        Friend Sub New(n As Integer)
+            number = n
+        End Sub
+
         Public ReadOnly Property Freq As Integer
-        Public Property Mode As RigParamX = RigParamX.PM_SSB_U
+
+        Public Property Mode As RigParamX
+            Get
+                Return _mode
+            End Get
+            Set(value As RigParamX)
+                _mode = value
+                RaiseEvent Changed(number, value)
+            End Set
+        End Property
 
         Public Sub SetSimplexMode(freq As Integer)
             _Freq = freq
+            RaiseEvent Changed(number, RigParamX.PM_FREQ)
         End Sub
 
         Public Function GetRxFrequency() As Integer
