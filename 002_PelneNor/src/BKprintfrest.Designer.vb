@@ -234,7 +234,7 @@ Partial Class BKprintfrest
         'BKprintBindingSource
         '
         Me.BKprintBindingSource.DataMember = "BKprint"
-        Me.BKprintBindingSource.DataSource = Me.BindingSource1
+        Me.BKprintBindingSource.DataSource = Me.QsoDataSet1
         '
         'BindingSource1
         '

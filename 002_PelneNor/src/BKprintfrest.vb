@@ -885,11 +885,11 @@ Public Class BKprintfrest
         If CheckBox2.Checked = False Then
             YESX = "PSE QSL"
         End If
-        If CheckBox1.Checked = True Then
-            CheckBox2.Checked = False
-        End If
         If CheckBox2.Checked = True Then
             CheckBox1.Checked = False
+        End If
+        If CheckBox1.Checked = True Then
+            CheckBox2.Checked = False
         End If
     End Sub
 

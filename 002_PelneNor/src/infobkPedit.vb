@@ -3,6 +3,8 @@ Imports System.Data.SQLite
 Imports System.Text.RegularExpressions
 Public Class infobkPedit
     Private ReadOnly R As New ResizeControls
+    ' The print window the QSL menu opened last (the menu makes a new one, not the default instance).
+    Private ReadOnly BKprintfrest As BKprintfrest = Application.OpenForms.OfType(Of BKprintfrest)().Last()
     Private Sub CmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
         Close()
     End Sub
@@ -38,13 +40,13 @@ Public Class infobkPedit
     End Sub
     Private Sub CmdEdit_Click(sender As Object, e As EventArgs) Handles cmdEdit.Click
         Dim DateNumber As String
-        ' The date is also stored with its dashes removed, so "YYYY-MM-DD" becomes "YYYYMMDD" in
+        ' The date is also stored with its slashes removed, so "YYYY/MM/DD" becomes "YYYYMMDD" in
         ' DateNumber.
-        DateNumber = Regex.Replace(qso_date.Text, "-", String.Empty)
+        DateNumber = Regex.Replace(qso_date.Text, "/", String.Empty)
 
         Dim timk As String
-        ' timek holds the time without colons, so "12:34" becomes "1234". time_on keeps the text
-        ' as typed. Both are written, and the list is sorted by timek.
+        ' time_on holds the time without colons, so "12:34" becomes "1234". timek keeps the text
+        ' as typed, as Formwork writes them. The list is sorted by timek.
         timk = Regex.Replace(time_on.Text, ":", String.Empty)
 
         Using SQLc As New SQLiteConnection
@@ -57,7 +59,7 @@ Public Class infobkPedit
 
             SQLcm.Parameters.Add("@CALLop", DbType.AnsiStringFixedLength).Value = calls.Text
             SQLcm.Parameters.Add("@qso_date", DbType.AnsiStringFixedLength).Value = qso_date.Text
-            SQLcm.Parameters.Add("@timek", DbType.AnsiStringFixedLength).Value = timk
+            SQLcm.Parameters.Add("@timek", DbType.AnsiStringFixedLength).Value = time_on.Text
             SQLcm.Parameters.Add("@bands", DbType.AnsiStringFixedLength).Value = bands.Text
             SQLcm.Parameters.Add("@modes", DbType.AnsiStringFixedLength).Value = modes.Text
             SQLcm.Parameters.Add("@station_callsign", DbType.AnsiStringFixedLength).Value = strcallbk
@@ -65,7 +67,7 @@ Public Class infobkPedit
             SQLcm.Parameters.Add("@rst_rcvd", DbType.AnsiStringFixedLength).Value = rst_rcvd.Text
             SQLcm.Parameters.Add("@freq", DbType.AnsiStringFixedLength).Value = freq.Text
             SQLcm.Parameters.Add("@DateNumber", DbType.AnsiStringFixedLength).Value = DateNumber
-            SQLcm.Parameters.Add("@time_on", DbType.AnsiStringFixedLength).Value = time_on.Text
+            SQLcm.Parameters.Add("@time_on", DbType.AnsiStringFixedLength).Value = timk
             SQLcm.Parameters.Add("@operato", DbType.AnsiStringFixedLength).Value = strcallbk
             ' The hidden Qso_id box holds the key of the contact being edited, and it must be
             ' filled before Edit or Remove is used.
@@ -99,7 +101,7 @@ Public Class infobkPedit
                     SDA.Fill(dbDataSet, String.Format("DB{0}", strcallbk))
                     BKprintfrest.DataGridView2.DataSource = dbDataSet
                     BKprintfrest.DataGridView2.DataMember = String.Format("DB{0}", strcallbk)
-                    ' The "Chk" checkbox column added in Load comes first, so every query column
+                    ' The print window's checkbox column comes first, so every query column
                     ' is shifted by one: 1 is Qso_id, 2 is CALLop, and 9 to 11 are qsl_sent,
                     ' qsl_rcvd and freq, which stay hidden.
                     BKprintfrest.DataGridView2.Columns(1).Visible = (False)
@@ -120,23 +122,14 @@ Public Class infobkPedit
                     BKprintfrest.DataGridView2.Columns(9).Visible = (False)
                     BKprintfrest.DataGridView2.Columns(10).Visible = (False)
                     BKprintfrest.DataGridView2.Columns(11).Visible = (False)
-                    Label1.Text = BKprintfrest.DataGridView2.Rows.Count - 0
+                    BKprintfrest.Label1.Text = BKprintfrest.DataGridView2.Rows.Count - 0
 
                 End Using
             End If
         End If
     End Sub
 
-    ''' <summary>
-    ''' This adds a "Add to print" checkbox column to the print form's grid each time this form
-    ''' loads.
-    ''' </summary>
     Private Sub InfobkPedit_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim ckBOXColumn As New DataGridViewCheckBoxColumn
-        ckBOXColumn.ValueType = GetType(Boolean)
-        ckBOXColumn.Name = "Chk"
-        ckBOXColumn.HeaderText = "Add to print"
-        BKprintfrest.DataGridView2.Columns.Add(ckBOXColumn)
         ' The value the caller left in the box goes in as item 0, so it is still selectable once
         ' the style becomes DropDownList. It can also appear again further down the fixed list.
         modes.Items.Add(modes.Text)

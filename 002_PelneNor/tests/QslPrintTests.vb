@@ -1,0 +1,292 @@
+Imports System.Data.SQLite
+Imports System.Drawing.Printing
+Imports System.Threading
+Imports PelneNor
+
+' QSL labels: the print queue (BKprintfrest with InfobkPadd/infobkPedit), the repeat print (BKprintold) and the
+' label design (BKprintgenral). Printing needs a printer (CUPS); the pages are kept in memory by the test.
+Public Class QslPrintTests
+    ' Registers N0CALL through FormNregisterN. Its Next click ends by closing the form and killing the process:
+    ' an exception from the form's FormClosing, passed on by the WinForms exception hook, ends the click in the
+    ' code's own Catch instead (as StationTests does). The print windows need a printer (their Load throws).
+    Private Shared Sub Register()
+        Assert.NotEmpty(PrinterSettings.InstalledPrinters)
+        Dim r = Global.PelneNor.My.MyProject.Forms.FormNregisterN
+        r.Show()
+        r.OPCallSignbk.Text = "N0CALL"
+        Dim stopper As FormClosingEventHandler = Sub() Throw New OperationCanceledException()
+        Dim pass As ThreadExceptionEventHandler = Sub(s, e) Throw e.Exception
+        AddHandler r.FormClosing, stopper
+        AddHandler Application.ThreadException, pass
+        r.nextButton.PerformClick()
+        RemoveHandler Application.ThreadException, pass
+        RemoveHandler r.FormClosing, stopper
+        r.Close()
+        AllMod.strcallbk = "N0CALL"
+        Messages.Clear()
+    End Sub
+
+    ' Logs N0CALL in through the log-in window, with the servers' stand-ins; the main window's killing
+    ' FormClosing is taken off.
+    Private Shared Function LogIn() As BKLogfers
+        Services.Start()
+        AddHandler Application.ThreadException, AddressOf Recorded
+        Dim m = Global.PelneNor.My.MyProject.Forms.BKLogfers
+        RemoveHandler m.FormClosing, CType([Delegate].CreateDelegate(GetType(FormClosingEventHandler), m, "BKLogfers_FormClosing"), FormClosingEventHandler)
+        Dim lg = Global.PelneNor.My.MyProject.Forms.Login
+        lg.Show()
+        lg.OPCallSignbk.Text = "N0CALL"
+        lg.Button1.PerformClick()
+        Dim until = Now.AddSeconds(30)
+        While Not m.Label1.Text.StartsWith("PELNENOR") AndAlso Now < until
+            Pump(100)
+        End While
+        Return m
+    End Function
+
+    ' Under Mono an exception left by a form's event goes to this hook; with no handler the application exits.
+    Private Shared Sub Recorded(sender As Object, e As ThreadExceptionEventArgs)
+        Messages.Add(e.Exception.Message)
+    End Sub
+
+    Private Shared Function Db(sql As String, Optional file As String = "C:\BKHAMLOG\DBN0CALL.s3db") As Object
+        Using c As New SQLiteConnection("Data Source= " & file)
+            c.Open()
+            Return New SQLiteCommand(sql, c).ExecuteScalar()
+        End Using
+    End Function
+
+    ' Opens a window with the main window's menu item, as the logged-in station does.
+    Private Shared Function FromMenu(Of T As Form)(item As Func(Of BKLogfers, ToolStripMenuItem)) As T
+        Using main As New BKLogfers
+            item(main).PerformClick()
+        End Using
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ' A station with two QSOs with DL1ABC, logged as Formwork writes them.
+    Private Shared Sub Station()
+        NewDataFolder()
+        Register()
+        Db("INSERT INTO DBN0CALL (CALLop,qso_date,timek,bands,modes,rst_sent,rst_rcvd,qsl_sent,qsl_rcvd,freq) VALUES " &
+           "('DL1ABC','2024/05/01','10:00','20M','SSB','59','57','N','N','14.2'), ('DL1ABC','2024/05/01','11:00','20M','SSB','59','57','N','N','14.2')")
+    End Sub
+
+    ' QSL ▸ QSL Receive Send print, showing the station's QSOs with DL1ABC.
+    Private Shared Function Opened() As BKprintfrest
+        Station()
+        Dim fm = FromMenu(Of BKprintfrest)(Function(m) m.QSLReceiveToolStripMenuItem)
+        fm.calls.Text = "DL1ABC"
+        Return fm
+    End Function
+
+    Private Shared Sub Tick(grid As DataGridView, col As Integer, ParamArray rows() As Integer)
+        For Each r In rows
+            grid.Rows(r).Cells(col).Value = True
+        Next
+    End Sub
+
+    ' Runs click with the form's own print path: the Print dialog is answered OK and the pages are kept in memory.
+    Private Shared Function Pages(doc As PrintDocument, click As Action) As Integer
+        Dim c As New PreviewPrintController()
+        doc.PrintController = c
+        Dim w As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler w.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Print")
+                               If d IsNot Nothing Then d.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                           End Sub
+        w.Start()
+        click()
+        w.Stop()
+        Return c.GetPreviewPageInfo().Length
+    End Function
+
+    ' The labels the last print or preview was drawn from.
+    Private Shared Function Stickers(Of T As UserControl)(fm As Form) As List(Of T)
+        Return fm.Controls.OfType(Of Panel)().Last().Controls.OfType(Of T)().ToList()
+    End Function
+
+    ' Answers the next message box Yes before Harness' watcher, restarted here, closes it.
+    Private Shared Sub AnswerYes()
+        Dim watcher = CType(GetType(Harness).GetField("_Watcher", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Windows.Forms.Timer)
+        watcher.Stop()
+        watcher.Start()
+        Dim w As New Windows.Forms.Timer With {.Interval = 1}
+        AddHandler w.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                               If box IsNot Nothing Then w.Stop() : box.DialogResult = DialogResult.Yes
+                           End Sub
+        w.Start()
+    End Sub
+
+    ' Add, edit and delete refresh the log through Formwork.Bg10, which updates the Work window (open in the
+    ' program; its window handle stands for it here). This waits for that refresh.
+    Private Shared Sub Refreshed(click As Action)
+        Dim work = Global.PelneNor.My.MyProject.Forms.Formwork
+        Dim h = work.Handle
+        click()
+        Dim until = Now.AddSeconds(10)
+        While work.Bg10.IsBusy AndAlso Now < until
+            Pump(50)
+        End While
+    End Sub
+
+    ' The way in: log in, then QSL ▸ QSL Receive Send print on the main window.
+    <Fact>
+    Public Sub QueueAndPrintLabels()
+        Station()
+        Dim m = LogIn()
+        Try
+            m.QSLReceiveToolStripMenuItem.PerformClick()
+            Dim fm = Application.OpenForms.OfType(Of BKprintfrest)().Last()
+            fm.calls.Text = "DL1ABC"
+            Assert.Equal(2, fm.DataGridView2.Rows.Count)
+            Tick(fm.DataGridView2, 0, 0, 1)
+            fm.CheckBox2.Checked = True
+            Assert.False(fm.CheckBox1.Checked)
+            fm.BtbDisplay.PerformClick()
+            Assert.Equal(2, CInt(Db("SELECT COUNT(*) FROM BKprint WHERE omcall='DL1ABC' AND PSETNX='PSE QSL'")))
+            Assert.Equal("2", fm.Label6.Text)
+            Assert.Equal(1, Pages(fm.PrintDocument1, AddressOf fm.goprint.PerformClick))
+            Dim sticker = Stickers(Of Omcall_UserControl)(fm).Single()
+            Assert.Equal("Confirming QSO with DL1ABC", sticker.lbl_Title.Text)
+            Assert.Equal(2, sticker.omCall_DataGridView.Rows.Count)
+            Assert.Equal(2, CInt(Db("SELECT COUNT(*) FROM DBN0CALL WHERE qsl_sent='Y' AND qsl_sent_date<>''")))
+            Assert.Equal(2, CInt(Db("SELECT COUNT(*) FROM BKprintok WHERE omcall='DL1ABC' AND Qso_id IN ('1','2')")))
+            fm.Close()
+            Assert.Equal(0, CInt(Db("SELECT COUNT(*) FROM BKprint")))
+        Finally
+            m.MyAppNotifyIcon.Dispose()
+            m.Dispose()
+            RemoveHandler Application.ThreadException, AddressOf Recorded
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MarkQslAndRemoveFromQueue()
+        Dim fm = Opened()
+        Tick(fm.DataGridView2, 0, 1)
+        fm.Button1.PerformClick()
+        Assert.Equal("1|N", Db("SELECT Qso_id||'|'||qsl_sent FROM DBN0CALL WHERE qsl_rcvd='Y'"))
+        Assert.Equal("TNX QSL", Db("SELECT PSETNX FROM BKprint WHERE Qso_id='1'"))
+        fm.calls.Text = "DL1ABC"
+        Tick(fm.DataGridView2, 0, 0)
+        fm.qslsend.PerformClick()
+        Assert.Equal(1, CInt(Db("SELECT COUNT(*) FROM DBN0CALL WHERE qsl_sent='Y'")))
+        Tick(fm.DataGridView2, 0, 0)
+        fm.qslrcv.PerformClick()
+        Assert.Equal(2, CInt(Db("SELECT COUNT(*) FROM DBN0CALL WHERE qsl_rcvd='Y'")))
+        Tick(fm.DataGridView1, 11, 0)
+        fm.Removep.PerformClick()
+        Assert.Equal(0, CInt(Db("SELECT COUNT(*) FROM BKprint")))
+        Assert.Equal("0", fm.Label6.Text)
+        Assert.Empty(Messages)
+        fm.Close()
+    End Sub
+
+    ' Nothing ticked, a QSO queued twice, a call not in the log.
+    <Fact>
+    Public Sub QueueErrorPaths()
+        Dim fm = Opened()
+        fm.BtbDisplay.PerformClick()
+        fm.Removep.PerformClick()
+        For i = 1 To 2
+            fm.calls.Text = "DL1ABC"
+            Tick(fm.DataGridView2, 0, 0)
+            fm.BtbDisplay.PerformClick()
+        Next
+        Assert.Equal({"Not Checked", "Not Checked", "DL1ABC in print list"}, Messages)
+        Assert.Equal(1, CInt(Db("SELECT COUNT(*) FROM BKprint")))
+        fm.calls.Text = "K9NONE"
+        Assert.Equal(0, fm.DataGridView2.Rows.Count)
+        Assert.Equal("0", fm.Label1.Text)
+        fm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LayoutIsSavedAndLoaded()
+        Dim fm = Opened()
+        fm.NUD_NumberOfStickersColumns.Value = 3
+        fm.NUD_StickerHeight.Value = 120
+        fm.Button3.PerformClick()
+        fm.Button5.PerformClick()
+        fm.Close()
+        fm = FromMenu(Of BKprintfrest)(Function(m) m.QSLReceiveToolStripMenuItem)
+        Assert.Equal({3D, 120D}, {fm.NUD_NumberOfStickersColumns.Value, fm.NUD_StickerHeight.Value})
+        fm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AddQsoFromPrintWindow()
+        Dim fm = Opened()
+        fm.addqso.PerformClick()
+        Dim add = Global.PelneNor.My.MyProject.Forms.InfobkPadd
+        add.cmdAdd.PerformClick()
+        add.calls.Text = "G4XYZ"
+        add.timeh.Text = "09"
+        add.timem.Text = "30"
+        Refreshed(AddressOf add.cmdAdd.PerformClick)
+        Assert.Equal({"Must enter call sign.", vbNewLine & "G4XYZ  in Your log "}, Messages.Take(2))
+        Assert.Equal(DateTime.UtcNow.ToString("yyyyMMdd") & "|09:30|0930|N|N0CALL", Db("SELECT DateNumber||'|'||timek||'|'||time_on||'|'||qsl_sent||'|'||station_callsign FROM DBN0CALL WHERE CALLop='G4XYZ'"))
+        fm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditAndDeleteQsoFromPrintWindow()
+        Dim fm = Opened()
+        Tick(fm.DataGridView2, 0, 1)
+        fm.esitqso.PerformClick()
+        Dim edit = Global.PelneNor.My.MyProject.Forms.infobkPedit
+        Assert.Equal("1", edit.Qso_id.Text)
+        edit.qso_date.Text = "2024/05/02"
+        edit.rst_sent.Text = "44"
+        Refreshed(AddressOf edit.cmdEdit.PerformClick)
+        Assert.Equal("20240502|10:00|1000|44", Db("SELECT DateNumber||'|'||timek||'|'||time_on||'|'||rst_sent FROM DBN0CALL WHERE Qso_id=1"))
+        Assert.Equal({"DL1ABC", "44"}, {fm.DataGridView2.Rows(0).Cells(2).Value, fm.DataGridView2.Rows(0).Cells(7).Value})
+        Tick(fm.DataGridView2, 0, 0)
+        fm.esitqso.PerformClick()
+        AnswerYes()
+        Refreshed(AddressOf Global.PelneNor.My.MyProject.Forms.infobkPedit.cmdRemove.PerformClick)
+        Assert.Equal(1, CInt(Db("SELECT COUNT(*) FROM DBN0CALL")))
+        Assert.Equal(1, fm.DataGridView2.Rows.Count)
+        Assert.Equal("1", fm.Label1.Text)
+        fm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RepeatPrint()
+        Dim fm = Opened()
+        Tick(fm.DataGridView2, 0, 0, 1)
+        fm.BtbDisplay.PerformClick()
+        Pages(fm.PrintDocument1, AddressOf fm.goprint.PerformClick)
+        fm.Close()
+        Db("UPDATE DBN0CALL SET qsl_sent='N', qsl_sent_date=''")
+        Dim old = FromMenu(Of BKprintold)(Function(m) m.RepeatPrintToolStripMenuItem)
+        Assert.Equal(2, old.DataGridView1.Rows.Count)
+        Assert.Equal(1, Pages(old.PrintDocument1, AddressOf old.goprint.PerformClick))
+        Assert.Equal(2, Stickers(Of Omcall_UserControl)(old).Single().omCall_DataGridView.Rows.Count)
+        Assert.Equal(2, CInt(Db("SELECT COUNT(*) FROM DBN0CALL WHERE qsl_sent='Y' AND qsl_sent_date<>''")))
+        old.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DesignLabels()
+        NewDataFolder()
+        Register()
+        Dim fm = FromMenu(Of BKprintgenral)(Function(m) m.QSLCardDesignToolStripMenuItem)
+        Pump()
+        Assert.Equal("Total Pages : 1", fm.lbl_TotalPages.Text)
+        Assert.Equal(3, fm.DataGridView1.Rows.Count)
+        ' One row per label and tall labels: N0CALL's two QSOs take two labels, the third goes to page 2.
+        fm.NUD_NumberOfRowsPerSticker.Value = 1
+        fm.NUD_StickerHeight.Value = 600
+        fm.Btn_TestOptions.PerformClick()
+        Pump()
+        Assert.Equal({"Confirming QSO with N0CALL - 1", "Confirming QSO with N0CALL - 2", "Confirming QSO with DL0TEST"}, Stickers(Of Omcall_UserControlTest)(fm).Select(Function(s) s.lbl_Title.Text))
+        Assert.Equal("Total Pages : 2", fm.lbl_TotalPages.Text)
+        Assert.Equal(2, Pages(fm.PrintDocument1, AddressOf fm.Button4.PerformClick))
+        fm.Button3.PerformClick()
+        Assert.Equal("1|600.0", Db("SELECT NUD_NumberOfRowsPerSticker||'|'||NUD_StickerHeight FROM infoN0CALL", "C:\BKHAMLOG\settings\infoN0CALL.s3db"))
+        fm.Close()
+    End Sub
+End Class
