@@ -252,9 +252,9 @@ Public Class Formrtty
         BKChoose.Location = New Point(Screen.PrimaryScreen.WorkingArea.Width - BKChoose.Width, Screen.PrimaryScreen.WorkingArea.Height - BKChoose.Height)
         ' Settings come from a per-callsign database. If the file is absent, every field below
         ' stays Nothing, dxcontestx matches neither mode, and no macros are loaded.
-        Dim strdbfile As String = String.Format("C:\RENMEDOR\settings\info{0}.s3db", strcallbk)
+        Dim strdbfile As String = String.Format("C:\BKHAMLOG\settings\info{0}.s3db", strcallbk)
         If File.Exists(strdbfile) Then
-            Dim myconnect As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\settings\info{0}.s3db", strcallbk))
+            Dim myconnect As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", strcallbk))
             ' The callsign becomes part of a quoted table name, so any embedded double quote is
             ' doubled to stay inside the identifier.
             Dim melihquery As SQLiteCommand = New SQLiteCommand(String.Format("SELECT * FROM ""info{0}"" ORDER BY id", Replace(strcallbk, """", """""")), myconnect)
@@ -288,60 +288,60 @@ Public Class Formrtty
         ' Example: an InputInvokertty of C:\MMTTY gives "C:\MMTTY\MMTTY.EXE -r".
         XMMR.InvokeCommand = InputInvokertty & "\" & "MMTTY.EXE" & " " & "-r"
         If dxcontestx = "yes" Then
-            ' Contest macros come from C:\RENMEDOR\contest\<call>\<call>.ini, with the callsign
+            ' Contest macros come from C:\BKHAMLOG\contest\<call>\<call>.ini, with the callsign
             ' used both as folder and file name.
-            strFunctionKeyMsg112 = GetFromINI("FunctionKeyText", "FunctionKeyText1", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg21 = GetFromINI("FunctionKeyText", "FunctionKeyText2", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg31 = GetFromINI("FunctionKeyText", "FunctionKeyText3", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg41 = GetFromINI("FunctionKeyText", "FunctionKeyText4", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg51 = GetFromINI("FunctionKeyText", "FunctionKeyText5", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg61 = GetFromINI("FunctionKeyText", "FunctionKeyText6", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg71 = GetFromINI("FunctionKeyText", "FunctionKeyText7", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg81 = GetFromINI("FunctionKeyText", "FunctionKeyText8", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg91 = GetFromINI("FunctionKeyText", "FunctionKeyText9", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg101 = GetFromINI("FunctionKeyText", "FunctionKeyText10", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyMsg1122 = GetFromINI("FunctionKeyText", "FunctionKeyText11", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg112 = GetFromINI("FunctionKeyText", "FunctionKeyText1", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg21 = GetFromINI("FunctionKeyText", "FunctionKeyText2", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg31 = GetFromINI("FunctionKeyText", "FunctionKeyText3", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg41 = GetFromINI("FunctionKeyText", "FunctionKeyText4", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg51 = GetFromINI("FunctionKeyText", "FunctionKeyText5", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg61 = GetFromINI("FunctionKeyText", "FunctionKeyText6", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg71 = GetFromINI("FunctionKeyText", "FunctionKeyText7", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg81 = GetFromINI("FunctionKeyText", "FunctionKeyText8", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg91 = GetFromINI("FunctionKeyText", "FunctionKeyText9", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg101 = GetFromINI("FunctionKeyText", "FunctionKeyText10", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyMsg1122 = GetFromINI("FunctionKeyText", "FunctionKeyText11", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
 
             ' ______________________________________________________________________________________
-            strFunctionKeyName112 = GetFromINI("FunctionKeyLabel", "FunctionKeyName1", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName21 = GetFromINI("FunctionKeyLabel", "FunctionKeyName2", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName31 = GetFromINI("FunctionKeyLabel", "FunctionKeyName3", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName41 = GetFromINI("FunctionKeyLabel", "FunctionKeyName4", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName51 = GetFromINI("FunctionKeyLabel", "FunctionKeyName5", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName61 = GetFromINI("FunctionKeyLabel", "FunctionKeyName6", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName71 = GetFromINI("FunctionKeyLabel", "FunctionKeyName7", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName81 = GetFromINI("FunctionKeyLabel", "FunctionKeyName8", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName91 = GetFromINI("FunctionKeyLabel", "FunctionKeyName9", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName101 = GetFromINI("FunctionKeyLabel", "FunctionKeyName10", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
-            strFunctionKeyName1122 = GetFromINI("FunctionKeyLabel", "FunctionKeyName11", Space$(0), String.Format("C:\RENMEDOR\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName112 = GetFromINI("FunctionKeyLabel", "FunctionKeyName1", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName21 = GetFromINI("FunctionKeyLabel", "FunctionKeyName2", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName31 = GetFromINI("FunctionKeyLabel", "FunctionKeyName3", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName41 = GetFromINI("FunctionKeyLabel", "FunctionKeyName4", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName51 = GetFromINI("FunctionKeyLabel", "FunctionKeyName5", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName61 = GetFromINI("FunctionKeyLabel", "FunctionKeyName6", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName71 = GetFromINI("FunctionKeyLabel", "FunctionKeyName7", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName81 = GetFromINI("FunctionKeyLabel", "FunctionKeyName8", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName91 = GetFromINI("FunctionKeyLabel", "FunctionKeyName9", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName101 = GetFromINI("FunctionKeyLabel", "FunctionKeyName10", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
+            strFunctionKeyName1122 = GetFromINI("FunctionKeyLabel", "FunctionKeyName11", Space$(0), String.Format("C:\BKHAMLOG\contest\" & strcallbk & "\{0}.ini", strcallbk))
 
         ElseIf dxcontestx = "no" Then
 
-            ' Normal-mode macros come from C:\RENMEDOR\<call>.ini, with the same section and key
+            ' Normal-mode macros come from C:\BKHAMLOG\<call>.ini, with the same section and key
             ' names as the contest file.
-            strFunctionKeyMsg1 = GetFromINI("FunctionKeyText", "FunctionKeyText1", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg2 = GetFromINI("FunctionKeyText", "FunctionKeyText2", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg3 = GetFromINI("FunctionKeyText", "FunctionKeyText3", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg4 = GetFromINI("FunctionKeyText", "FunctionKeyText4", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg5 = GetFromINI("FunctionKeyText", "FunctionKeyText5", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg6 = GetFromINI("FunctionKeyText", "FunctionKeyText6", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg7 = GetFromINI("FunctionKeyText", "FunctionKeyText7", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg8 = GetFromINI("FunctionKeyText", "FunctionKeyText8", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg9 = GetFromINI("FunctionKeyText", "FunctionKeyText9", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg10 = GetFromINI("FunctionKeyText", "FunctionKeyText10", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyMsg11 = GetFromINI("FunctionKeyText", "FunctionKeyText11", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
+            strFunctionKeyMsg1 = GetFromINI("FunctionKeyText", "FunctionKeyText1", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg2 = GetFromINI("FunctionKeyText", "FunctionKeyText2", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg3 = GetFromINI("FunctionKeyText", "FunctionKeyText3", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg4 = GetFromINI("FunctionKeyText", "FunctionKeyText4", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg5 = GetFromINI("FunctionKeyText", "FunctionKeyText5", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg6 = GetFromINI("FunctionKeyText", "FunctionKeyText6", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg7 = GetFromINI("FunctionKeyText", "FunctionKeyText7", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg8 = GetFromINI("FunctionKeyText", "FunctionKeyText8", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg9 = GetFromINI("FunctionKeyText", "FunctionKeyText9", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg10 = GetFromINI("FunctionKeyText", "FunctionKeyText10", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyMsg11 = GetFromINI("FunctionKeyText", "FunctionKeyText11", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
             ' ______________________________________________________________________________________
-            strFunctionKeyName1 = GetFromINI("FunctionKeyLabel", "FunctionKeyName1", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName2 = GetFromINI("FunctionKeyLabel", "FunctionKeyName2", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName3 = GetFromINI("FunctionKeyLabel", "FunctionKeyName3", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName4 = GetFromINI("FunctionKeyLabel", "FunctionKeyName4", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName5 = GetFromINI("FunctionKeyLabel", "FunctionKeyName5", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName6 = GetFromINI("FunctionKeyLabel", "FunctionKeyName6", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName7 = GetFromINI("FunctionKeyLabel", "FunctionKeyName7", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName8 = GetFromINI("FunctionKeyLabel", "FunctionKeyName8", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName9 = GetFromINI("FunctionKeyLabel", "FunctionKeyName9", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName10 = GetFromINI("FunctionKeyLabel", "FunctionKeyName10", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
-            strFunctionKeyName11 = GetFromINI("FunctionKeyLabel", "FunctionKeyName11", Space$(0), String.Format("C:\RENMEDOR\{0}.ini", strcallbk))
+            strFunctionKeyName1 = GetFromINI("FunctionKeyLabel", "FunctionKeyName1", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName2 = GetFromINI("FunctionKeyLabel", "FunctionKeyName2", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName3 = GetFromINI("FunctionKeyLabel", "FunctionKeyName3", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName4 = GetFromINI("FunctionKeyLabel", "FunctionKeyName4", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName5 = GetFromINI("FunctionKeyLabel", "FunctionKeyName5", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName6 = GetFromINI("FunctionKeyLabel", "FunctionKeyName6", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName7 = GetFromINI("FunctionKeyLabel", "FunctionKeyName7", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName8 = GetFromINI("FunctionKeyLabel", "FunctionKeyName8", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName9 = GetFromINI("FunctionKeyLabel", "FunctionKeyName9", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName10 = GetFromINI("FunctionKeyLabel", "FunctionKeyName10", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
+            strFunctionKeyName11 = GetFromINI("FunctionKeyLabel", "FunctionKeyName11", Space$(0), String.Format("C:\BKHAMLOG\{0}.ini", strcallbk))
         End If
     End Sub
     

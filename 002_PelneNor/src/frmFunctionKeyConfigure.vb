@@ -235,9 +235,10 @@ Public Class frmFunctionKeyConfigure
             AllMod.AddToINI("FunctionKeyText", "FunctionKeyText9", txtFunctionKeyText9.Text, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
             AllMod.AddToINI("FunctionKeyText", "FunctionKeyText10", txtFunctionKeyText10.Text, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
             AllMod.AddToINI("FunctionKeyText", "FunctionKeyText11", txtFunctionKeyText11.Text, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            ' The captions on both terminal windows are updated at once, so their buttons show the
+            ' The captions of the terminal that is open are updated, so its buttons show the
             ' new names without a reload. Button n takes the name from row n; button 1 on
             ' BKPSKRTTY is AxXMMVBtn1F.
+            If Application.OpenForms.OfType(Of BKPSKRTTY).Any() Then
             BKPSKRTTY.AxXMMVBtn1F.Caption = txtFunctionKeyName1.Text
             BKPSKRTTY.AxXMMVBtn2.Caption = txtFunctionKeyName2.Text
             BKPSKRTTY.AxXMMVBtn3.Caption = txtFunctionKeyName3.Text
@@ -250,8 +251,8 @@ Public Class frmFunctionKeyConfigure
             BKPSKRTTY.AxXMMVBtn10.Caption = txtFunctionKeyName10.Text
             BKPSKRTTY.AxXMMVBtn11.Caption = txtFunctionKeyName11.Text
 
-            ' Formrtty gets the same eleven captions as BKPSKRTTY, so both windows always show the
-            ' same button names after a save.
+            End If
+            If Application.OpenForms.OfType(Of Formrtty).Any() Then
             Formrtty.AxXMMBtn1.Caption = txtFunctionKeyName1.Text
             Formrtty.AxXMMBtn2.Caption = txtFunctionKeyName2.Text
             Formrtty.AxXMMBtn3.Caption = txtFunctionKeyName3.Text
@@ -263,21 +264,21 @@ Public Class frmFunctionKeyConfigure
             Formrtty.AxXMMBtn9.Caption = txtFunctionKeyName9.Text
             Formrtty.AxXMMBtn10.Caption = txtFunctionKeyName10.Text
             Formrtty.AxXMMBtn11.Caption = txtFunctionKeyName11.Text
+            End If
 
-            ' In contest mode the texts are read back into strFunctionKeyMsg1–11, not into
-            ' strFunctionKeyMsg112, Msg21 and the rest that Load filled. After a contest save
-            ' those plain-named globals hold the contest file's texts.
-            AllMod.strFunctionKeyMsg1 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText1", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg2 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText2", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg3 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText3", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg4 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText4", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg5 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText5", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg6 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText6", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg7 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText7", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg8 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText8", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg9 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText9", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg10 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText10", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
-            AllMod.strFunctionKeyMsg11 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText11", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            ' In contest mode the texts are read back into strFunctionKeyMsg112, Msg21 and the rest
+            ' that Load filled and the terminals send.
+            AllMod.strFunctionKeyMsg112 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText1", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg21 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText2", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg31 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText3", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg41 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText4", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg51 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText5", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg61 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText6", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg71 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText7", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg81 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText8", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg91 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText9", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg101 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText10", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
+            AllMod.strFunctionKeyMsg1122 = AllMod.GetFromINI("FunctionKeyText", "FunctionKeyText11", [String].Empty, String.Format("C:\BKHAMLOG\contest\" & AllMod.strcallbk & "\{0}.ini", AllMod.strcallbk))
 
             ' Closing happens only inside a mode branch. If the mode is unknown, Save leaves the
             ' window open.
@@ -311,6 +312,7 @@ Public Class frmFunctionKeyConfigure
 
             ' The buttons here are renamed exactly as in contest mode. Only the INI file they were
             ' saved to differs.
+            If Application.OpenForms.OfType(Of BKPSKRTTY).Any() Then
             BKPSKRTTY.AxXMMVBtn1F.Caption = txtFunctionKeyName1.Text
             BKPSKRTTY.AxXMMVBtn2.Caption = txtFunctionKeyName2.Text
             BKPSKRTTY.AxXMMVBtn3.Caption = txtFunctionKeyName3.Text
@@ -322,7 +324,8 @@ Public Class frmFunctionKeyConfigure
             BKPSKRTTY.AxXMMVBtn9.Caption = txtFunctionKeyName9.Text
             BKPSKRTTY.AxXMMVBtn10.Caption = txtFunctionKeyName10.Text
             BKPSKRTTY.AxXMMVBtn11.Caption = txtFunctionKeyName11.Text
-
+            End If
+            If Application.OpenForms.OfType(Of Formrtty).Any() Then
             Formrtty.AxXMMBtn1.Caption = txtFunctionKeyName1.Text
             Formrtty.AxXMMBtn2.Caption = txtFunctionKeyName2.Text
             Formrtty.AxXMMBtn3.Caption = txtFunctionKeyName3.Text
@@ -334,6 +337,7 @@ Public Class frmFunctionKeyConfigure
             Formrtty.AxXMMBtn9.Caption = txtFunctionKeyName9.Text
             Formrtty.AxXMMBtn10.Caption = txtFunctionKeyName10.Text
             Formrtty.AxXMMBtn11.Caption = txtFunctionKeyName11.Text
+            End If
 
             ' Like the contest branch, this reloads the eleven texts after writing. The globals
             ' then match the file that was just saved.

@@ -4,6 +4,7 @@ Imports System.Reflection
 ' and records their text.
 Public Module Harness
     Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Seen As New HashSet(Of Form)
     Private WithEvents Watcher As Timer
 
     Public Function RepoDir() As String
@@ -35,8 +36,8 @@ Public Module Harness
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim t = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                Messages.Add(CStr(t.GetValue(f)))
-                f.Close()
+                If Seen.Add(f) Then Messages.Add(CStr(t.GetValue(f)))
+                If f.InvokeRequired Then f.BeginInvoke(New MethodInvoker(AddressOf f.Close)) Else f.Close()
             End If
         Next
     End Sub
