@@ -21,6 +21,10 @@ Partial Class FormDXclust
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button3 = New System.Windows.Forms.Button()
+        Me.Button4 = New System.Windows.Forms.Button()
+        Me.fsz = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.NumericUpDown1 = New System.Windows.Forms.NumericUpDown()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -31,7 +35,6 @@ Partial Class FormDXclust
         '
         'DataGridView1
         '
-        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.AllowUserToDeleteRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Dock = System.Windows.Forms.DockStyle.Fill
@@ -44,12 +47,17 @@ Partial Class FormDXclust
         Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView2.Dock = System.Windows.Forms.DockStyle.Right
         Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.ReadOnly = True
         Me.DataGridView2.TabIndex = 1
         Me.DataGridView2.Width = 160
         '
         'Panel1
         '
         Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.Button2)
+        Me.Panel1.Controls.Add(Me.Button3)
+        Me.Panel1.Controls.Add(Me.Button4)
+        Me.Panel1.Controls.Add(Me.fsz)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.NumericUpDown1)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
@@ -66,6 +74,38 @@ Partial Class FormDXclust
         Me.Button1.Text = "DX Spot"
         Me.Button1.UseVisualStyleBackColor = True
         '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(290, 4)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(70, 24)
+        Me.Button2.TabIndex = 3
+        Me.Button2.Text = "Colors"
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(364, 4)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(80, 24)
+        Me.Button3.TabIndex = 4
+        Me.Button3.Text = "DX Watch"
+        '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(448, 4)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(70, 24)
+        Me.Button4.TabIndex = 5
+        Me.Button4.Text = "Filter"
+        '
+        'fsz
+        '
+        Me.fsz.Location = New System.Drawing.Point(522, 4)
+        Me.fsz.Name = "fsz"
+        Me.fsz.Size = New System.Drawing.Size(70, 24)
+        Me.fsz.TabIndex = 6
+        Me.fsz.Text = "Font"
+        '
         'Label1
         '
         Me.Label1.AutoSize = True
@@ -77,7 +117,7 @@ Partial Class FormDXclust
         'NumericUpDown1
         '
         Me.NumericUpDown1.Location = New System.Drawing.Point(230, 6)
-        Me.NumericUpDown1.Maximum = New Decimal(New Integer() {60, 0, 0, 0})
+        Me.NumericUpDown1.Maximum = New Decimal(New Integer() {59, 0, 0, 0})
         Me.NumericUpDown1.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.NumericUpDown1.Name = "NumericUpDown1"
         Me.NumericUpDown1.Size = New System.Drawing.Size(50, 20)
@@ -107,6 +147,10 @@ Partial Class FormDXclust
     Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents fsz As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
 End Class

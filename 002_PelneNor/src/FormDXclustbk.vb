@@ -52,14 +52,15 @@ Public Class FormDXclustbk
     ''' 26 to 34 the DX call and 70 to 73 the time. The frequency is the text between the spotter
     ''' and the DX call, and the comment is the text between the DX call and the time. This runs on
     ''' the worker thread and writes to controls directly, which Load permits by turning off
-    ''' CheckForIllegalCrossThreadCalls.
+    ''' CheckForIllegalCrossThreadCalls. The log box is appended to through Invoke: under Mono,
+    ''' scrolling it from another thread can deadlock with the window thread's painting.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' A failing statement is skipped and the next one runs. So a line too short for a
         ' Substring leaves that field at the previous spot's value, and the method does not stop.
         On Error Resume Next
         Winsock1.Get(strData)
-        RichTextBox1.AppendText(strData)
+        Invoke(Sub() RichTextBox1.AppendText(strData))
         If strData.Substring(0, 6).Trim = "DX de" Then
 
             a1 = strData.Substring(6, 10).Trim
@@ -87,15 +88,17 @@ Public Class FormDXclustbk
             Next
 
             ' Both loops leave out the last row of their grid. A watch entry matches when the
-            ' first two characters of column 2 equal it, ignoring case, and the row takes the
-            ' DXWatchcls colour.
+            ' first two characters of column 3 (the DX call) equal it, ignoring case, and the row
+            ' takes the DXWatchcls colour. The worker thread's own default instance of FormDXclust
+            ' is not the window shown, so the window thread's one is taken.
+            Dim FormDXclust As FormDXclust = Invoke(Function() My.Forms.FormDXclust)
             For m As Integer = 0 To FormDXclust.DataGridView2.Rows.Count - 2
 
                 Dim wcallid As String = FormDXclust.DataGridView2.Rows(m).Cells(1).Value.ToString.ToUpper
 
                 For i As Integer = 0 To FormDXclust.DataGridView1.Rows.Count - 2
 
-                    If Strings.Left(FormDXclust.DataGridView1.Rows(i).Cells(2).Value, 2).ToUpper = wcallid Then
+                    If Strings.Left(FormDXclust.DataGridView1.Rows(i).Cells(3).Value, 2).ToUpper = wcallid Then
 
                         FormDXclust.DataGridView1.Rows(i).DefaultCellStyle.BackColor = Color.FromName(DXWatchcls)
 
@@ -453,7 +456,7 @@ Public Class FormDXclustbk
                 ' matches, and Convert.ToInt32(Nothing) gives 0. So 0 means the call has no QSO on
                 ' this band and mode.
                 If id <> 0 Then
-
+                    c1 = String.Empty
                 Else
 
                     c1 = "M/B"
@@ -496,8 +499,8 @@ Public Class FormDXclustbk
 
                 Else
 
-                    ' c1 is only assigned on a miss and never cleared. When all four lookups find
-                    ' rows, it keeps the status of an earlier spot.
+                    ' A call worked on this band and mode leaves c1 empty unless its country is
+                    ' missing from the log.
                     c1 = "C"
                 End If
 
@@ -786,9 +789,7 @@ Public Class FormDXclustbk
                     End If
                 Case 1838 To 1839
                     modecor = MO7
-                    ' This range is gated by m160Datax, while the neighbouring 160M data ranges
-                    ' use m160Data.
-                    If My.Settings.m160Datax = "Y" Then
+                    If My.Settings.m160Data = "Y" Then
                         Addclaster()
                     End If
                 Case 1840 To 1844
@@ -1067,13 +1068,13 @@ Public Class FormDXclustbk
     End Sub
 
     ''' <summary>
-    ''' Sends Stadd, which is the same line sent when the connection comes up.
+    ''' Sends the command typed in txtSend.
     ''' </summary>
     Private Sub CmdSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSend.Click
         Try
             If Winsock1.State = Winsock2005DLL.WinsockStates.States_Connected Then
 
-                Winsock1.Send(Stadd + vbCrLf)
+                Winsock1.Send(txtSend.Text + vbCrLf)
 
             End If
 
