@@ -17,16 +17,23 @@ Partial Class FormWSJTadfFT4
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 200
         '
         'FormWSJTadfFT4
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(400, 300)
+        Me.ClientSize = New System.Drawing.Size(200, 50)
         Me.Name = "FormWSJTadfFT4"
         Me.Text = "WSJT-X FT4 ADIF"
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class
