@@ -24,6 +24,8 @@ Public Module Harness
         Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(RepoDir(), "002_PelneNor/data/setup.sh") & """ """ & dir & """") With {.UseShellExecute = False})
         p.WaitForExit()
         Environment.CurrentDirectory = dir
+        ' Mono's file dialogs open in the folder the last one used and hang when it is gone: start them here.
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig")?.GetMethod("SetValue").Invoke(Nothing, {"FileDialog", "LastFolder", dir})
         Messages.Clear()
         If Watcher Is Nothing Then
             Watcher = New Timer With {.Interval = 100}
