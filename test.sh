@@ -8,7 +8,7 @@ dotnet build PelneNor.slnx -nologo -v q
 out=002_PelneNor/tests/bin/Debug/net48
 runner="$(find ~/.nuget/packages/xunit.runner.console -path '*tools/net48/xunit.console.exe' | head -1)"
 set +e
-(cd "$out" && xvfb-run -a -s "-screen 0 1280x1024x24" timeout -s QUIT -k 60 2400 mono "$runner" PelneNor.Tests.dll -noshadow -parallel none -xml results.xml)
+(cd "$out" && xvfb-run -a -s "-screen 0 1280x1024x24" timeout -s QUIT -k 60 2400 mono "$runner" PelneNor.Tests.dll -noshadow -parallel none -verbose -xml results.xml)
 rc=$?
 set -e
 python3 - "$out/results.xml" <<'PY'

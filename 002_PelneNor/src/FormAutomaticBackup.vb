@@ -35,10 +35,10 @@ Public Class FormAutomaticBackup
             End While
             Label2.Text = String.Format("Next backup on : {0}  ", df)
         End If
-        ' This also runs when the database file is missing; tf is then Nothing and both controls
-        ' show only "PELNENOR-Backup".
-        TextBox1.Text = tf & "PELNENOR-Backup"
-        Label1.Text = tf & "PELNENOR-Backup"
+        ' The folder BKLogfers copies the backups into. This also runs when the database file is
+        ' missing; tf is then Nothing and both controls show only "\BKHAMLOG".
+        TextBox1.Text = tf & "\BKHAMLOG"
+        Label1.Text = tf & "\BKHAMLOG"
     End Sub
 
 End Class

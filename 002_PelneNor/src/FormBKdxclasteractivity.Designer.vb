@@ -17,16 +17,27 @@ Partial Class FormBKdxclasteractivity
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.SuspendLayout()
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.ReadOnly = True
+        Me.DataGridView1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DataGridView1.Name = "DataGridView1"
         '
         'FormBKdxclasteractivity
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(400, 300)
+        Me.ClientSize = New System.Drawing.Size(420, 400)
+        Me.Controls.Add(Me.DataGridView1)
         Me.Name = "FormBKdxclasteractivity"
-        Me.Text = "DX Cluster Activity"
+        Me.Text = "Current activity DX Cluster"
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
 End Class

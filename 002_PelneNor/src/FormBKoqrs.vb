@@ -427,10 +427,12 @@ Public Class FormBKoqrs
                 cmd.Parameters("@TextBoxstate").Value = TextBoxstate.Text.ToString
                 cmd.Parameters("@TextBoxzip").Value = TextBoxzip.Text.ToString
                 cmd.Parameters("@OPCountry").Value = OPCountry.Text.ToString
+                cmd.Parameters.AddWithValue("@id", Getid)
                 If con.State = ConnectionState.Closed Then
                     con.Open()
                 End If
                 cmd.Connection = con
+                cmd.ExecuteNonQuery()
                 con.Close()
             End Using
 
@@ -453,6 +455,10 @@ Public Class FormBKoqrs
             e_mail.Body = String.Format("your call {0}{1} DX Call Signs {2}{1} Full Name: {3}{1} e-mail:  {4}{1} Address Line 1:  {5}{1} Address Line 2:  {6}{1} City/Town: {7}{1} State/Province/Region:  {8}{1} ZIP/Postal Code:  {9}{1} Country:  {10}{1}",
                                         yourcall.Text, vbCrLf, Opencontest, fname.Text, opemail.Text, add1.Text, add2.Text,
                                         TextBoxcity.Text, TextBoxstate.Text, TextBoxzip.Text, OPCountry.Text)
+            ' The QSOs of the request: the list's date, UTC, mode and band.
+            For Each rw As DataGridViewRow In DataGridView1.Rows
+                e_mail.Body &= String.Format("{0} {1} {2} {3}{4}", rw.Cells(3).Value, rw.Cells(4).Value, rw.Cells(5).Value, rw.Cells(6).Value, vbCrLf)
+            Next
             ProgressBar3.Maximum = 100
             BackgroundWorker3.ReportProgress(100)
         Catch ex As Exception

@@ -9,8 +9,8 @@ Public Class FormDXCONTESTQSOinfo
     Private BandLabel10 As String
     Private UTCLabel10 As String
     Private timeutcaddc As String
-    Private ReadOnly bklogcontest As String = GetFromINI("FunctionKeyText", "FunctionKeyText1", String.Empty, "C:\RENMEDOR\contest\" & strcallbk & "\Do_Not_Use_Or_Erase.ini")
-    Private WithEvents Con1 As SQLiteConnection = New SQLiteConnection($"Data Source= C:\RENMEDOR\settings\info{strcallbk}.s3db")
+    Private ReadOnly bklogcontest As String = GetFromINI("FunctionKeyText", "FunctionKeyText1", String.Empty, "C:\BKHAMLOG\contest\" & strcallbk & "\Do_Not_Use_Or_Erase.ini")
+    Private WithEvents Con1 As SQLiteConnection = New SQLiteConnection($"Data Source= C:\BKHAMLOG\settings\info{strcallbk}.s3db")
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         MbProgressBar1.Value = FormworkDXcontest.Hoursx
@@ -39,6 +39,7 @@ Public Class FormDXCONTESTQSOinfo
                 OPLatitude = mdr("OPLatitude").ToString
                 OPLongitude = mdr("OPLongitude").ToString
             End While
+            mdr.Close()
         End Using
     End Sub
 
@@ -54,7 +55,7 @@ Public Class FormDXCONTESTQSOinfo
         ' On an error, execution resumes at the next statement, so the fields can keep values from
         ' an earlier lookup.
         On Error Resume Next
-        Using Con1 = New SQLiteConnection($"Data Source= C:\RENMEDOR\contest\{strcallbk}\DB{bklogcontest}.s3db")
+        Using Con1 = New SQLiteConnection($"Data Source= C:\BKHAMLOG\contest\{strcallbk}\DB{bklogcontest}.s3db")
             ' The text is used as a LIKE pattern, so % and _ act as wildcards. Only the newest row
             ' by id is returned.
             Dim dad = New SQLiteDataAdapter("SELECT Band,UTC,CALLop ,rcvd_rst,rcvd_number FROM DBqsos WHERE CALLop like @callop ORDER BY id DESC LIMIT 0 , 1 ", Con1)
@@ -83,7 +84,7 @@ Public Class FormDXCONTESTQSOinfo
     End Function
 
     Private Function Qsoominfwwww() As String
-        Using Con1 = New SQLiteConnection($"Data Source= C:\RENMEDOR\contest\{strcallbk}\DB{bklogcontest}.s3db")
+        Using Con1 = New SQLiteConnection($"Data Source= C:\BKHAMLOG\contest\{strcallbk}\DB{bklogcontest}.s3db")
             Dim dad = New SQLiteDataAdapter("SELECT Band,UTC,CALLop ,rcvd_rst,rcvd_number FROM DBqsos WHERE PFX like @pfx ORDER BY id DESC LIMIT 0 , 1 ", Con1)
             dad.SelectCommand.Parameters.AddWithValue("@pfx", PFX.Text)
             Dim dt As New DataTable()

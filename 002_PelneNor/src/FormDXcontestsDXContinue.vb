@@ -3,7 +3,7 @@ Imports System.Data.SQLite
 
 Public Class FormDXcontestsDXContinue
 
-    Private ReadOnly connection As New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\contest\{0}\DBDXContest.s3db", strcallbk))
+    Private ReadOnly connection As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
     Private Sub CmdConnect_Click(sender As Object, e As EventArgs) Handles cmdConnect.Click
 
         ' Any failing statement is skipped and the next one runs, so a failed update still goes on
@@ -20,7 +20,7 @@ Public Class FormDXcontestsDXContinue
 
         ' The chosen contestnyear value is stored under FunctionKeyText1 in this callsign's INI
         ' file.
-        Call AddToINI("FunctionKeyText", "FunctionKeyText1", ListBox1.SelectedValue, String.Format("C:\RENMEDOR\contest\{0}\Do_Not_Use_Or_Erase.ini", strcallbk))
+        Call AddToINI("FunctionKeyText", "FunctionKeyText1", ListBox1.SelectedValue, String.Format("C:\BKHAMLOG\contest\{0}\Do_Not_Use_Or_Erase.ini", strcallbk))
 
 
         Dim connbk As SQLiteConnection = GetConinfo()
@@ -90,7 +90,7 @@ Public Class FormDXcontestsDXContinue
     Private Sub FormDXcontestsDXContinue_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim strFile As String
-        strFile = String.Format("C:\RENMEDOR\contest\{0}\DBDXContest.s3db", strcallbk)
+        strFile = String.Format("C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk)
 
         ' Without the database file the list stays empty.
         If File.Exists(strFile) Then

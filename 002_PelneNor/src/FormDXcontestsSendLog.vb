@@ -2,7 +2,7 @@ Imports System.Data.SQLite
 Imports System.IO
 Public Class FormDXcontestsSendLog
 
-    Private ReadOnly connection As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\contest\{0}\DBDXContest.s3db", strcallbk))
+    Private ReadOnly connection As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
 
     Private Sub CmdConnect_Click(sender As Object, e As EventArgs) Handles cmdConnect.Click
         ' Any error below, such as a failed Open or CREATE TABLE, is skipped and execution carries
@@ -24,7 +24,7 @@ Public Class FormDXcontestsSendLog
         Else
             ' The contest's own database file, for example contest "ABC" gives
             ' ...\{strcallbk}\DBABC.s3db.
-            Dim NameDB = String.Format("Data Source= C:\RENMEDOR\contest\{0}\DB{1}.s3db", strcallbk, ListBox1.SelectedValue)
+            Dim NameDB = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, ListBox1.SelectedValue)
             Using connDB = New SQLiteConnection(NameDB)
                 If connDB.State <> ConnectionState.Open Then
                     connDB.Open()
@@ -103,7 +103,7 @@ Public Class FormDXcontestsSendLog
     End Sub
 
     Private Sub FormDXcontestsDXContinue_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim DatabaseNAME = String.Format("C:\RENMEDOR\contest\{0}\DBDXContest.s3db", strcallbk)
+        Dim DatabaseNAME = String.Format("C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk)
         ' Skipping a missing file stops Fill from opening, and so creating, an empty database with
         ' no DBSetting table.
         If File.Exists(DatabaseNAME) Then
@@ -126,7 +126,7 @@ Public Class FormDXcontestsSendLog
     ''' errors are not caught.
     ''' </summary>
     Public Function IsExistTable(ByVal tblName As String) As Boolean
-        Dim clientConnection As New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\contest\{0}\DBDXContest.s3db", strcallbk))
+        Dim clientConnection As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
 
         Dim sqlSelect As String = "SELECT COUNT(*)            FROM   [sqlite_master]     WHERE  [type]='table'             AND [name]=@tName   "
         Dim IsExist As Integer
@@ -143,7 +143,7 @@ Public Class FormDXcontestsSendLog
 
     Public Function CreateTable(ByVal tblName As String)
         Try
-            Dim clientConnection As New SQLiteConnection(String.Format("Data Source= C:\RENMEDOR\contest\{0}\DBDXContest.s3db", strcallbk))
+            Dim clientConnection As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
             ' Doubling "]" keeps the name inside the bracketed identifier.
             Dim sqlCreate As String = String.Format("CREATE TABLE   [{0}] (                    [Field1] TEXT(10),                     [Field2] TEXT(10)                  )                           ", tblName.Replace("]", "]]"))
             Dim cmd As SQLiteCommand = New SQLiteCommand(sqlCreate, clientConnection)

@@ -500,7 +500,7 @@ Public Class FormDXcontestsSendLoginfo
         ElseIf bandx = "14" Then
             bands.Items.Add("20M")
 
-        ElseIf bandx = "15" Then
+        ElseIf bandx = "21" Then
             bands.Items.Add("15M")
 
         ElseIf bandx = "28" Then

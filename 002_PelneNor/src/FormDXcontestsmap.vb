@@ -339,7 +339,7 @@ Public Class FormDXcontestsmap
             Location = New Point(winX, winY)
             ' Minimum and maximum size are equal, so a stored size is clamped to 263×191.
             Size = New Size(My.Settings.mmapcinfoWidth, My.Settings.mmapcinfoHeight)
-            Dim datacenter As String = String.Format("C:\RENMEDOR\settings\info{0}.s3db", strcallbk)
+            Dim datacenter As String = String.Format("C:\BKHAMLOG\settings\info{0}.s3db", strcallbk)
             If System.IO.File.Exists(datacenter) Then
                 Dim dbConnection, _
     Command As SQLiteConnection, _

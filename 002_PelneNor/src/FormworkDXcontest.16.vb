@@ -13,7 +13,7 @@ Partial Public Class FormworkDXcontest
         OMcountry = countryMEBox.Text
 
         '6 check Multi contest
-        Dim conx As New SQLiteConnection("Data Source= C:\RENMEDOR\contest\" & AllMod.strcallbk & String.Format("\DB{0}.s3db", bklogcontest))
+        Dim conx As New SQLiteConnection("Data Source= C:\BKHAMLOG\contest\" & AllMod.strcallbk & String.Format("\DB{0}.s3db", bklogcontest))
         If conx.State <> ConnectionState.Open Then
             conx.Open()
         End If

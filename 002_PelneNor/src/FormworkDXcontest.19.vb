@@ -663,8 +663,6 @@ Partial Public Class FormworkDXcontest
 
             End If
 
-            Exchange_s.Text = sent_numberx
-
         End If
 
     End Sub

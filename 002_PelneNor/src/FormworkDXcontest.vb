@@ -99,7 +99,7 @@ Partial Public Class FormworkDXcontest
     Private excqz As String 'cqz from exchangeds
 
 
-    Private Const rpat As String = "C:\RENMEDOR\Record\recorded.wav"
+    Private Const rpat As String = "C:\BKHAMLOG\Record\recorded.wav"
     Private number As String
     Private bkd As String
 

@@ -56,12 +56,12 @@ Public Class frmDebug
             Dim afterText As String = After(rtfError.Text, "Error Output:")
             Dim beforeText As String = Before(afterText, "at System.")
             RichTextBox1.Text = beforeText
-            ' Alt+PrintScreen puts an image of the active window on the clipboard, and the save
-            ' below depends on it. If the clipboard holds no image, GetImage returns Nothing, the
-            ' save throws, and the resizing after it is skipped.
-            SendKeys.SendWait("%({PRTSC})")
-
-            My.Computer.Clipboard.GetImage().Save("C:\BKHAMLOG\form.jpg")
+            ' An image of the screen, as PrintScreen takes it, is saved for the report. If the save
+            ' throws, the resizing after it is skipped.
+            Dim shot As Rectangle = Screen.FromControl(Me).Bounds
+            Dim img As New Bitmap(shot.Width, shot.Height)
+            Graphics.FromImage(img).CopyFromScreen(shot.Location, Point.Empty, shot.Size)
+            img.Save("C:\BKHAMLOG\form.jpg")
 
             Dim longestLine As String = String.Empty
             For Each line As String In rtfError.Lines

@@ -17,16 +17,25 @@ Partial Class frmHandles
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.ListBox1 = New System.Windows.Forms.ListBox()
         Me.SuspendLayout()
+        '
+        'ListBox1
+        '
+        Me.ListBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListBox1.Name = "ListBox1"
         '
         'frmHandles
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(400, 300)
+        Me.ClientSize = New System.Drawing.Size(500, 300)
+        Me.Controls.Add(Me.ListBox1)
         Me.Name = "frmHandles"
-        Me.Text = "Window Text"
+        Me.Text = "Get Window Text"
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
 End Class

@@ -44,6 +44,27 @@ Public Module Harness
         Next
     End Sub
 
+    ' Registers N0CALL through FormNregisterN in a fresh data folder. Its Next ends by closing the form and killing the
+    ' process: an exception from FormClosing, passed on by the WinForms exception hook, ends the click in the code's
+    ' own Catch instead.
+    Public Sub Register()
+        NewDataFolder()
+        Dim r = Global.PelneNor.My.MyProject.Forms.FormNregisterN
+        r.Show()
+        r.OPCallSignbk.Text = "N0CALL"
+        Dim stopper As FormClosingEventHandler = Sub() Throw New OperationCanceledException()
+        Dim pass As Threading.ThreadExceptionEventHandler = Sub(s, e) Throw e.Exception
+        AddHandler r.FormClosing, stopper
+        AddHandler Application.ThreadException, pass
+        r.nextButton.PerformClick()
+        RemoveHandler Application.ThreadException, pass
+        RemoveHandler r.FormClosing, stopper
+        r.Close()
+        Global.PelneNor.My.MyProject.Forms.FormNregisterN = Nothing
+        Global.PelneNor.AllMod.strcallbk = "N0CALL"
+        Messages.Clear()
+    End Sub
+
     ' Lets the forms of this thread handle their pending messages for a while.
     Public Sub Pump(Optional ms As Integer = 300)
         Dim until = DateTime.Now.AddMilliseconds(ms)

@@ -17,21 +17,7 @@ Public Class KeyedModesTests
 
     ' Station N0CALL registered through FormNregisterN (its Next ends the process: stopped by a throw from FormClosing).
     Private Shared Sub Station(settings As String)
-        NewDataFolder()
-        Dim r = App.Forms.FormNregisterN
-        r.Show()
-        r.OPCallSignbk.Text = "N0CALL"
-        Dim stopper As FormClosingEventHandler = Sub() Throw New OperationCanceledException()
-        Dim pass As Threading.ThreadExceptionEventHandler = Sub(s, e) Throw e.Exception
-        AddHandler r.FormClosing, stopper
-        AddHandler Application.ThreadException, pass
-        r.nextButton.PerformClick()
-        RemoveHandler Application.ThreadException, pass
-        RemoveHandler r.FormClosing, stopper
-        r.Close()
-        App.Forms.FormNregisterN = Nothing
-        Messages.Clear()
-        P.AllMod.strcallbk = "N0CALL"
+        Register()
         Using c As New SQLiteConnection("Data Source= C:\BKHAMLOG\settings\infoN0CALL.s3db")
             c.Open()
             Call New SQLiteCommand("UPDATE infoN0CALL SET " & settings, c).ExecuteNonQuery()

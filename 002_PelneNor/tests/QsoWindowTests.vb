@@ -34,21 +34,8 @@ Public Class QsoWindowTests
     ' and killing the process: an exception from FormClosing, passed on by the WinForms hook, ends the click in the
     ' code's own Catch instead.
     Private Sub Station()
-        NewDataFolder()
-        Dim r = App.Forms.FormNregisterN
-        r.Show()
-        r.OPCallSignbk.Text = "N0CALL"
-        Dim stopper As FormClosingEventHandler = Sub() Throw New OperationCanceledException()
-        Dim pass As ThreadExceptionEventHandler = Sub(s, e) Throw e.Exception
-        AddHandler r.FormClosing, stopper
-        AddHandler Application.ThreadException, pass
-        r.nextButton.PerformClick()
-        RemoveHandler Application.ThreadException, pass
-        RemoveHandler r.FormClosing, stopper
-        r.Close()
-        Messages.Clear()
+        Register()
         AddHandler Application.ThreadException, record
-        P.AllMod.strcallbk = "N0CALL"
     End Sub
 
     Private Shared Function Sql(file As String, text As String) As Object
