@@ -24,7 +24,7 @@ Public Class FormDXcontestDeletes
 
             Dim strdestination As String
             ' For a selected entry "XYZ", this points to DBXYZ.s3db in the station's folder.
-            strdestination = String.Format(" C:\BKHAMLOG\contest\{0}\DB{1}.s3db", AllMod.strcallbk, Me.ListBox1.Text)
+            strdestination = String.Format("C:\BKHAMLOG\contest\{0}\DB{1}.s3db", AllMod.strcallbk, Me.ListBox1.Text)
             SafeFileDelete(strdestination)
         End If
 

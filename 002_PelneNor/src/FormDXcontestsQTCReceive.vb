@@ -176,7 +176,7 @@ Public Class FormDXcontestsQTCReceive
       DirectCast(sender.Item(e.ColumnIndex, e.RowIndex),  _
       DataGridViewButtonCell)
       ' Assume the button in this column was clicked.
-      If (senderGrid.FormattedValue = "Add") Then
+      If (senderGrid.Style.NullValue <> "Update") Then
         Add(sender.CurrentRow)
       Else
         UpdateX1(sender.CurrentRow)

@@ -235,16 +235,6 @@ Public Class FormDXcontestseditlast
         ' picked.
         If Val(TextBox1.Text) = 0 Then Exit Sub
         If MsgBox("Are you sure to delete this data", vbYesNo) = MsgBoxResult.Yes Then
-            Dim conn_str As String = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", AllMod.strcallbk, Opencontest)
-            Dim conn As SQLiteConnection = New SQLiteConnection(conn_str)
-            Dim query As SQLiteCommand
-            query = New SQLiteCommand("DELETE FROM DBqsos WHERE [id]=@id", conn)
-            query.Parameters.AddWithValue("@id", Val(TextBox1.Text))
-            If conn.State <> ConnectionState.Open Then conn.Open()
-            Dim recAffected As Integer = query.ExecuteNonQuery()
-            conn.Close()
-            If recAffected > 0 Then
-                Fill()
                 Dim dr As SQLiteDataReader
                 Dim scon As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", AllMod.strcallbk, Opencontest))
                 Dim cmdDB As SQLiteCommand = New SQLiteCommand("SELECT * FROM DBqsos WHERE id=@id", scon)
@@ -286,6 +276,16 @@ Public Class FormDXcontestseditlast
                     End If
 
                 End While
+            Dim conn_str As String = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", AllMod.strcallbk, Opencontest)
+            Dim conn As SQLiteConnection = New SQLiteConnection(conn_str)
+            Dim query As SQLiteCommand
+            query = New SQLiteCommand("DELETE FROM DBqsos WHERE [id]=@id", conn)
+            query.Parameters.AddWithValue("@id", Val(TextBox1.Text))
+            If conn.State <> ConnectionState.Open Then conn.Open()
+            Dim recAffected As Integer = query.ExecuteNonQuery()
+            conn.Close()
+            If recAffected > 0 Then
+                Fill()
                 MsgBox("Deleted", vbInformation, "Sucsess")
                 Clear()
             End If

@@ -4,7 +4,8 @@
 ''' </summary>
 Public Class frmHandles
     Private Sub frmHandles_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        For Each f As Form In Application.OpenForms
+        ' Under Mono a form closed on the way in (Login) can stay listed, disposed.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) Not x.IsDisposed)
             ListBox1.Items.Add(String.Format("{0}   {1}", f.Handle, f.Text))
         Next
         Dim own As Integer = Process.GetCurrentProcess().Id

@@ -65,6 +65,31 @@ Public Module Harness
         Messages.Clear()
     End Sub
 
+    ' Answers the next file dialog with a file name: Mono's dialog is a form with a name box and a button.
+    Public Sub AnswerFileDialog(name As String)
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
+                               If d Is Nothing Then Return
+                               t.Stop()
+                               d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.GetFullPath(name)
+                               d.Controls.OfType(Of Button).First(Function(b) b.Text.Contains("Open") OrElse b.Text.Contains("Save")).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    ' Answers the next message box Yes before the watcher, restarted here, closes it.
+    Public Sub AnswerYes()
+        Watcher.Stop()
+        Watcher.Start()
+        Dim w As New Windows.Forms.Timer With {.Interval = 1}
+        AddHandler w.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                               If box IsNot Nothing Then w.Stop() : box.DialogResult = DialogResult.Yes
+                           End Sub
+        w.Start()
+    End Sub
+
     ' Lets the forms of this thread handle their pending messages for a while.
     Public Sub Pump(Optional ms As Integer = 300)
         Dim until = DateTime.Now.AddMilliseconds(ms)

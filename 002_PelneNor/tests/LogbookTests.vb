@@ -44,19 +44,6 @@ Public Class LogbookTests
         End Using
     End Function
 
-    ' Answers the next file dialog with a file name: Mono's dialog is a form with a name box and a button.
-    Private Shared Sub AnswerFileDialog(name As String)
-        Dim t As New Windows.Forms.Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
-                               If d Is Nothing Then Return
-                               t.Stop()
-                               d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.GetFullPath(name)
-                               d.Controls.OfType(Of Button).First(Function(b) b.Text.Contains("Open") OrElse b.Text.Contains("Save")).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
-
     <Fact>
     Public Sub EditLogOpensFromTheMenuAfterLogIn()
         NewStation(Enumerable.Range(1, 51).Select(Function(i) $"K{i}A {Y}/01/02 10:00").Append("DL9OLD 2001/05/06 12:00").ToArray())

@@ -106,19 +106,6 @@ Public Class QslPrintTests
         Return fm.Controls.OfType(Of Panel)().Last().Controls.OfType(Of T)().ToList()
     End Function
 
-    ' Answers the next message box Yes before Harness' watcher, restarted here, closes it.
-    Private Shared Sub AnswerYes()
-        Dim watcher = CType(GetType(Harness).GetField("_Watcher", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Windows.Forms.Timer)
-        watcher.Stop()
-        watcher.Start()
-        Dim w As New Windows.Forms.Timer With {.Interval = 1}
-        AddHandler w.Tick, Sub()
-                               Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                               If box IsNot Nothing Then w.Stop() : box.DialogResult = DialogResult.Yes
-                           End Sub
-        w.Start()
-    End Sub
-
     ' Add, edit and delete refresh the log through Formwork.Bg10, which updates the Work window (open in the
     ' program; its window handle stands for it here). This waits for that refresh.
     Private Shared Sub Refreshed(click As Action)

@@ -211,7 +211,7 @@ Public Class StationTests
 
     Private Shared Sub CloseMain(m As BKLogfers)
         m.MyAppNotifyIcon.Dispose()
-        For Each x In Application.OpenForms.OfType(Of Form_readtext).ToList()
+        For Each x In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot m AndAlso Not o.InvokeRequired).ToList()
             x.Close()
         Next
         m.Close()
