@@ -20,6 +20,8 @@ Partial Class FormDXcontestinfodxclaster
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.Winsock2 = New Winsock2005DLL.Winsock()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'Label1
@@ -42,15 +44,29 @@ Partial Class FormDXcontestinfodxclaster
         Me.Winsock2.Protocol = Winsock2005DLL.WinsockProtocols.WinsockProtocols_TCP
         Me.Winsock2.SynchronizingObject = Me
         '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.Location = New System.Drawing.Point(12, 40)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.ReadOnly = True
+        Me.DataGridView1.RowHeadersVisible = False
+        Me.DataGridView1.Size = New System.Drawing.Size(560, 250)
+        Me.DataGridView1.TabIndex = 2
+        '
         'FormDXcontestinfodxclaster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(300, 50)
+        Me.ClientSize = New System.Drawing.Size(584, 302)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.TextBox4)
+        Me.Controls.Add(Me.DataGridView1)
         Me.Name = "FormDXcontestinfodxclaster"
         Me.Text = "Contest DX Cluster"
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -58,4 +74,5 @@ Partial Class FormDXcontestinfodxclaster
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
     Friend WithEvents Winsock2 As Winsock2005DLL.Winsock
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
 End Class

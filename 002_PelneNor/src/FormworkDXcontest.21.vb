@@ -285,7 +285,7 @@ Partial Public Class FormworkDXcontest
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        If FormDXclustbk.Winsock1.State = Winsock2005DLL.WinsockStates.States_Connected Then
+        If FormDXcontestinfodxclaster.Winsock2.State = Winsock2005DLL.WinsockStates.States_Connected Then
             frmDXspot.Show()
             frmDXspot.DXfreq.Text = Int(NumericUpDown1.Value / 1000).ToString()
             frmDXspot.DXstation.Text = callss.Text
