@@ -46,17 +46,8 @@ Public Class FormDXcontestsmap
         Public wMilliseconds As Short
     End Structure
 
-    Private Declare Sub GetSystemTime Lib "kernel32" _
-        (ByRef lpSystemTime As SYSTEMTIME)
-
     Public Function GMTNow() As Date
-        Dim systime As SYSTEMTIME
-        GetSystemTime(systime)
-        ' The string is converted to a Date when returned. Milliseconds are dropped.
-        GMTNow = String.Format _
-            ("{0}-{1}-{2} {3}:{4}:{5}", systime.wYear, _
-            systime.wMonth, systime.wDay, systime.wHour, _
-            systime.wMinute, systime.wSecond)
+        Return DateTime.UtcNow
     End Function
 
     Private ReadOnly Property ComputeHeight() As Double
