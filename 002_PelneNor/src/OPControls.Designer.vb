@@ -82,6 +82,8 @@ Partial Class OPControls
         Me.Label24 = New System.Windows.Forms.Label()
         Me.RadioType = New System.Windows.Forms.TextBox()
         Me.Label25 = New System.Windows.Forms.Label()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.winkport = New System.Windows.Forms.TextBox()
         Me.pttport = New System.Windows.Forms.TextBox()
         Me.Checkmmtty = New System.Windows.Forms.RadioButton()
         Me.Checkmmvari = New System.Windows.Forms.RadioButton()
@@ -351,7 +353,14 @@ Partial Class OPControls
         Me.InputInvokertty.Location = New System.Drawing.Point(150, 142)
         Me.InputInvokertty.Name = "InputInvokertty"
         Me.InputInvokertty.Size = New System.Drawing.Size(270, 20)
-        Me.TabPage5.Controls.AddRange(New System.Windows.Forms.Control() {Me.OmniRig, Me.Label24, Me.RadioType, Me.Label25, Me.pttport, Me.Checkmmtty, Me.Checkmmvari, Me.Label26, Me.InputInvokertty})
+        Me.Label32.AutoSize = True
+        Me.Label32.Location = New System.Drawing.Point(10, 171)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Text = "CW keyer port"
+        Me.winkport.Location = New System.Drawing.Point(150, 168)
+        Me.winkport.Name = "winkport"
+        Me.winkport.Size = New System.Drawing.Size(270, 20)
+        Me.TabPage5.Controls.AddRange(New System.Windows.Forms.Control() {Me.OmniRig, Me.Label24, Me.RadioType, Me.Label25, Me.pttport, Me.Checkmmtty, Me.Checkmmvari, Me.Label26, Me.InputInvokertty, Me.Label32, Me.winkport})
         Me.TabPage5.Name = "TabPage5"
         Me.TabPage5.Text = "Rig"
         Me.Label27.AutoSize = True
@@ -477,6 +486,8 @@ Partial Class OPControls
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents RadioType As System.Windows.Forms.TextBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents winkport As System.Windows.Forms.TextBox
     Friend WithEvents pttport As System.Windows.Forms.TextBox
     Friend WithEvents Checkmmtty As System.Windows.Forms.RadioButton
     Friend WithEvents Checkmmvari As System.Windows.Forms.RadioButton

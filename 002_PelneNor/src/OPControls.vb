@@ -11,7 +11,7 @@ Public Class OPControls
     Private ReadOnly Cols As String() = {"opemail", "Combomix", "tf", "dt", "qrzcomd", "usernameBox", "passwordBox",
         "hamqthd", "hamqthu", "hamqthp", "qrzcqcomd", "QRZCQU", "QRZCQP", "qrzAPIkey", "hrdcode", "clublogE", "clublogP",
         "socialhamsU", "socialhamsP", "eqslname", "eqslpas", "eqslqth", "eqslQSLMSG", "lotwname", "lotwpas", "TQSL",
-        "OmniRig", "RadioType", "pttport", "Checkmmtty", "Checkmmvari", "InputInvokertty", "WSJTPath", "WSJTportcall",
+        "OmniRig", "RadioType", "pttport", "winkport", "Checkmmtty", "Checkmmvari", "InputInvokertty", "WSJTPath", "WSJTportcall",
         "WSJTportadf", "JTDXPath", "JTDXport"}
     ' The realtime upload switches in My.Settings, read by Formwork for each saved QSO.
     Private ReadOnly Flags As String() = {"qrzrtutgf", "HrdLogrtf", "Clublogrtf", "Eqslrtf", "Hamqthrtf", "socialhamsrtf"}

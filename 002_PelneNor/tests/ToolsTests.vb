@@ -85,8 +85,9 @@ Public Class ToolsTests
             op.dt.Text = "Week"
             op.Eqslrtf.Checked = True
             op.Checkmmvari.Checked = True
+            op.winkport.Text = "COM3"
             op.Button32.PerformClick()
-            Assert.Equal("E:\ Week " & Today & " N Y", Info("tf||' '||dt||' '||df||' '||Checkmmtty||' '||Checkmmvari"))
+            Assert.Equal("E:\ Week " & Today & " N Y COM3", Info("tf||' '||dt||' '||df||' '||Checkmmtty||' '||Checkmmvari||' '||winkport"))
             Assert.Equal("Y", Global.PelneNor.My.Settings.Eqslrtf)
             op.eqslname.Text = "N0CALL-E"
             m.LogToolStripMenuItem.PerformClick()
