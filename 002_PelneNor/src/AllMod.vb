@@ -186,6 +186,18 @@ Module AllMod
     End Function
 
     ''' <summary>
+    ''' The band (160M to 2M) of a frequency in kHz; "" outside the bands.
+    ''' </summary>
+    Public Function BandOf(ByVal kHz As Double) As String
+        Dim lo As Integer() = {1800, 3500, 7000, 14000, 21000, 28000, 50000, 144000}
+        Dim hi As Integer() = {2000, 4000, 7300, 14350, 21450, 29700, 54000, 148000}
+        For i As Integer = 0 To lo.Length - 1
+            If kHz >= lo(i) AndAlso kHz < hi(i) Then Return {"160M", "80M", "40M", "20M", "15M", "10M", "6M", "2M"}(i)
+        Next
+        Return String.Empty
+    End Function
+
+    ''' <summary>
     ''' Shows the items under menu as a context menu at location (screen coordinates) over owner.
     ''' The menu's Click is raised first, so its handler can set the items' state.
     ''' </summary>

@@ -32,12 +32,7 @@ Public Class FormDXcontestinfodxclaster
                 Dim de As String = l.Substring(6, 10).Trim().Replace(":", String.Empty)
                 Dim dx As String = l.Substring(26, 9).Trim()
                 Dim f As Double = Val(Between(l, de, dx).Replace(":", String.Empty))
-                Dim band As String = String.Empty
-                Dim lo As Integer() = {1800, 3500, 7000, 14000, 21000, 28000, 50000, 144000}
-                Dim hi As Integer() = {2000, 4000, 7300, 14350, 21450, 29700, 54000, 148000}
-                For i As Integer = 0 To lo.Length - 1
-                    If f >= lo(i) AndAlso f < hi(i) Then band = {"160M", "80M", "40M", "20M", "15M", "10M", "6M", "2M"}(i)
-                Next
+                Dim band As String = BandOf(f)
                 Dim r As DataRow = spots.NewRow()
                 r.ItemArray = {de, f.ToString(), dx, Between(l, dx, l.Substring(70, 4)).Trim(), l.Substring(70, 4), band}
                 spots.Rows.InsertAt(r, 0)

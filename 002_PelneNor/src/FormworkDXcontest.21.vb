@@ -272,12 +272,8 @@ Partial Public Class FormworkDXcontest
     End Sub
 
     Private Sub NumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown1.ValueChanged
-        Dim lo As Integer() = {1800000, 3500000, 7000000, 14000000, 21000000, 28000000, 50000000, 144000000}
-        Dim hi As Integer() = {2000000, 4000000, 7300000, 14350000, 21450000, 29700000, 54000000, 148000000}
-        Dim nm As String() = {"160M", "80M", "40M", "20M", "15M", "10M", "6M", "2M"}
-        For i As Integer = 0 To lo.Length - 1
-            If NumericUpDown1.Value >= lo(i) AndAlso NumericUpDown1.Value < hi(i) AndAlso bands.Items.Contains(nm(i)) Then bands.Text = nm(i)
-        Next
+        Dim band As String = BandOf(NumericUpDown1.Value / 1000)
+        If bands.Items.Contains(band) Then bands.Text = band
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
