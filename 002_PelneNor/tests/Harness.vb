@@ -44,14 +44,12 @@ Public Module Harness
         Next
     End Sub
 
-    ' Registers N0CALL through FormNregisterN in a fresh data folder. Its Next ends by closing the form and killing the
-    ' process: an exception from FormClosing, passed on by the WinForms exception hook, ends the click in the code's
-    ' own Catch instead.
-    Public Sub Register()
-        NewDataFolder()
+    ' Registers a callsign through FormNregisterN. Its Next ends by closing the form and killing the process: an
+    ' exception from FormClosing, passed on by the WinForms exception hook, ends the click in the code's own Catch instead.
+    Public Sub RegisterCall(callsign As String)
         Dim r = Global.PelneNor.My.MyProject.Forms.FormNregisterN
         r.Show()
-        r.OPCallSignbk.Text = "N0CALL"
+        r.OPCallSignbk.Text = callsign
         Dim stopper As FormClosingEventHandler = Sub() Throw New OperationCanceledException()
         Dim pass As Threading.ThreadExceptionEventHandler = Sub(s, e) Throw e.Exception
         AddHandler r.FormClosing, stopper
@@ -60,6 +58,12 @@ Public Module Harness
         RemoveHandler Application.ThreadException, pass
         RemoveHandler r.FormClosing, stopper
         r.Close()
+    End Sub
+
+    ' Station N0CALL registered in a fresh data folder and chosen.
+    Public Sub Register()
+        NewDataFolder()
+        RegisterCall("N0CALL")
         Global.PelneNor.My.MyProject.Forms.FormNregisterN = Nothing
         Global.PelneNor.AllMod.strcallbk = "N0CALL"
         Messages.Clear()

@@ -6,24 +6,10 @@ Imports PelneNor
 ' QSL labels: the print queue (BKprintfrest with InfobkPadd/infobkPedit), the repeat print (BKprintold) and the
 ' label design (BKprintgenral). Printing needs a printer (CUPS); the pages are kept in memory by the test.
 Public Class QslPrintTests
-    ' Registers N0CALL through FormNregisterN. Its Next click ends by closing the form and killing the process:
-    ' an exception from the form's FormClosing, passed on by the WinForms exception hook, ends the click in the
-    ' code's own Catch instead (as StationTests does). The print windows need a printer (their Load throws).
+    ' Station N0CALL registered. The print windows need a printer (their Load throws).
     Private Shared Sub Register()
         Assert.NotEmpty(PrinterSettings.InstalledPrinters)
-        Dim r = Global.PelneNor.My.MyProject.Forms.FormNregisterN
-        r.Show()
-        r.OPCallSignbk.Text = "N0CALL"
-        Dim stopper As FormClosingEventHandler = Sub() Throw New OperationCanceledException()
-        Dim pass As ThreadExceptionEventHandler = Sub(s, e) Throw e.Exception
-        AddHandler r.FormClosing, stopper
-        AddHandler Application.ThreadException, pass
-        r.nextButton.PerformClick()
-        RemoveHandler Application.ThreadException, pass
-        RemoveHandler r.FormClosing, stopper
-        r.Close()
-        AllMod.strcallbk = "N0CALL"
-        Messages.Clear()
+        Harness.Register()
     End Sub
 
     ' Logs N0CALL in through the log-in window, with the servers' stand-ins; the main window's killing
@@ -66,7 +52,6 @@ Public Class QslPrintTests
 
     ' A station with two QSOs with DL1ABC, logged as Formwork writes them.
     Private Shared Sub Station()
-        NewDataFolder()
         Register()
         Db("INSERT INTO DBN0CALL (CALLop,qso_date,timek,bands,modes,rst_sent,rst_rcvd,qsl_sent,qsl_rcvd,freq) VALUES " &
            "('DL1ABC','2024/05/01','10:00','20M','SSB','59','57','N','N','14.2'), ('DL1ABC','2024/05/01','11:00','20M','SSB','59','57','N','N','14.2')")
@@ -258,7 +243,6 @@ Public Class QslPrintTests
 
     <Fact>
     Public Sub DesignLabels()
-        NewDataFolder()
         Register()
         Dim fm = FromMenu(Of BKprintgenral)(Function(m) m.QSLCardDesignToolStripMenuItem)
         Pump()

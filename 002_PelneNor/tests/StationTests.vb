@@ -26,7 +26,7 @@ Public Class StationTests
         Dim login = F.Login
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(login.LinkLabel1, {New LinkLabelLinkClickedEventArgs(login.LinkLabel1.Links(0))})
         Assert.True(F.FormNregisterN.Visible And Not login.Visible)
-        Register("N0CALL")
+        RegisterCall("N0CALL")
         Assert.Contains(Messages, Function(m) m.Contains("PELNENOR will close NOW and open it again"))
         Assert.Equal("N0CALL|United States of America|5", Q("settings\infoN0CALL", "SELECT OPCallSignbk||'|'||OPCountry||'|'||CQZone FROM infoN0CALL"))
         Assert.Equal("BKDXclust,BKprint,BKprintok,DBN0CALL", Q("DBN0CALL", "SELECT group_concat(name) FROM (SELECT name FROM sqlite_master WHERE name NOT LIKE 'sqlite%' ORDER BY name)"))
@@ -37,7 +37,7 @@ Public Class StationTests
     ' purges empty log rows, runs the backup that is due, restores the panels and shows the version.
     <Fact>
     Public Sub LogInStartsMainWindow()
-        Register("N0CALL")
+        RegisterCall("N0CALL")
         Q("settings\infoN0CALL", "UPDATE infoN0CALL SET df=strftime('%Y/%m/%d','now','localtime'), dt='Day'")
         ' An older settings table, without the WSJT-X folder.
         Dim cols = Q("settings\infoN0CALL", "SELECT group_concat(name) FROM pragma_table_info('infoN0CALL') WHERE name<>'WSJTPath'")
@@ -65,7 +65,7 @@ Public Class StationTests
     ' With "Remember me" the program's own start logs the station in by itself and restores the saved panels.
     <Fact>
     Public Sub RememberMeLogsInAtStart()
-        Register("N0CALL")
+        RegisterCall("N0CALL")
         Q("settings\infoN0CALL", "UPDATE infoN0CALL SET WorldMapTool='False'")
         Settings.yCallsign = "N0CALL"
         Settings.CheckautoS = "Y"
@@ -140,7 +140,7 @@ Public Class StationTests
     ' An empty callsign is refused by the registration; a callsign with no settings file, or an empty one, by the log-in.
     <Fact>
     Public Sub EmptyOrUnknownCallsignIsRefused()
-        Register("")
+        RegisterCall("")
         Assert.Contains("Must enter call sign.", Messages)
         File.WriteAllText("C:\BKHAMLOG\settings\infoK1ABC.s3db", "")
         Dim login = F.Login
@@ -166,25 +166,9 @@ Public Class StationTests
         End Get
     End Property
 
-    ' Registration ends by closing its form and killing the process: an exception from the form's FormClosing,
-    ' passed on by the WinForms exception hook, ends the click in the code's own Catch instead.
-    Private Shared Sub Register(callsign As String)
-        Dim r = F.FormNregisterN
-        r.Show()
-        r.OPCallSignbk.Text = callsign
-        Dim stopper As FormClosingEventHandler = Sub() Throw New OperationCanceledException("stopped before the restart")
-        Dim pass As ThreadExceptionEventHandler = Sub(s, e) Throw e.Exception
-        AddHandler r.FormClosing, stopper
-        AddHandler Application.ThreadException, pass
-        r.nextButton.PerformClick()
-        RemoveHandler Application.ThreadException, pass
-        RemoveHandler r.FormClosing, stopper
-        r.Close()
-    End Sub
-
     ' A registered station logged in as Login does it: strcallbk set, the main window shown.
     Private Shared Function LoggedIn() As BKLogfers
-        Register("N0CALL")
+        RegisterCall("N0CALL")
         AllMod.strcallbk = "N0CALL"
         Dim m = Defused(F.BKLogfers)
         m.Show()

@@ -15,7 +15,6 @@ Public Class WsjtTests
 
     ' Each test: a fresh data folder, offline, station N0CALL registered and logged in, its UDP links on free ports.
     Public Sub New()
-        NewDataFolder()
         Settings.InternetCheckUrl = "http://127.0.0.1:9/"
         Register()
         ' Three ports free at once; let go before the windows take them.
@@ -106,22 +105,6 @@ Public Class WsjtTests
             Return Global.PelneNor.My.MySettings.Default
         End Get
     End Property
-
-    ' Registers N0CALL through FormNregisterN; its last step (restart: close and kill the process) is stopped.
-    Private Shared Sub Register()
-        Dim r = F.FormNregisterN
-        r.Show()
-        r.OPCallSignbk.Text = "N0CALL"
-        Dim stopper As FormClosingEventHandler = Sub() Throw New OperationCanceledException()
-        Dim pass As Threading.ThreadExceptionEventHandler = Sub(s, e) Throw e.Exception
-        AddHandler r.FormClosing, stopper
-        AddHandler Application.ThreadException, pass
-        r.nextButton.PerformClick()
-        RemoveHandler Application.ThreadException, pass
-        RemoveHandler r.FormClosing, stopper
-        r.Close()
-        Messages.Clear()
-    End Sub
 
     ' BKLogfers' own closing kills the process: the tests take it off.
     Private Function Closing() As FormClosingEventHandler
