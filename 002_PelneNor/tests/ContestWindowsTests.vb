@@ -66,6 +66,8 @@ Public Class ContestWindowsTests
         w.MultipliersToolStripMenuItem.PerformClick()
         w.MultipliersToolStripMenuItem.PerformClick()
         Assert.True(App.Forms.FormDXcontestsmap.Visible AndAlso App.Forms.FormDXcontestsSTAYHOME.Visible)
+        ' Each window reads the log when it loads and every two seconds after.
+        WaitFor(Function() {App.Forms.FormDXCONTESTcqz.DataGridView1, App.Forms.FormDXCONTESTitu.DataGridView1, App.Forms.FormDXCONTESTactivity.DataGridView1}.All(Function(g) g.Rows.Count > 0))
         Assert.Equal("5:2 14:1", Shown(App.Forms.FormDXCONTESTcqz.DataGridView1))
         Assert.Equal("Total - 2", App.Forms.FormDXCONTESTcqz.Label1.Text)
         Assert.Equal("8:2 27:1", Shown(App.Forms.FormDXCONTESTitu.DataGridView1))
