@@ -217,7 +217,7 @@ Public Class FormNregisterN
                                                    "tf VARCHAR(500) DEFAULT 'D:\' NULL," +
                                                    "dt VARCHAR(100) DEFAULT 'Never' NULL," +
                                                    "df VARCHAR(100) DEFAULT '' NULL," +
-                                                   "dxcontest VARCHAR(50)  NULL," +
+                                                   "dxcontest VARCHAR(50) DEFAULT 'no' NULL," +
                                                    "pelnenorPath VARCHAR(200) DEFAULT 'C:\BKHAMLOG' NULL," +
                                                    "winkey VARCHAR(50)  NULL," +
                                                    "pttkey VARCHAR(50)  NULL," +

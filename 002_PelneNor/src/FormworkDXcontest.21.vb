@@ -344,6 +344,8 @@ Partial Public Class FormworkDXcontest
 
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         Timer4.Stop()
+        ' A hidden default instance (the QSO window's mode choice makes one) has no contest open and no score board.
+        If DataGridView2.Rows.Count = 0 Then Exit Sub
         Try
             Button1k() : Button5k() : Button6k() : Button7k() : Button9k() : Button10k() : Button8k()
         Catch ex As Exception

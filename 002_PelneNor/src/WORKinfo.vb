@@ -49,10 +49,10 @@ Public Class WORKinfo
     Private Sub Timer3_Tick(sender As System.Object, e As System.EventArgs) Handles Timer3.Tick
         Try
 
-            ' Value throws outside the bar's range, which is 0–100 by default. The Single from
-            ' NextValue is rounded to Integer.
-            ProgressBarX1.Value = RAMcounter.NextValue
-            ProgressBarX2.Value = CPUcounter.NextValue
+            ' The counters can read below 0 or above 100 (Mono gives -1 or -2 at times): each reading is kept
+            ' inside the bar's range, 0–100, before the Single from NextValue is rounded to Integer.
+            ProgressBarX1.Value = Math.Max(0, Math.Min(100, RAMcounter.NextValue))
+            ProgressBarX2.Value = Math.Max(0, Math.Min(100, CPUcounter.NextValue))
             ramperf.Text = ProgressBarX1.Value & "%"
             cpuperfor.Text = ProgressBarX2.Value & "%"
 

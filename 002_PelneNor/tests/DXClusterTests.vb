@@ -155,8 +155,6 @@ Public Class DXClusterTests
     <Fact>
     Public Sub SendsSpotFromTheLogWindow()
         Station()
-        ' dxcontest is "no" once the program has been closed.
-        Sql("UPDATE infoN0CALL SET dxcontest = 'no'", "C:\BKHAMLOG\settings\infoN0CALL.s3db")
         Connect()
         M.Forms.Formwork.Show()
         M.Forms.Formwork.calls.Text = "JA1AAA"

@@ -45,7 +45,7 @@ Public Class KeyedModesTests
         Dim d = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
         socat = Process.Start("socat", $"pty,raw,echo=0,link={d}/A pty,raw,echo=0,link={d}/B")
         While Not IO.File.Exists(d & "/B") : Threading.Thread.Sleep(50) : End While
-        Station($"winkport='{d}/A', OPQTH='PARIS', OPName='JO', dxcontest='no'")
+        Station($"winkport='{d}/A', OPQTH='PARIS', OPName='JO'")
         Dim rx As New IO.FileStream(d & "/B", IO.FileMode.Open), got(99) As Byte
         App.Forms.Formwork.Show()
         App.Forms.Formwork.calls.Text = "DL1ABC"
@@ -67,7 +67,7 @@ Public Class KeyedModesTests
     ' PSK: text typed ahead goes out when TX is pressed; the engine stand-in hands it back as received text.
     <Fact>
     Public Sub SendsTypedPskText()
-        Station("dxcontest='no'")
+        Register()
         Dim k = App.Forms.BKPSKRTTY
         k.Show()
         k.TxWindow.Text = "CQ CQ"

@@ -27,6 +27,7 @@ Public Class QsoWindowTests
             .Formmap = Nothing
             .Formwcfmdxcc = Nothing
             .BKChoose = Nothing
+            .BKPSKRTTY = Nothing
         End With
     End Sub
 
@@ -140,7 +141,8 @@ Public Class QsoWindowTests
         w.Close()
     End Sub
 
-    ' A keyed mode opens BKChoose; its CW choice sets the reports and opens the CW sender.
+    ' A keyed mode opens BKChoose; its CW choice sets the reports and opens the CW sender, and PSK31 the PSK
+    ' terminal for a new station (outside contest mode).
     <Fact>
     Public Sub ChoosesTheKeyedModeWindow()
         Station()
@@ -152,6 +154,11 @@ Public Class QsoWindowTests
         App.Forms.BKChoose.chkCW.Checked = True
         Assert.True(App.Forms.BKCWSEND.Visible)
         Assert.Equal("599|599|CW|CW", String.Join("|", w.rst_sent.Text, w.rst_rcvd.Text, w.ComboBox1.Text, P.My.MySettings.Default.BKChoose))
+        App.Forms.BKChoose.chkPSK.Checked = True
+        App.Forms.BKChoose.PSK31ToolStripMenuItem.PerformClick()
+        Assert.True(App.Forms.BKPSKRTTY.Visible)
+        Assert.Equal("PSK31|PSK31", w.ComboBox1.Text & "|" & P.My.MySettings.Default.BKChoose)
+        Pump()
         Assert.Empty(Messages)
     End Sub
 

@@ -212,15 +212,13 @@ Public Class ToolsTests
         Assert.Contains(F.FormHELP.Handle.ToString() & "   Help", Opened(Of frmHandles)().ListBox1.Items.Cast(Of String))
     End Sub
 
-    ' Read News shows the update server's notes for the version in use; its check box is the
-    ' readtext setting that opens it at start.
+    ' Read News shows the update server's notes for the version in use (the stand-in's store holds those the
+    ' program ships with); its check box is the readtext setting that opens it at start.
     <Fact>
     Public Sub NewsShowTheNotesOfTheVersionInUse()
-        Directory.CreateDirectory(Path.Combine(Services.Store, "update", "1.52"))
-        File.WriteAllText(Path.Combine(Services.Store, "update", "1.52", "Note.txt"), "News one" & vbLf & "News two")
         F.BKLogfers.ReadNewsToolStripMenuItem.PerformClick()
         Dim news = Opened(Of Form_readtext)()
-        Assert.Equal({"News one", "News two"}, news.TextBox1.Lines)
+        Assert.Equal(File.ReadAllLines(Path.Combine(Services.Store, "update", "1.52", "Note.txt")), news.TextBox1.Lines)
         news.CheckBox1.Checked = False
         Assert.Equal("N", Global.PelneNor.My.Settings.readtext)
         Global.PelneNor.My.Settings.readtext = "Y"
