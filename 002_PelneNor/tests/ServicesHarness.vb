@@ -20,7 +20,5 @@ Public Module Services
         For Each s In File.ReadAllLines(f)
             CallByName(Global.PelneNor.My.MySettings.Default, s.Remove(s.IndexOf("="c)), CallType.Let, s.Substring(s.IndexOf("="c) + 1))
         Next
-        ' The mail sink's certificate is self-signed.
-        Net.ServicePointManager.ServerCertificateValidationCallback = Function() True
     End Sub
 End Module
