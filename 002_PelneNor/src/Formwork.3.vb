@@ -536,9 +536,10 @@ pooto:
             CallParser = DirectCast(CreateObject("CallPars.CallsignParser", ""), CallPars.CallsignParser)
             CallParser.PrefixFile = "C:\bklogdata\prefix.lst"
 
-            ' A zero frequency is replaced by the last saved one.
+            ' A zero frequency is replaced by the last saved one, set as the value (Mono leaves the value behind
+            ' a text that code sets), which gives the band too.
             If NumericUpDown1.Text = "0" Then
-                NumericUpDown1.Text = My.Settings.SFRQS
+                NumericUpDown1.Value = My.Settings.SFRQS
             End If
 
 

@@ -222,7 +222,7 @@ Partial Public Class Formwork
             ' RSet keeps only the leftmost characters when the text is longer than the width. So
             ' "7074000" (7) gives "7074", "14074000" (8) gives "14074", and "144174000" (9) gives
             ' "144174". Shorter texts pass through unchanged.
-            Dim bins As String = NumericUpDown1.Text
+            Dim bins As String = NumericUpDown1.Value.ToString()
             If bins.Length = 10 Then
                 timekKk = RSet(bins, 5)
             ElseIf bins.Length = 9 Then
@@ -661,9 +661,10 @@ Partial Public Class Formwork
                 'Get cookies
                 Dim hrForm As HttpWebResponse = reqForm.GetResponse()
                 ' Only the response cookies are kept, in logincookie; the response body is not
-                ' read here.
+                ' read, and the response is closed so that its connection serves the next upload.
                 CaC.Add(hrForm.Cookies)
                 logincookie = CaC
+                hrForm.Close()
             End If
 
         Catch ex As Exception

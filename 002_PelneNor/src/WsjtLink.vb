@@ -77,7 +77,7 @@ Module WsjtLink
 
     ''' <summary>
     ''' Saves an ADIF record into DB&lt;callsign&gt; as the QSO window saves a contact, with the prefix data of
-    ''' CallPars, then refreshes the log through Formwork.Bg10.
+    ''' CallPars, then refreshes the QSO count in Work Info and the log through Formwork.Bg10, as the QSO window does.
     ''' </summary>
     Public Sub LogAdif(adif As String)
         Dim cl As String = Field(adif, "call"), d As String = Field(adif, "qso_date"), t As String = Field(adif, "time_on")
@@ -104,6 +104,7 @@ Module WsjtLink
                 Next
                 cmd.ExecuteNonQuery()
             End Using
+            WORKinfo.Label63.Text = String.Format("Loaded QSOs : {0}", New SQLiteCommand(String.Format("SELECT COUNT(*) FROM DB{0}", strcallbk), con).ExecuteScalar())
         End Using
         If Not Formwork.Bg10.IsBusy Then
             Formwork.Bg10.RunWorkerAsync()

@@ -79,7 +79,6 @@ Public Class QsoWindowTests
     Public Sub LogsAQsoAfterLogIn()
         Station()
         Dim w = LogIn()
-        w.bands.Text = "20M"
         w.calls.Text = "DL1ABC"
         w.Lfullname.Text = "Hans"
         w.rst_rcvd.Text = "57"
@@ -273,33 +272,45 @@ Public Class QsoWindowTests
         w.Close()
     End Sub
 
-    ' Each realtime upload switched on sends the QSO just logged: its day, its reports, grid and DXCC.
+    ' With rig control on, each realtime upload switched on sends each QSO just logged: its day, its reports, grid,
+    ' DXCC and its own frequency, which the log keeps in kHz.
     <Fact>
-    Public Sub UploadsTheQsoJustLogged()
+    Public Sub UploadsTheQsosJustLogged()
         Services.Start()
         Station()
-        Sql(Info, "UPDATE infoN0CALL SET qrzAPIkey='N0CALL', hrdcode='N0CALL', clublogE='N0CALL', clublogP='secret', eqslname='N0CALL', eqslpas='secret', hamqthu='N0CALL', hamqthp='secret', socialhamsU='N0CALL', socialhamsP='secret'")
+        Sql(Info, "UPDATE infoN0CALL SET OmniRig='Y', qrzAPIkey='N0CALL', hrdcode='N0CALL', clublogE='N0CALL', clublogP='secret', eqslname='N0CALL', eqslpas='secret', hamqthu='N0CALL', hamqthp='secret', socialhamsU='N0CALL', socialhamsP='secret'")
         Dim flags = {"qrzrtutgf", "HrdLogrtf", "Clublogrtf", "Eqslrtf", "Hamqthrtf", "socialhamsrtf"}
         Try
             For Each f In flags
                 CallByName(P.My.MySettings.Default, f, CallType.Let, "Y")
             Next
-            Dim w = Work(), files = {"qrzlog", "hrdlog", "clublog", "eqsl", "hamqth", "socialhams"}.Select(Function(n) Path.Combine(Services.Store, n & ".txt"))
-            w.qso_date.Text = "2020/01/01"
-            w.calls.Text = "DL1ABC"
-            w.rst_sent.Text = "57"
-            w.rst_rcvd.Text = "55"
-            App.Forms.WORKinfo.GRIDSQUARE.Text = "JO62QM"
-            w.Button2.PerformClick()
-            WaitFor(Function() files.All(AddressOf File.Exists))
+            P.My.MySettings.Default.RIG1 = "Y"
+            Dim w = Work(), rig = CreateObject("OmniRig.OmniRigX").Rig1
+            Dim files = {"qrzlog", "hrdlog", "clublog", "eqsl", "hamqth", "socialhams"}.Select(Function(n) Path.Combine(Services.Store, n & ".txt"))
+            For Each q In {("DL1ABC", 14200000, "57"), ("JA1QRP", 7074000, "55")}
+                rig.SetSimplexMode(q.Item2)
+                w.calls.Text = q.Item1
+                w.rst_sent.Text = q.Item3
+                w.rst_rcvd.Text = "55"
+                App.Forms.WORKinfo.GRIDSQUARE.Text = "JO62QM"
+                w.Button2.PerformClick()
+                WaitFor(Function() files.All(Function(f) File.Exists(f) AndAlso File.ReadAllText(f).Contains(q.Item1)))
+            Next
+            Assert.Equal("14200|7074", Sql(Log, "SELECT group_concat(freq,'|') FROM DBN0CALL"))
             Dim day = "<qso_date:8>" & Date.UtcNow.ToString("yyyyMMdd")
             For Each f In files
                 Assert.Contains("<call:6>DL1ABC", File.ReadAllText(f))
+                Assert.Contains("<call:6>JA1QRP", File.ReadAllText(f))
                 Assert.Contains(day, File.ReadAllText(f))
             Next
-            Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55<GRIDSQUARE:6>JO62QM<DXCC:3>230", File.ReadAllText(files(1)))
+            Dim hrd = File.ReadAllLines(files(1))
+            Assert.Contains("<FREQ:6>14.200<RST_SENT:2>57<RST_RCVD:2>55<GRIDSQUARE:6>JO62QM<DXCC:3>230", hrd(0))
+            Assert.Contains("<FREQ:5>7.074<RST_SENT:2>55", hrd(1))
+            Assert.Contains("<FREQ:5>7.074", File.ReadAllLines(files(0))(1))
+            Assert.Contains("<FREQ:5>7.074", File.ReadAllLines(files(4))(1))
             Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55", File.ReadAllText(files(3)))
             Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55", File.ReadAllText(files(5)))
+            Assert.Empty(Messages)
         Finally
             For Each f In flags
                 CallByName(P.My.MySettings.Default, f, CallType.Let, "N")

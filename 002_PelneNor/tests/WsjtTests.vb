@@ -48,7 +48,7 @@ Public Class WsjtTests
     End Sub
 
     ' WSJT-X FT8: the contact window shows the call being worked; the hidden ADIF window logs the QSO, with the
-    ' prefix data of its call, and the log window shows it.
+    ' prefix data of its call, and the log window and the QSO count show it.
     <Fact>
     Public Sub FT8ContactIsShownAndLogged()
         m.OpenToolStripMenuItem.PerformClick()
@@ -57,6 +57,7 @@ Public Class WsjtTests
         WsjtX("log WSJT-X", pCall, "DL1ABC JO62 20m FT8 " & pAdif)
         Assert.Equal("DL1ABC|20M|FT8||14074|Federal Republic of Germany|230|JO62|-10|N0CALL", Logged())
         Assert.Equal("DL1ABC", F.WORKQSO.DataGridView1.Rows(0).Cells(1).Value)
+        Assert.Equal("Loaded QSOs : 1", F.WORKinfo.Label63.Text)
     End Sub
 
     ' WSJT-X FT4: logged as ADIF gives it, MFSK with the submode FT4.
