@@ -46,7 +46,8 @@ Public Class FormADIimport
 
             cmdCheckCount.Transaction = trans
             cmdInsert.Transaction = trans
-            For Each Fields In ms
+            ' The records are the pieces before each <eor>: the piece after the last one holds none.
+            For Each Fields In ms.Take(ms.Count - 1)
                 ProgressBar1.Value = i
                 Label1.Text = InsertedCount
                 Label5.Text = ErrorCount

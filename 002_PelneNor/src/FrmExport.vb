@@ -77,7 +77,7 @@ Public Class FrmExport
             Dim xfreq As String = "freq"
             Dim xDateNumber As String = "qso_date"
             Dim xiota As String = "iota"
-            Dim xbk_qsl_sent As String = "bk_qsl_sent "
+            Dim xbk_qsl_sent As String = "bk_qsl_sent"
             Dim xtime_on As String = "time_on"
             Dim xstate As String = "state"
             Dim xoperator As String = "operator"
@@ -124,10 +124,9 @@ Public Class FrmExport
                 For col As Integer = 0 To DataGridView2.ColumnCount - 1
                     Dim value = DataGridView2(col, row).Value
 
-                    If IsDate(value) Then
-                        ' Every cell that IsDate accepts is rewritten as yyyyMMdd, not only
-                        ' DateNumber. Month and day are padded to two digits: month 3 gives
-                        ' StrDup(1, "0") & "3" = "03".
+                    If a(col).EndsWith("date") AndAlso IsDate(value) Then
+                        ' The date fields (qso_date, qsl_sent_date) are rewritten as yyyyMMdd. Month
+                        ' and day are padded to two digits: month 3 gives StrDup(1, "0") & "3" = "03".
                         acell = CStr(Year(CDate(value))) & StrDup(2 - Len(CStr(Month(CDate(value)))), "0") & CStr(Month(CDate(value))) & StrDup(2 - Len(CStr(DateAndTime.Day(CDate(value)))), "0") & CStr(DateAndTime.Day(CDate(value)))
                         value = acell
                     End If

@@ -163,7 +163,7 @@ Public Class LogbookTests
         AnswerFileDialog("in.ADI")
         Forms.FormADIimport.Button2.PerformClick()
         Pump()
-        Assert.Contains(Messages, Function(m) m.Contains("1 QSOs skipped"))
+        Assert.Contains(Messages, Function(m) m.StartsWith(vbCrLf & "1 QSOs imported " & vbCrLf) AndAlso m.Contains("1 QSOs skipped"))
         Assert.Equal(2L, Sql(Db, "SELECT COUNT(*) FROM DBN0CALL"))
         Assert.Equal($"{Y}/03/05 {Y}0305 09:30 0930 15M CW Ken Japan JA", Sql(Db, "SELECT qso_date||' '||DateNumber||' '||timek||' '||time_on||' '||bands||' '||modes||' '||Lfullname||' '||country||' '||PFX FROM DBN0CALL WHERE CALLop='JA1AA'"))
     End Sub
@@ -171,6 +171,7 @@ Public Class LogbookTests
     <Fact>
     Public Sub ExportWritesTheDateRangeToAdifAndCsv()
         NewStation($"K1XYZ {Y}/03/04 11:00", $"DL1ABC {Y}/01/02 10:00")
+        Sql(Db, $"UPDATE DBN0CALL SET freq='7.012', qsl_sent_date='{Y}/03/09'")
         For Each b In {"Button1", "Button3"}
             Dim f = Forms.FrmExport
             f.Show()
@@ -185,7 +186,7 @@ Public Class LogbookTests
             End Try
         Next
         Dim adi = File.ReadAllText("out.ADI")
-        Assert.Contains($"<CALL:5>K1XYZ <band:3>20M <mode:3>SSB <station_callsign:6>N0CALL <qso_date:8>{Y}0304", adi)
+        Assert.Contains($"<CALL:5>K1XYZ <band:3>20M <mode:3>SSB <station_callsign:6>N0CALL <qsl_sent_date:8>{Y}0309 <freq:5>7.012 <qso_date:8>{Y}0304 <bk_qsl_sent:1>N", adi)
         Assert.DoesNotContain("DL1ABC", adi)
         Assert.Equal({"CALLop", "K1XYZ"}, File.ReadAllLines("ADI.csv").Select(Function(l) l.Split(","c)(0)))
     End Sub
