@@ -198,6 +198,19 @@ Module AllMod
     End Function
 
     ''' <summary>
+    ''' Draws a QSL label's text on a page as a filled outline, laid out in its rectangle as DrawString lays it out.
+    ''' Mono's printing places DrawString's text by other units than the shapes around it, so the text of a
+    ''' rectangle falls outside it and is lost, while a path is placed as the shapes are. The em size is in the
+    ''' page's hundredths of an inch.
+    ''' </summary>
+    Public Sub PrintString(g As Graphics, s As String, font As Font, brush As Brush, layout As Rectangle, format As StringFormat)
+        Using path As New Drawing2D.GraphicsPath()
+            path.AddString(s, font.FontFamily, font.Style, font.SizeInPoints * 100 / 72, layout, format)
+            g.FillPath(brush, path)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Shows the items under menu as a context menu at location (screen coordinates) over owner.
     ''' The menu's Click is raised first, so its handler can set the items' state.
     ''' </summary>

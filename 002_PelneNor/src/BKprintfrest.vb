@@ -705,7 +705,7 @@ Public Class BKprintfrest
         ' The title background is filled first at full width, and only the text is moved right by
         ' 7.
         TitleRect.X += 7
-        e.Graphics.DrawString(ctrl.lbl_Title.Text.Trim, lbl_Title_Font, title_text_Brush, TitleRect, sf)
+        PrintString(e.Graphics, ctrl.lbl_Title.Text.Trim, lbl_Title_Font, title_text_Brush, TitleRect, sf)
 
         For Each DgvRow As DataGridViewRow In ctrl.omCall_DataGridView.Rows
             Draw_omcall_DgvRow(StickerLocation, DgvRow, e, ctrl.lbl_Title.Height)
@@ -737,7 +737,7 @@ Public Class BKprintfrest
                     .LineAlignment = StringAlignment.Center
                 }
 
-            e.Graphics.DrawString(CStr(Dgvcell.Value).Trim, cell_Font, cell_text_Brush, cell_DisplayRect, cell_sf)
+            PrintString(e.Graphics, CStr(Dgvcell.Value).Trim, cell_Font, cell_text_Brush, cell_DisplayRect, cell_sf)
 
         Next
 

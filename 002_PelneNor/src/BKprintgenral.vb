@@ -189,7 +189,7 @@ Public Class BKprintgenral
         ' The title text is indented by 7 after the background fill, so the fill still covers the
         ' full title width.
         TitleRect.X += 7
-        e.Graphics.DrawString(ctrl.lbl_Title.Text.Trim, TitleFont, TitleTextBrush, TitleRect, TitleStrFormat)
+        PrintString(e.Graphics, ctrl.lbl_Title.Text.Trim, TitleFont, TitleTextBrush, TitleRect, TitleStrFormat)
 
         For Each DgvRow As DataGridViewRow In ctrl.omCall_DataGridView.Rows
             Draw_omcall_DgvRow(StickerLocation, DgvRow, e, ctrl.lbl_Title.Height)
@@ -216,7 +216,7 @@ Public Class BKprintgenral
             Dim CellFont As Font = c.InheritedStyle.Font
             Dim CellBrush As New SolidBrush(lbl_StickerTextColor.BackColor)
             Dim StrFormat As New StringFormat() With {.Alignment = StringAlignment.Near, .LineAlignment = StringAlignment.Center}
-            e.Graphics.DrawString(CStr(c.Value).Trim, CellFont, CellBrush, Bounds, StrFormat)
+            PrintString(e.Graphics, CStr(c.Value).Trim, CellFont, CellBrush, Bounds, StrFormat)
         Next
     End Sub
 
@@ -342,6 +342,8 @@ Public Class BKprintgenral
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
         If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             PrepareDataForPrint()
+            ' The printer's controller again: Mono's preview control leaves its own on the document it shares.
+            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())
             PrintDocument1.Print()
         End If
     End Sub

@@ -189,7 +189,7 @@ Public Class BKprintold
 
         e.Graphics.FillRectangle(TitleBackBrush, lblTitleBoundray)
         lblTitleBoundray.X += 7
-        e.Graphics.DrawString(ctrl.lbl_Title.Text.Trim, TitleFont, TitleFrontBrush, lblTitleBoundray, TitleTextFormat)
+        PrintString(e.Graphics, ctrl.lbl_Title.Text.Trim, TitleFont, TitleFrontBrush, lblTitleBoundray, TitleTextFormat)
 
         For Each dgvRow As DataGridViewRow In ctrl.omCall_DataGridView.Rows
             Draw_omcall_DgvRow(StickerLocation, dgvRow, e, ctrl.lbl_Title.Height)
@@ -217,7 +217,7 @@ Public Class BKprintold
 
             Dim CellFormat As New StringFormat With {.Alignment = StringAlignment.Near, .LineAlignment = StringAlignment.Center}
 
-            e.Graphics.DrawString(CStr(Cell.Value).Trim, CellFont, CellBrush, CellBoundry, CellFormat)
+            PrintString(e.Graphics, CStr(Cell.Value).Trim, CellFont, CellBrush, CellBoundry, CellFormat)
         Next
     End Sub
 

@@ -4,7 +4,7 @@ Imports System.Threading
 Imports PelneNor
 
 ' QSL labels: the print queue (BKprintfrest with InfobkPadd/infobkPedit), the repeat print (BKprintold) and the
-' label design (BKprintgenral). Printing needs a printer (CUPS); the pages are kept in memory by the test.
+' label design (BKprintgenral). Printing needs a printer (CUPS): the labels are printed to CUPS-PDF, or kept in memory.
 Public Class QslPrintTests
     ' Station N0CALL registered. The print windows need a printer (their Load throws).
     Private Shared Sub Register()
@@ -72,9 +72,9 @@ Public Class QslPrintTests
     End Sub
 
     ' Runs click with the form's own print path: the Print dialog is answered OK and the pages are kept in memory.
-    Private Shared Function Pages(doc As PrintDocument, click As Action) As Integer
+    Private Shared Function Pages(doc As PrintDocument, click As Action, Optional preview As Boolean = True) As Integer
         Dim c As New PreviewPrintController()
-        doc.PrintController = c
+        If preview Then doc.PrintController = c
         Dim w As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler w.Tick, Sub()
                                Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Print")
@@ -84,6 +84,50 @@ Public Class QslPrintTests
         click()
         w.Stop()
         Return c.GetPreviewPageInfo().Length
+    End Function
+
+    ' Runs click with the form's own print path to the printer, CUPS-PDF, which writes the job to ~/PDF. Each page,
+    ' drawn at 100 dpi, is compared with the page as the form's preview draws it: the share of the preview's inked
+    ' 5-pixel cells that are inked (there or next to it) on paper.
+    Private Shared Function PrintedAsPreviewed(fm As Form, doc As PrintDocument, click As Action) As Double()
+        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir), {})
+        Pages(doc, click, False)
+        Dim pdf As String = Nothing, until = Now.AddSeconds(60)
+        While pdf Is Nothing AndAlso Now < until
+            Pump(500)
+            If Directory.Exists(dir) Then pdf = Directory.GetFiles(dir, "*.pdf").Except(before).FirstOrDefault()
+        End While
+        Pump(2000)
+        Dim png = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Process.Start(New ProcessStartInfo("pdftoppm", $"-r 100 -png ""{pdf}"" ""{png}""") With {.UseShellExecute = False}).WaitForExit()
+        Dim c As New PreviewPrintController()
+        doc.PrintController = c
+        fm.GetType().GetMethod("PrepareDataForPrint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fm, Nothing)
+        doc.Print()
+        Dim printed = Directory.GetFiles(Path.GetDirectoryName(png), Path.GetFileName(png) & "-*.png").OrderBy(Function(f) f).ToArray()
+        Assert.Equal(c.GetPreviewPageInfo().Length, printed.Length)
+        Return c.GetPreviewPageInfo().Select(Function(p, i) Likeness(New Drawing.Bitmap(p.Image), New Drawing.Bitmap(printed(i)))).ToArray()
+    End Function
+
+    Private Shared Function Likeness(preview As Drawing.Bitmap, paper As Drawing.Bitmap) As Double
+        Dim inked = Function(b As Drawing.Bitmap, x As Integer, y As Integer) As Boolean
+                        If x < 0 OrElse y < 0 OrElse x * 5 + 5 > b.Width OrElse y * 5 + 5 > b.Height Then Return False
+                        For i = 0 To 24
+                            Dim p = b.GetPixel(x * 5 + i Mod 5, y * 5 + i \ 5)
+                            If CInt(p.R) + p.G + p.B < 384 Then Return True
+                        Next
+                        Return False
+                    End Function
+        Dim total = 0, found = 0
+        For y = 0 To preview.Height \ 5 - 1
+            For x = 0 To preview.Width \ 5 - 1
+                If Not inked(preview, x, y) Then Continue For
+                total += 1
+                If Enumerable.Range(0, 9).Any(Function(n) inked(paper, x + n Mod 3 - 1, y + n \ 3 - 1)) Then found += 1
+            Next
+        Next
+        Return found / total
     End Function
 
     ' The labels the last print or preview was drawn from.
@@ -119,7 +163,7 @@ Public Class QslPrintTests
             fm.BtbDisplay.PerformClick()
             Assert.Equal(2, CInt(Db("SELECT COUNT(*) FROM BKprint WHERE omcall='DL1ABC' AND PSETNX='PSE QSL'")))
             Assert.Equal("2", fm.Label6.Text)
-            Assert.Equal(1, Pages(fm.PrintDocument1, AddressOf fm.goprint.PerformClick))
+            Assert.All(PrintedAsPreviewed(fm, fm.PrintDocument1, AddressOf fm.goprint.PerformClick), Sub(x) Assert.InRange(x, 0.9, 1))
             Dim sticker = Stickers(Of Omcall_UserControl)(fm).Single()
             Assert.Equal("Confirming QSO with DL1ABC", sticker.lbl_Title.Text)
             Assert.Equal(2, sticker.omCall_DataGridView.Rows.Count)
@@ -235,7 +279,7 @@ Public Class QslPrintTests
         Db("UPDATE DBN0CALL SET qsl_sent='N', qsl_sent_date=''")
         Dim old = FromMenu(Of BKprintold)(Function(m) m.RepeatPrintToolStripMenuItem)
         Assert.Equal(2, old.DataGridView1.Rows.Count)
-        Assert.Equal(1, Pages(old.PrintDocument1, AddressOf old.goprint.PerformClick))
+        Assert.All(PrintedAsPreviewed(old, old.PrintDocument1, AddressOf old.goprint.PerformClick), Sub(x) Assert.InRange(x, 0.9, 1))
         Assert.Equal(2, Stickers(Of Omcall_UserControl)(old).Single().omCall_DataGridView.Rows.Count)
         Assert.Equal(2, CInt(Db("SELECT COUNT(*) FROM DBN0CALL WHERE qsl_sent='Y' AND qsl_sent_date<>''")))
         old.Close()
@@ -255,7 +299,9 @@ Public Class QslPrintTests
         Pump()
         Assert.Equal({"Confirming QSO with N0CALL - 1", "Confirming QSO with N0CALL - 2", "Confirming QSO with DL0TEST"}, Stickers(Of Omcall_UserControlTest)(fm).Select(Function(s) s.lbl_Title.Text))
         Assert.Equal("Total Pages : 2", fm.lbl_TotalPages.Text)
-        Assert.Equal(2, Pages(fm.PrintDocument1, AddressOf fm.Button4.PerformClick))
+        Dim printed = PrintedAsPreviewed(fm, fm.PrintDocument1, AddressOf fm.Button4.PerformClick)
+        Assert.Equal(2, printed.Length)
+        Assert.All(printed, Sub(x) Assert.InRange(x, 0.9, 1))
         fm.Button3.PerformClick()
         Assert.Equal("1|600.0", Db("SELECT NUD_NumberOfRowsPerSticker||'|'||NUD_StickerHeight FROM infoN0CALL", "C:\BKHAMLOG\settings\infoN0CALL.s3db"))
         fm.Close()
