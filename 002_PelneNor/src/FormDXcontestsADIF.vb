@@ -90,6 +90,8 @@ Public Class FormDXcontestsADIF
 
                         End If
 
+                        ' The log keeps the frequency in kHz (the Cabrillo unit); ADIF's freq is in MHz.
+                        If x = 5 Then value = (Val(value) / 1000).ToString(Globalization.CultureInfo.InvariantCulture)
                         ' Each field is written as " <tag:length>value"; a mode of CW gives "
                         ' <mode:2>CW".
                         strReg &= String.Format(" <{0}:{1}>{2}", tags(x), Len(Convert.ToString(value)), Convert.ToString(value.ToString))

@@ -110,7 +110,7 @@ Public Class FormDXcontestsQSOLAST
         If Bands2.Text = "160M" And Modes.Text = "CW" Then
             FormworkDXcontest.rst_sent.Text = "599"
             FormworkDXcontest.rst_rcvd.Text = "599"
-            dedtmode = "1.8"
+            dedtmode = "1800"
         ElseIf Bands2.Text = "160M" And Modes.Text = "USB" Then
             FormworkDXcontest.rst_sent.Text = "59"
             FormworkDXcontest.rst_rcvd.Text = "59"
@@ -178,26 +178,26 @@ Public Class FormDXcontestsQSOLAST
     Private Sub Command8_Click(sender As Object, e As EventArgs) Handles Command8.Click
 
         If CallSign.Text = String.Empty Then Exit Sub
-        ' Band text maps to the MHz value stored in MHZ, e.g. "40M" gives "7". Any other text
+        ' Band text maps to the kHz value stored in MHZ, e.g. "40M" gives "7000". Any other text
         ' leaves dedtmode as the double-click set it, which is the band text itself.
         If Bands2.Text = "160M" Then
             dedtmode = "1.8"
             Bands2.Text = "160M"
         ElseIf Bands2.Text = "80M" Then
             Bands2.Text = "80M"
-            dedtmode = "3.5"
+            dedtmode = "3500"
         ElseIf Bands2.Text = "40M" Then
             Bands2.Text = "40M"
-            dedtmode = "7"
+            dedtmode = "7000"
         ElseIf Bands2.Text = "20M" Then
             Bands2.Text = "20M"
-            dedtmode = "14"
+            dedtmode = "14000"
         ElseIf Bands2.Text = "15M" Then
             Bands2.Text = "15M"
-            dedtmode = "21"
+            dedtmode = "21000"
         ElseIf Bands2.Text = "10M" Then
             Bands2.Text = "10M"
-            dedtmode = "28"
+            dedtmode = "28000"
         End If
         '-----------------------------------
         Using sqlcom = New SQLiteConnection

@@ -4,7 +4,8 @@ Imports System.Data.SQLite
 
 ''' <summary>
 ''' Lists one contest's contacts four at a time and edits or deletes the selected one. Opencontest
-''' picks both the file DB{Opencontest}.s3db and the DBSetting row whose score is lowered on delete.
+''' picks both the file DB{Opencontest}.s3db and the DBSetting row whose score is set, after a delete,
+''' to the one the log then gives.
 ''' </summary>
 Public Class FormDXcontestseditlast
     Public Property Opencontest As String
@@ -177,23 +178,23 @@ Public Class FormDXcontestseditlast
     End Sub
 
     ''' <summary>
-    ''' Fires only when the selection changes, so band text typed outside the list leaves MHz as it
-    ''' is.
+    ''' Fires only when the selection changes, so band text typed outside the list leaves the
+    ''' frequency as it is. The log keeps it in kHz, as the Cabrillo file needs it.
     ''' </summary>
     Private Sub TextBox8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TextBox8.SelectedIndexChanged
         If TextBox8.Text = "160M" Then
-            TextBox6.Text = "1.8"
+            TextBox6.Text = "1800"
         ElseIf TextBox8.Text = "80M" Then
-            TextBox6.Text = "3.5"
+            TextBox6.Text = "3500"
         ElseIf TextBox8.Text = "40M" Then
-            TextBox6.Text = "7"
+            TextBox6.Text = "7000"
         ElseIf TextBox8.Text = "20M" Then
-            TextBox6.Text = "14"
+            TextBox6.Text = "14000"
         ElseIf TextBox8.Text = "15M" Then
             TextBox8.Text = "15M"
-            TextBox6.Text = "21"
+            TextBox6.Text = "21000"
         ElseIf TextBox8.Text = "10M" Then
-            TextBox6.Text = "28"
+            TextBox6.Text = "28000"
         End If
     End Sub
     Public Sub Clear()
@@ -283,6 +284,7 @@ Public Class FormDXcontestseditlast
             query.Parameters.AddWithValue("@id", Val(TextBox1.Text))
             If conn.State <> ConnectionState.Open Then conn.Open()
             Dim recAffected As Integer = query.ExecuteNonQuery()
+            FormworkDXcontest.StoreScore(conn, Opencontest)
             conn.Close()
             If recAffected > 0 Then
                 Fill()

@@ -203,17 +203,9 @@ Partial Public Class FormworkDXcontest
                 cmd.Parameters.AddWithValue("@txttime", txttime.Text)
                 cmd.Parameters.AddWithValue("@inputmembre", If(Multi22.Visible AndAlso Multi22.Text = "TRC", "TRC", String.Empty))
                 cmd.ExecuteNonQuery()
-                Dim newScore As Integer = ContestScore(conn)
                 Dim upd As New SQLiteCommand("UPDATE DBqsos SET delm=@delm WHERE id=last_insert_rowid()", conn)
-                upd.Parameters.AddWithValue("@delm", newScore - oldScore)
+                upd.Parameters.AddWithValue("@delm", StoreScore(conn, bklogcontest) - oldScore)
                 upd.ExecuteNonQuery()
-                Using con As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
-                    Dim us As New SQLiteCommand("UPDATE DBSetting SET score=@score WHERE contestnyear=@contestnyear", con)
-                    us.Parameters.AddWithValue("@score", newScore)
-                    us.Parameters.AddWithValue("@contestnyear", bklogcontest)
-                    con.Open()
-                    us.ExecuteNonQuery()
-                End Using
             End Using
             sent_numberx = Exchange_s.Text
             opStart = Date.UtcNow
@@ -225,8 +217,22 @@ Partial Public Class FormworkDXcontest
         End Try
     End Sub
 
-    Private Function ContestScore(conn As SQLiteConnection) As Integer
+    Private Shared Function ContestScore(conn As SQLiteConnection) As Integer
         Return CInt(New SQLiteCommand("SELECT IFNULL(SUM(point),0) * IFNULL(SUM(multi1)+SUM(multi2)+SUM(multi3),0) FROM DBqsos", conn).ExecuteScalar())
+    End Function
+
+    ''' <summary>
+    ''' Stores the score the contest log on conn gives as the contest's score in DBSetting, and returns it.
+    ''' </summary>
+    Friend Shared Function StoreScore(conn As SQLiteConnection, contest As String) As Integer
+        StoreScore = ContestScore(conn)
+        Using con As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
+            Dim us As New SQLiteCommand("UPDATE DBSetting SET score=@score WHERE contestnyear=@contestnyear", con)
+            us.Parameters.AddWithValue("@score", StoreScore)
+            us.Parameters.AddWithValue("@contestnyear", contest)
+            con.Open()
+            us.ExecuteNonQuery()
+        End Using
     End Function
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
@@ -340,7 +346,26 @@ Partial Public Class FormworkDXcontest
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         Timer3.Stop()
         If qrzcqcomc = "Y" AndAlso qrzcqu.Trim.Length > 0 Then DoqrzcqLogin()
+        ' QRZ.com and HamQTH log in as in the QSO window, for the keys Countup and Countup2 send.
+        If Not CheckInternetConnection() Then Exit Sub
+        If username.Trim.Length > 0 Then LKey.Text = SessionKey(String.Format(My.Settings.QrzXmlUrl & "?username={0};password={1};agent=PELNENOR", username, password), "Key")
+        If hamqthu.Trim.Length > 0 Then Label17.Text = SessionKey($"{My.Settings.HamqthUrl}xml.php?u={hamqthu}&p={hamqthp}", "session_id")
     End Sub
+
+    ''' <summary>
+    ''' The session key of a callbook log-in: the element named key in the answer of url, or "" when there is none.
+    ''' </summary>
+    Private Shared Function SessionKey(url As String, key As String) As String
+        Try
+            Using reader As New Xml.XmlTextReader(url) With {.DtdProcessing = Xml.DtdProcessing.Ignore}
+                While reader.Read()
+                    If reader.NodeType = Xml.XmlNodeType.Element AndAlso reader.Name = key Then Return reader.ReadInnerXml()
+                End While
+            End Using
+        Catch ex As Exception
+        End Try
+        Return String.Empty
+    End Function
 
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         Timer4.Stop()
@@ -389,7 +414,8 @@ Partial Public Class FormworkDXcontest
     ''' <summary>
     ''' Points and the multiplier hints for the contests Timer2_Tick sends to bg7contest, in the
     ''' way of Checkstatus1/2: a multiplier is new when the log has no QSO with it on this band,
-    ''' by prefix for CQ WPX RTTY (as CQ WPX SSB/CW) and Oceania, by country otherwise, plus the CQ
+    ''' by prefix for CQ WPX RTTY (as CQ WPX SSB/CW) and Oceania, by country otherwise (in WAE a country
+    ''' on the other side of Europe's border), plus the CQ
     ''' zone in the received exchange for CQ WW RTTY (as CQ WW SSB/CW). Points follow the
     ''' contests' rules; an empty Points scores nothing.
     ''' </summary>
@@ -399,12 +425,14 @@ Partial Public Class FormworkDXcontest
         OMbands = bands.Text
         OMcountry = countryMEBox.Text
         Dim byPfx As Boolean = contestnx = "CQ WPX RTTY Contest" OrElse contestnx = "Oceania DX Contest SSB" OrElse contestnx = "Oceania DX Contest CW"
+        ' WAE: a European station's multipliers are the countries outside Europe, the others' the European ones.
+        Dim waeSameSide As Boolean = (contestnx = "Worked All Europe DX Contest SSB" OrElse contestnx = "Worked All Europe DX Contest CW") AndAlso (Continentx1 = "EU") = (OMContinent = "EU")
         Using DX As New SQLiteConnection(ContestPath)
             DX.Open()
             Using commandn As New SQLiteCommand(If(byPfx, "SELECT COUNT(*) FROM DBqsos WHERE PFX = @v AND Band = @Band", "SELECT COUNT(*) FROM DBqsos WHERE country = @v AND Band = @Band"), DX)
                 commandn.Parameters.AddWithValue("v", If(byPfx, Trim(OMPFX), OMcountry))
                 commandn.Parameters.AddWithValue("Band", OMbands)
-                If Convert.ToInt32(commandn.ExecuteScalar) <> 0 Then
+                If Convert.ToInt32(commandn.ExecuteScalar) <> 0 OrElse waeSameSide Then
                     Multi.Text = String.Empty
                 Else
                     Multi.Text = prfxBox.Text

@@ -33,6 +33,7 @@ Public Class ContestLogTests
 
     Private Shared Function Logged(ParamArray calls As String()) As Global.PelneNor.FormworkDXcontest
         Dim w = C.Open("CQ WW SSB Contest", "Germany", "DL", "14")
+        w.NumericUpDown1.Value = 14030000
         For Each k In calls
             C.Enter(w, k, "5")
             C.Save(w)
@@ -40,7 +41,8 @@ Public Class ContestLogTests
         Return w
     End Function
 
-    ' Five QSOs: two pages of four. K1ABC scored 6 (3 points, country and zone), each other 3 x 2 more: 30.
+    ' Five QSOs: two pages of four. K1ABC scored 6 (3 points, country and zone), each other 3 x 2 more: 30. Deleting
+    ' K1ABC takes its multipliers with it.
     <Fact>
     Public Sub EditPagesSearchesEditsAndDeletesWithTheScore()
         Logged("K1ABC", "K2XYZ", "K3AA", "K4BB", "K5CC")
@@ -59,15 +61,18 @@ Public Class ContestLogTests
         f.lst1.Items(0).Selected = True
         Assert.Equal("2", f.TextBox15.Text)
         f.TextBox2.Text = "K2XYY"
+        f.TextBox8.SelectedIndex = 2
         f.BEdit.PerformClick()
-        Assert.Equal(1L, C.Sql(C.contestDb, "SELECT COUNT(*) FROM DBqsos WHERE CALLop='K2XYY' AND id=2"))
-        f.btn_last.PerformClick()
+        Assert.Equal(1L, C.Sql(C.contestDb, "SELECT COUNT(*) FROM DBqsos WHERE CALLop='K2XYY' AND Band='40M' AND MHZ='7000' AND id=2"))
+        f.OPCallSignbk.Text = "K1"
+        f.BSearch.PerformClick()
         f.lst1.Items(0).Selected = True
         AnswerYes()
         f.BDelete.PerformClick()
         Assert.Contains("Deleted", Messages)
-        Assert.Equal(0L, C.Sql(C.contestDb, "SELECT COUNT(*) FROM DBqsos WHERE CALLop='K5CC'"))
-        Assert.Equal(24L, C.Sql("C:\BKHAMLOG\contest\N0CALL\DBDXContest.s3db", "SELECT score FROM DBSetting"))
+        Assert.Equal(0L, C.Sql(C.contestDb, "SELECT COUNT(*) FROM DBqsos WHERE CALLop='K1ABC'"))
+        ' The score the log now gives: 12 points and no multiplier.
+        Assert.Equal(0L, C.Sql("C:\BKHAMLOG\contest\N0CALL\DBDXContest.s3db", "SELECT score FROM DBSetting"))
     End Sub
 
     <Fact>
@@ -81,7 +86,7 @@ Public Class ContestLogTests
         Dim adi = File.ReadAllText("c.ADI")
         Assert.Contains("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:4>1.52", adi)
         Assert.Contains($"<CALL:5>K1ABC <qso_date:8>{Date.UtcNow:yyyyMMdd}", adi)
-        Assert.Contains("<band:3>20M", adi)
+        Assert.Contains("<band:3>20M <mode:2>CW <freq:5>14.03 <station_callsign:6>N0CALL", adi)
     End Sub
 
     <Fact>
@@ -102,7 +107,7 @@ Public Class ContestLogTests
         Assert.Contains("CATEGORY-OPERATOR: SINGLE-OP ", cbr)
         Assert.Contains("NAME: Max ", cbr)
         Assert.Contains("CLAIMED-SCORE: 6 ", cbr)
-        Assert.Contains(cbr, Function(l) l.StartsWith("QSO:") AndAlso l.Contains("N0CALL") AndAlso l.Contains("K1ABC"))
+        Assert.Contains(cbr, Function(l) l.StartsWith("QSO:   14030 ") AndAlso l.Contains("N0CALL") AndAlso l.Contains("K1ABC"))
         Assert.Equal("END-OF-LOG:", cbr.Last())
     End Sub
 

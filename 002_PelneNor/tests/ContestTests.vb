@@ -43,12 +43,13 @@ Public Class ContestTests
         End Using
     End Function
 
-    ' Station N0CALL in the given country, logged in through Login, then Contest ▸ NEW for the contest.
-    Friend Shared Function Open(contest As String, country As String, pfx As String, cqz As String) As Global.PelneNor.FormworkDXcontest
+    ' Station N0CALL in the given country (in Europe unless given, with more settings when given), logged in through
+    ' Login, then Contest ▸ NEW for the contest.
+    Friend Shared Function Open(contest As String, country As String, pfx As String, cqz As String, Optional continent As String = "EU", Optional more As String = "") As Global.PelneNor.FormworkDXcontest
         CloseMain()
         Register()
         Services.Start()
-        Sql(Info, $"UPDATE infoN0CALL SET OPContinent='EU', OPPRF='{pfx}', OPCountry='{country}', CQZone='{cqz}', ITUZone='28', dxcontest='no'")
+        Sql(Info, $"UPDATE infoN0CALL SET OPContinent='{continent}', OPPRF='{pfx}', OPCountry='{country}', CQZone='{cqz}', ITUZone='28'{more}")
         ' The program's splash screen, if the start test ran, is gone: Login's Load skips it.
         App.Application.SplashScreen = Nothing
         Forms.Login.Show()
@@ -158,6 +159,29 @@ Public Class ContestTests
         Save(w)
         Enter(w, "K1ABC", "5", "40M")
         Assert.Equal("DOUBLE", w.Label14.Text)
+    End Sub
+
+    ' WAE from the USA: Japan is on the same side of Europe's border, no point and no multiplier; Germany is both.
+    <Fact>
+    Public Sub WaeMultipliersAreCountriesAcrossEuropesBorder()
+        Dim w = Open("Worked All Europe DX Contest CW", "United States of America", "K", "5", "NA")
+        Enter(w, "JA1XYZ", "1")
+        Save(w)
+        Enter(w, "DL1ABC", "2")
+        Save(w)
+        Assert.Equal("0,1|0,1", Sql(contestDb, "SELECT group_concat(point)||'|'||group_concat(multi1) FROM DBqsos"))
+    End Sub
+
+    ' A call typed in the contest window is looked up at QRZ.com with the key of the window's own log-in.
+    <Fact>
+    Public Sub TypedCallIsLookedUpAtQrzCom()
+        Dim w = Open("CQ WW SSB Contest", "Germany", "DL", "14", more:=", qrzcomd='Y', usernameBox='N0CALL', passwordBox='secret'")
+        Enter(w, "N0TEST", "5")
+        Dim until = Date.Now.AddSeconds(10)
+        While w.Label11.Text <> "Mary Roe" AndAlso Date.Now < until
+            Pump(100)
+        End While
+        Assert.Equal("Mary Roe", w.Label11.Text)
     End Sub
 
     ' A serial exchange starts at the sent exchange set up in NEW and counts up with each QSO.
