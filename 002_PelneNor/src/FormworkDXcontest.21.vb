@@ -348,8 +348,8 @@ Partial Public Class FormworkDXcontest
         If qrzcqcomc = "Y" AndAlso qrzcqu.Trim.Length > 0 Then DoqrzcqLogin()
         ' QRZ.com and HamQTH log in as in the QSO window, for the keys Countup and Countup2 send.
         If Not CheckInternetConnection() Then Exit Sub
-        If username.Trim.Length > 0 Then LKey.Text = SessionKey(String.Format(My.Settings.QrzXmlUrl & "?username={0};password={1};agent=PELNENOR", username, password), "Key")
-        If hamqthu.Trim.Length > 0 Then Label17.Text = SessionKey($"{My.Settings.HamqthUrl}xml.php?u={hamqthu}&p={hamqthp}", "session_id")
+        If Trim(username) <> String.Empty Then LKey.Text = SessionKey(String.Format(My.Settings.QrzXmlUrl & "?username={0};password={1};agent=PELNENOR", username, password), "Key")
+        If Trim(hamqthu) <> String.Empty Then Label17.Text = SessionKey($"{My.Settings.HamqthUrl}xml.php?u={hamqthu}&p={hamqthp}", "session_id")
     End Sub
 
     ''' <summary>

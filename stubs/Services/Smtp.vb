@@ -1,6 +1,7 @@
 ' The mail servers: a sink on 127.0.0.1:587 that takes STARTTLS (a self-signed certificate made with openssl on the
 ' first start, and added to the user's Mono certificate store so that the program trusts it as a mail server's) and
-' any AUTH, and stores each mail it accepts as a file in <store>/mail.
+' any AUTH, and stores each mail it accepts as a file in <store>/mail. cert-sync leaves the user's store holding just the
+' certificates it is given, one a subject: it is given those already there too, and each certificate has its own subject.
 Imports System.Net.Sockets
 
 Module Smtp
@@ -8,7 +9,7 @@ Module Smtp
 
     Sub Start()
         If Not File.Exists(Path.Combine(Store, "smtp.pfx")) Then
-            Process.Start(New ProcessStartInfo("sh", "-c ""openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=127.0.0.1 -addext subjectAltName=IP:127.0.0.1 -keyout smtp.key -out smtp.crt 2>/dev/null && openssl pkcs12 -export -passout pass: -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -inkey smtp.key -in smtp.crt -out smtp.pfx && cert-sync --quiet --user smtp.crt""") With {.WorkingDirectory = Store, .UseShellExecute = False}).WaitForExit()
+            Process.Start(New ProcessStartInfo("sh", "-c ""openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=127.0.0.1/O=" & Guid.NewGuid().ToString("N") & " -addext subjectAltName=IP:127.0.0.1 -keyout smtp.key -out smtp.crt 2>/dev/null && openssl pkcs12 -export -passout pass: -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -inkey smtp.key -in smtp.crt -out smtp.pfx && (cat ${XDG_CONFIG_HOME:-$HOME/.config}/.mono/new-certs/Trust/* smtp.crt > trust.pem 2>/dev/null; cert-sync --quiet --user trust.pem)""") With {.WorkingDirectory = Store, .UseShellExecute = False}).WaitForExit()
         End If
         Cert = New Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(Store, "smtp.pfx"), "")
         Dim l As New TcpListener(Net.IPAddress.Loopback, 587)
