@@ -110,7 +110,7 @@ Public Class FormDXcontestsQSOLAST
         If Bands2.Text = "160M" And Modes.Text = "CW" Then
             FormworkDXcontest.rst_sent.Text = "599"
             FormworkDXcontest.rst_rcvd.Text = "599"
-            dedtmode = "1800"
+            dedtmode = "1.8"
         ElseIf Bands2.Text = "160M" And Modes.Text = "USB" Then
             FormworkDXcontest.rst_sent.Text = "59"
             FormworkDXcontest.rst_rcvd.Text = "59"
@@ -181,7 +181,7 @@ Public Class FormDXcontestsQSOLAST
         ' Band text maps to the kHz value stored in MHZ, e.g. "40M" gives "7000". Any other text
         ' leaves dedtmode as the double-click set it, which is the band text itself.
         If Bands2.Text = "160M" Then
-            dedtmode = "1.8"
+            dedtmode = "1800"
             Bands2.Text = "160M"
         ElseIf Bands2.Text = "80M" Then
             Bands2.Text = "80M"

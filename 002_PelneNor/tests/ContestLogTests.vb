@@ -75,6 +75,18 @@ Public Class ContestLogTests
         Assert.Equal(0L, C.Sql("C:\BKHAMLOG\contest\N0CALL\DBDXContest.s3db", "SELECT score FROM DBSetting"))
     End Sub
 
+    ' The contest window's list of the QSOs with the typed call edits the one double-clicked: the band's frequency in kHz.
+    <Fact>
+    Public Sub LastQsosListEditsTheBandInKHz()
+        Dim w = Logged("K1ABC")
+        C.Enter(w, "K1A")
+        Dim q = Forms.FormDXcontestsQSOLAST
+        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(q.DataGridView1, {New DataGridViewCellEventArgs(1, 0)})
+        q.Bands2.Text = "160M"
+        q.Command8.PerformClick()
+        Assert.Equal(1L, C.Sql(C.contestDb, "SELECT COUNT(*) FROM DBqsos WHERE CALLop='K1ABC' AND Band='160M' AND MHZ='1800'"))
+    End Sub
+
     <Fact>
     Public Sub AdifExportWritesTheContestLog()
         Logged("K1ABC")
