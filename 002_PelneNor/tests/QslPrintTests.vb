@@ -91,12 +91,12 @@ Public Class QslPrintTests
     ' 5-pixel cells that are inked (there or next to it) on paper.
     Private Shared Function PrintedAsPreviewed(fm As Form, doc As PrintDocument, click As Action) As Double()
         Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir), {})
+        Dim since = Now
         Pages(doc, click, False)
         Dim pdf As String = Nothing, until = Now.AddSeconds(60)
         While pdf Is Nothing AndAlso Now < until
             Pump(500)
-            If Directory.Exists(dir) Then pdf = Directory.GetFiles(dir, "*.pdf").Except(before).FirstOrDefault()
+            If Directory.Exists(dir) Then pdf = Directory.GetFiles(dir, "*.pdf").FirstOrDefault(Function(f) File.GetLastWriteTime(f) >= since)
         End While
         Pump(2000)
         Dim png = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
