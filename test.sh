@@ -15,6 +15,7 @@ for attempt in 1 2; do
   rc=$?
   if [ -f "$out/results.xml" ] || [ $rc = 124 ] || [ $rc = 137 ]; then break; fi
   echo "test run $attempt ended with no results (exit $rc)"
+  sleep 60 # the stand-ins' fixed ports (mail 587, cluster 7300) free again
 done
 set -e
 python3 - "$out/results.xml" <<'PY'
