@@ -72,9 +72,15 @@ Public Class QslPrintTests
     End Sub
 
     ' Runs click with the form's own print path: the Print dialog is answered OK and the pages are kept in memory.
-    Private Shared Function Pages(doc As PrintDocument, click As Action, Optional preview As Boolean = True) As Integer
+    Private Shared Function Pages(doc As PrintDocument, click As Action) As Integer
         Dim c As New PreviewPrintController()
-        If preview Then doc.PrintController = c
+        doc.PrintController = c
+        AnsweringPrintDialog(click)
+        Return c.GetPreviewPageInfo().Length
+    End Function
+
+    ' Runs click, answering the Print dialog it shows with OK.
+    Private Shared Sub AnsweringPrintDialog(click As Action)
         Dim w As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler w.Tick, Sub()
                                Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Print")
@@ -83,8 +89,7 @@ Public Class QslPrintTests
         w.Start()
         click()
         w.Stop()
-        Return c.GetPreviewPageInfo().Length
-    End Function
+    End Sub
 
     ' Runs click with the form's own print path to the printer, CUPS-PDF, which writes the job to ~/PDF. Each page,
     ' drawn at 100 dpi, is compared with the page as the form's preview draws it: the share of the preview's inked
@@ -92,7 +97,7 @@ Public Class QslPrintTests
     Private Shared Function PrintedAsPreviewed(fm As Form, doc As PrintDocument, click As Action) As Double()
         Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim since = Now
-        Pages(doc, click, False)
+        AnsweringPrintDialog(click)
         Dim pdf As String = Nothing, until = Now.AddSeconds(60)
         While pdf Is Nothing AndAlso Now < until
             Pump(500)
