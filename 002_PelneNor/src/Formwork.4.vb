@@ -59,9 +59,10 @@ Partial Public Class Formwork
             If NumericUpDown1.Text.Length = "6" Then
                 NumericUpDown1.Text = Val(NumericUpDown1.Text * 1000)
             End If
-            ' Zero falls back to the last saved frequency.
-            If NumericUpDown1.Text = "0" Then
-                NumericUpDown1.Text = My.Settings.SFRQS
+            ' Zero falls back to the last saved frequency. It is read and set as the value: the text follows a value
+            ' only after this event, and Mono leaves the value behind a text that code sets.
+            If NumericUpDown1.Value = 0 Then
+                NumericUpDown1.Value = My.Settings.SFRQS
             End If
             frmDXspot.DXfreq.Text = NumericUpDown1.Text
             ' Band edges are in Hz and half-open: the lower edge belongs to the band, the upper

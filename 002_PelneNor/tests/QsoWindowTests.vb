@@ -124,13 +124,21 @@ Public Class QsoWindowTests
         Assert.Equal("eQSL AG Member |Federal Republic of Germany", w.Label19.Text & "|" & i.country.Text)
     End Sub
 
-    ' With OmniRig on, the window follows the rig's frequency and mode, and sets them on the rig.
+    ' With OmniRig on, the window follows the rig's frequency and mode, and sets them on the rig. A rig that reads
+    ' 0 Hz (untuned, or off) leaves the last saved frequency in place.
     <Fact>
     Public Sub FollowsAndSetsTheRig()
         Station()
         Sql(Info, "UPDATE infoN0CALL SET OmniRig='Y'")
         P.My.MySettings.Default.RIG1 = "Y"
-        Dim w = Work(), rig = CreateObject("OmniRig.OmniRigX").Rig1
+        P.My.MySettings.Default.SFRQS = "7100000"
+        Dim rig = CreateObject("OmniRig.OmniRigX").Rig1
+        rig.SetSimplexMode(0)
+        Dim w = Work()
+        Assert.Equal("7100000|40M", w.NumericUpDown1.Value & "|" & w.bands.Text)
+        w.bands.Text = "20M"
+        w.ComboBox1.Text = "CW_U"
+        Assert.Equal("14200000|20M|14200000", String.Join("|", w.NumericUpDown1.Value, w.bands.Text, P.My.MySettings.Default.SFRQS))
         rig.SetSimplexMode(7074000)
         rig.Mode = &H800000
         Assert.Equal("7074000|40M|CW_U|CW", String.Join("|", w.NumericUpDown1.Value, w.bands.Text, w.ComboBox1.Text, w.Label3.Text))
