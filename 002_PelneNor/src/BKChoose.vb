@@ -16,8 +16,8 @@ Public Class BKChoose
     Private Sub ChkRTTY_CheckedChanged(sender As Object, e As EventArgs) Handles chkRTTY.CheckedChanged
         Try
             If chkRTTY.Checked = True Then
-                ' Unchecking chkPSK raises its CheckedChanged, which shows the PSK menu even on
-                ' uncheck.
+                ' Unchecking chkPSK raises its CheckedChanged, which shows the PSK menu only on
+                ' check.
                 chkPSK.Checked = False
                 chkCW.Checked = False
                 My.Settings.BKChoose = "RTTY"
@@ -53,7 +53,7 @@ Public Class BKChoose
         Try
             ' This only opens the menu and saves nothing. The PSK speed is stored by the menu
             ' items.
-            ContextMenuStrip1.Show(chkPSK, 0, 0)
+            If chkPSK.Checked = True Then ContextMenuStrip1.Show(chkPSK, 0, 0)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
