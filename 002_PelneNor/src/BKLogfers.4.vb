@@ -324,7 +324,7 @@ Partial Public Class BKLogfers
             Catch ex As Exception
                 If ex.HResult = -2147467259 Then
 
-                    My.Settings.updatedtable = 1
+                    My.Settings.updatedtable1 = 1
                     My.Settings.Save()
                 End If
 
@@ -341,7 +341,7 @@ Partial Public Class BKLogfers
             Catch ex As Exception
                 If ex.HResult = -2147467259 Then
 
-                    My.Settings.updatedtable = 1
+                    My.Settings.updatedtable1 = 1
                     My.Settings.Save()
                 End If
 
@@ -357,7 +357,7 @@ Partial Public Class BKLogfers
             Catch ex As Exception
                 If ex.HResult = -2147467259 Then
 
-                    My.Settings.updatedtable = 1
+                    My.Settings.updatedtable1 = 1
                     My.Settings.Save()
                 End If
 
@@ -383,7 +383,7 @@ Partial Public Class BKLogfers
                 cmd90.ExecuteNonQuery()
             Catch ex As Exception
                 If ex.HResult = -2147467259 Then
-                    My.Settings.updatedtable = 1
+                    My.Settings.updatedtable1 = 1
                     My.Settings.Save()
                 End If
             End Try
