@@ -252,9 +252,9 @@ Partial Public Class BKLogfers
             ' regional settings are. This keeps the text comparable with df, which is written the
             ' same way below.
             Dim sdaydb As String = DateTime.Now.ToString("yyyy/MM/dd", CultureInfo.GetCultureInfo("en-US"))
-            ' A backup runs only when today's date equals the stored due date df exactly. A start
-            ' on a later day does not match, so no backup runs.
-            If df = CStr(sdaydb) Then
+            ' A backup runs when a stored due date df is set and today is on or after it. A start
+            ' on a later day still runs the missed backup.
+            If df <> String.Empty AndAlso String.CompareOrdinal(df, CStr(sdaydb)) <= 0 Then
                 Dim BCfolder As String = $"{tf}\BKHAMLOG\{Backupdate}"
                 If Not System.IO.Directory.Exists(BCfolder) Then
                     System.IO.Directory.CreateDirectory(BCfolder)
@@ -479,23 +479,23 @@ Partial Public Class BKLogfers
                 Exit Sub
 
             End If
-            ' The tray icon is disposed before the question is asked, so it is gone even when the
-            ' answer is No.
-            MyAppNotifyIcon.Dispose()
+            ' The tray icon is disposed only after the exit is confirmed.
             Dim Q As String
             Q = MsgBox("Are you sure you want to exit?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Thanking You")
             If Q = vbYes Then
+                MyAppNotifyIcon.Dispose()
                 FormDXclustbk.Button3.PerformClick()
                 Login.Close()
                 BKChoose.Close()
+                ' Me.Close() runs BKLogfers_FormClosing, which kills the process, so the cleanup
+                ' comes first.
+                If File.Exists("C:\BKHAMLOG\form.jpg") Then
+                    File.Delete("C:\BKHAMLOG\form.jpg")
+                End If
                 Me.Close()
 
                 Dim currentProcess As Process = Process.GetCurrentProcess()
                 currentProcess.Kill()
-
-                If File.Exists("C:\BKHAMLOG\form.jpg") Then
-                    File.Delete("C:\BKHAMLOG\form.jpg")
-                End If
             End If
 
         Catch ex As Exception

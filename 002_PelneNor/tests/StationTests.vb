@@ -34,11 +34,11 @@ Public Class StationTests
     End Sub
 
     ' Logging in remembers the choice and opens the main window, whose start-up migrates an older settings table,
-    ' purges empty log rows, runs the backup that is due, restores the panels and shows the version.
+    ' purges empty log rows, runs the backup that fell due on an earlier day, restores the panels and shows the version.
     <Fact>
     Public Sub LogInStartsMainWindow()
         RegisterCall("N0CALL")
-        Q("settings\infoN0CALL", "UPDATE infoN0CALL SET df=strftime('%Y/%m/%d','now','localtime'), dt='Day'")
+        Q("settings\infoN0CALL", "UPDATE infoN0CALL SET df=strftime('%Y/%m/%d','now','localtime','-1 day'), dt='Day'")
         ' An older settings table, without the WSJT-X folder.
         Dim cols = Q("settings\infoN0CALL", "SELECT group_concat(name) FROM pragma_table_info('infoN0CALL') WHERE name<>'WSJTPath'")
         Q("settings\infoN0CALL", "CREATE TABLE t AS SELECT " & cols & " FROM infoN0CALL; DROP TABLE infoN0CALL; ALTER TABLE t RENAME TO infoN0CALL")
