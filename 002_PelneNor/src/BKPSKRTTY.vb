@@ -371,6 +371,7 @@ Public Class BKPSKRTTY
                     ElseIf dxcontestx = "no" Then
                         My.Forms.Formwork.Button2.PerformClick()
                     End If
+                    tmpStr = String.Empty
             End Select
             MMVARI.SendText(tmpStr)
             index = index + 1
@@ -876,6 +877,9 @@ Public Class BKPSKRTTY
                 dxcontestx = readeri("dxcontest").ToString()
                 portChoice = readeri("pttport").ToString()
             End While
+            readeri.Close()
+            cmdinfo.Dispose()
+            coninfo.Close()
         End If
         XMMVView.wType = 1
         ' This must be set before any draw event, because OnDrawFFT and OnDrawWave pass it to
@@ -884,8 +888,8 @@ Public Class BKPSKRTTY
         Me.Text = "PELNENOR"
         ' The fonts are rebuilt with the control's default charset before GdiCharSet is read back
         ' into wCharset(0), so the two agree.
-        RxWindow.Font = New Font(RxWindow.Font.Style, Me.Font.Size, Me.Font.Style, Me.Font.Unit, MMVARI.wDefaultCharset)
-        TxWindow.Font = New Font(TxWindow.Font.Style, Me.Font.Size, Me.Font.Style, Me.Font.Unit, MMVARI.wDefaultCharset)
+        RxWindow.Font = New Font(RxWindow.Font.FontFamily, Me.Font.Size, Me.Font.Style, Me.Font.Unit, MMVARI.wDefaultCharset)
+        TxWindow.Font = New Font(TxWindow.Font.FontFamily, Me.Font.Size, Me.Font.Style, Me.Font.Unit, MMVARI.wDefaultCharset)
         ' HSW_ValueChanged ignores changes made before the control is created, so the designer's
         ' initial width is applied here.
         XMMVView.wWidthFreq = HSW.Value
