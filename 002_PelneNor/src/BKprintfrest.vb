@@ -132,6 +132,7 @@ Public Class BKprintfrest
         ' made since then.
         cmd.CommandText = "DELETE FROM BKprintok"
         cmd.ExecuteNonQuery()
+        cn.Close()
         Application.DoEvents()
         BtbDisplay.Enabled = True
         calls.Text = String.Empty
@@ -155,9 +156,6 @@ Public Class BKprintfrest
         ' With OriginAtMargins, drawing coordinates in PrintPage start at the top-left margin
         ' corner.
         PrintDocument1.OriginAtMargins = True
-
-        PrintDocument1.DefaultPageSettings.Margins = _
-            New Margins(leftx.Value, BottomX.Value, topx.Value, RightX.Value)
 
         ' Picks the printer's A4 entry by RawKind. If the printer lists none, FirstOrDefault
         ' yields Nothing.
@@ -236,7 +234,12 @@ Public Class BKprintfrest
 
 
             End While
+            myReader1.Close()
+            cn1.Close()
         End If
+
+        PrintDocument1.DefaultPageSettings.Margins = _
+            New Margins(leftx.Value, RightX.Value, topx.Value, BottomX.Value)
 
         ' DateTimeOffset(Now) carries the local offset, so ToUniversalTime gives the UTC date,
         ' which can be a day off the local one. The "/" in the format is the culture's date
@@ -286,6 +289,8 @@ Public Class BKprintfrest
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrepareDataForPrint()
             PrintDocument1.Print()
+        Else
+            Exit Sub
         End If
 
 
@@ -788,7 +793,7 @@ Public Class BKprintfrest
             Else
                 If omcall_List.Contains(omcalldr.swl) Then Continue For
                 omcall_List.Add(omcalldr.swl)
-                omcall_rows = QsoDataSet1.BKprint.Select(String.Format("swl='{0}'", omcalldr.swl))
+                omcall_rows = QsoDataSet1.BKprint.Select(String.Format("swl='{0}'", omcalldr.swl.Replace("'", "''")))
             End If
 
             If omcall_rows.Count > Numberofrowspersticker Then
@@ -822,6 +827,7 @@ Public Class BKprintfrest
                                 }
                 ctrl.lbl_Title.Font = TitleFontDialog.Font
                 ctrl.lbl_Title.Text &= omcalldr.omcall
+                ctrl.omCall_DataGridView.DefaultCellStyle.Font = StickerFontDialog.Font
 
                 For Each omcallrow In omcall_rows
                     ctrl.AddPrintqsoRow(omcallrow)
@@ -831,6 +837,10 @@ Public Class BKprintfrest
         Next
 
         'Preparing the Controls to draw
+        If FLPanel IsNot Nothing Then
+            Controls.Remove(FLPanel)
+            FLPanel.Dispose()
+        End If
         FLPanel = New Panel With {
         .Left = -1000,
         .Top = -1000
@@ -977,6 +987,7 @@ Public Class BKprintfrest
         cmd = cn.CreateCommand()
         cmd.CommandText = "DELETE FROM BKprintok"
         cmd.ExecuteNonQuery()
+        cn.Close()
         Application.DoEvents()
         Button1.Enabled = True
         Label1.Text = String.Empty
@@ -1154,6 +1165,7 @@ Public Class BKprintfrest
         cmd = cn.CreateCommand()
         cmd.CommandText = "DELETE FROM BKprint"
         cmd.ExecuteNonQuery()
+        cn.Close()
         Application.DoEvents()
     End Sub
 End Class

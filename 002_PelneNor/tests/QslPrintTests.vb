@@ -79,12 +79,12 @@ Public Class QslPrintTests
         Return c.GetPreviewPageInfo().Length
     End Function
 
-    ' Runs click, answering the Print dialog it shows with OK.
-    Private Shared Sub AnsweringPrintDialog(click As Action)
+    ' Runs click, answering the Print dialog it shows with OK, or with the given button.
+    Private Shared Sub AnsweringPrintDialog(click As Action, Optional answer As String = "OK")
         Dim w As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler w.Tick, Sub()
                                Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Print")
-                               If d IsNot Nothing Then d.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                               If d IsNot Nothing Then d.Controls.OfType(Of Button).First(Function(b) b.Text = answer).PerformClick()
                            End Sub
         w.Start()
         click()
@@ -168,6 +168,9 @@ Public Class QslPrintTests
             fm.BtbDisplay.PerformClick()
             Assert.Equal(2, CInt(Db("SELECT COUNT(*) FROM BKprint WHERE omcall='DL1ABC' AND PSETNX='PSE QSL'")))
             Assert.Equal("2", fm.Label6.Text)
+            ' A cancelled print marks nothing as sent.
+            AnsweringPrintDialog(AddressOf fm.goprint.PerformClick, "Cancel")
+            Assert.Equal(0, CInt(Db("SELECT COUNT(*) FROM DBN0CALL WHERE qsl_sent='Y'")))
             Assert.All(PrintedAsPreviewed(fm, fm.PrintDocument1, AddressOf fm.goprint.PerformClick), Sub(x) Assert.InRange(x, 0.9, 1))
             Dim sticker = Stickers(Of Omcall_UserControl)(fm).Single()
             Assert.Equal("Confirming QSO with DL1ABC", sticker.lbl_Title.Text)
