@@ -3,11 +3,11 @@ Public Class Fontsize_wqso
 
     Private Sub Fontsizecb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles fontsizecb.SelectedIndexChanged
         Dim xt As Integer
-        ' If parsing fails, xt becomes 0; the return value is not checked.
-        Integer.TryParse(fontsizecb.Text, xt)
+        ' If parsing fails or the size is not positive, nothing is changed.
+        If Not Integer.TryParse(fontsizecb.Text, xt) OrElse xt <= 0 Then Return
         WORKQSO.DataGridView1.AlternatingRowsDefaultCellStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", xt, System.Drawing.FontStyle.Bold)
         WORKQSO.DataGridView1.RowsDefaultCellStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", xt, System.Drawing.FontStyle.Bold)
-        ' Saved on every selection change, right after the grid is updated.
+        ' Saved on every valid selection change, right after the grid is updated.
         My.Settings.wqsoFontZ = xt
         My.Settings.Save()
     End Sub
