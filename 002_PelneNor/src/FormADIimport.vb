@@ -40,6 +40,8 @@ Public Class FormADIimport
         FormDXclustbk.Button3.PerformClick()
 
         ProgressBar1.Maximum = ms.Count - 1
+        Button2.Enabled = False
+        Try
         If Not (con.State = ConnectionState.Open) Then con.Open()
         Dim i As Integer = 0
         Using trans = con.BeginTransaction()
@@ -74,7 +76,10 @@ Public Class FormADIimport
         If Not Formwork.Bg10.IsBusy = True Then
             Formwork.Bg10.RunWorkerAsync()
         End If
-        con.Close()
+        Finally
+            con.Close()
+            Button2.Enabled = True
+        End Try
 
         'PUT IN CLUSTER
         If CheckInternetConnection() = True Then
@@ -151,7 +156,7 @@ Public Class FormADIimport
         Dim CoordW As String = String.Empty
         Dim Pfx As PrefixInfo
 
-        CallParser.Callsign = Strings.Left(Trim(CallOperator), 3)
+        CallParser.Callsign = Trim(CallOperator)
 
         For Nummm = 0 To CallParser.HitCount - 1
             Pfx = CallParser(Nummm)
