@@ -44,7 +44,7 @@ Public Class FormAUTOUDATAB
         ' Without this check, opening a missing file would create an empty database with no info
         ' table. When the file is absent, the worker goes straight to reporting 1000.
         If File.Exists(dxleftfile) = True Then
-            Dim conn As New SQLiteConnection
+            Using conn As New SQLiteConnection
             conn.ConnectionString = String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", strcallbk)
             If (Not conn.State = ConnectionState.Open) Then conn.Open()
             ' Double quotes are doubled so the callsign can sit inside the quoted table name. For
@@ -623,8 +623,9 @@ Public Class FormAUTOUDATAB
                 End If
             End Try
             ' An exception outside the per-column Try blocks ends DoWork before this line, and the
-            ' connection is left as it was.
+            ' Using block then releases the connection.
             conn.Close()
+            End Using
         End If
         End If
         ' Maximum is set here on the worker thread, which works only because Load turned off the
@@ -645,10 +646,16 @@ Public Class FormAUTOUDATAB
     End Sub
     ''' <summary>
     ''' Only this worker's completion closes the form. Nothing here waits for BackgroundWorker2,
-    ''' which has no completion handler. e.Error is not read, so an exception in DoWork still ends
-    ''' in "DONE!".
+    ''' which has no completion handler. An exception in DoWork is shown instead of "DONE!".
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            lblStatus.Text = e.Error.Message
+            Me.Cursor = Cursors.Default
+            MsgBox(e.Error.Message)
+            Me.Close()
+            Return
+        End If
         'When processing finially completes, notify the user.
         lblStatus.Text = "DONE!"
         Me.Cursor = Cursors.Default
@@ -669,7 +676,7 @@ Public Class FormAUTOUDATAB
         ' it to 1 again.
         If My.Settings.updatedtable2 = "1" Then Exit Sub
 
-        Dim conn As New SQLiteConnection
+        Using conn As New SQLiteConnection
         ' Unlike the first worker, this path is not checked with File.Exists. If the file is
         ' missing, opening creates an empty database and both ALTERs fail inside their Try blocks.
         conn.ConnectionString = String.Format("Data Source=  C:\BKHAMLOG\DB{0}.s3db", strcallbk)
@@ -705,6 +712,7 @@ Public Class FormAUTOUDATAB
             End If
         End Try
         conn.Close()
+        End Using
     End Sub
  
 End Class
