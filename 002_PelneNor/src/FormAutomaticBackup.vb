@@ -33,6 +33,10 @@ Public Class FormAutomaticBackup
                 df = scm3("df").ToString
                 Dt1 = scm3("dt").ToString
             End While
+            scm3.Close()
+            cmd3.Dispose()
+            cnn3.Close()
+            cnn3.Dispose()
             Label2.Text = String.Format("Next backup on : {0}  ", df)
         End If
         ' The folder BKLogfers copies the backups into. This also runs when the database file is
