@@ -43,6 +43,10 @@ Public Class Formcheck
         Me.Close()
     End Sub
 
+    Private Sub Formcheck_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        cn.Close()
+    End Sub
+
     Private Sub AddData(i As Integer)
         Debug.Print(String.Format("{0} | Start Add :{1:mm:ssss}", i, Now))
         Button3.Enabled = False
@@ -50,8 +54,8 @@ Public Class Formcheck
         Dim prefixinfo As CallPars.PrefixInfo
         Dim StrPRefix As String = String.Empty
         Dim tstr As String = String.Empty
-        ' Only the first three characters of the callsign go to the parser.
-        CallParser.Callsign = Strings.Left(DataGridView1.Rows(i).Cells(0).Value, 3)
+        ' The whole callsign goes to the parser.
+        CallParser.Callsign = Convert.ToString(DataGridView1.Rows(i).Cells(0).Value)
         For IntPrefix = 0 To CallParser.HitCount - 1
             prefixinfo = CallParser(IntPrefix)
             tstr = String.Format("{0}Lat={1}  Lon={2}    Prefix={3}    Territory={4} / Province={5} / City={6}{7}", tstr, prefixinfo.Latitude, prefixinfo.Longitude, prefixinfo.Prefix, prefixinfo.Territory, prefixinfo.Province, prefixinfo.City, vbNewLine)
