@@ -26,11 +26,11 @@ Public Class FormDXCLUCOLORS
             Panel26.BackColor = Color.FromName(My.Settings.mycallclster)
             ComboBox9.Text = My.Settings.DXWatchcls
             Panel27.BackColor = Color.FromName(My.Settings.DXWatchcls)
-            ComboBox7.Text = My.Settings.nb
+            ComboBox7.Text = My.Settings.nbm
             Panel22.BackColor = Color.FromName(My.Settings.nb)
             ComboBox6.Text = My.Settings.nc
             Panel23.BackColor = Color.FromName(My.Settings.nc)
-            ComboBox5.Text = My.Settings.nbm
+            ComboBox5.Text = My.Settings.nb
             Panel24.BackColor = Color.FromName(My.Settings.nbm)
             cmbboxClr.Text = My.Settings.nm
             Panel25.BackColor = Color.FromName(My.Settings.nm)
@@ -75,6 +75,8 @@ Public Class FormDXCLUCOLORS
                 ' With ItemHeight 20 the swatch is 10 px high and starts 5 px below the top; the
                 ' first 110 px are left for the name.
                 g.FillRectangle(br, r.X + 110, r.Y + 5, r.Width - 10, r.Height - 10)
+                ft.Dispose()
+                br.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -94,6 +96,8 @@ Public Class FormDXCLUCOLORS
                 Dim br As Brush = New SolidBrush(col)
                 g.DrawString(clrName, ft, Brushes.Black, r.X, r.Top)
                 g.FillRectangle(br, r.X + 110, r.Y + 5, r.Width - 10, r.Height - 10)
+                ft.Dispose()
+                br.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -113,6 +117,8 @@ Public Class FormDXCLUCOLORS
                 Dim br As Brush = New SolidBrush(col)
                 g.DrawString(clrName, ft, Brushes.Black, r.X, r.Top)
                 g.FillRectangle(br, r.X + 110, r.Y + 5, r.Width - 10, r.Height - 10)
+                ft.Dispose()
+                br.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -132,6 +138,8 @@ Public Class FormDXCLUCOLORS
                 Dim br As Brush = New SolidBrush(col)
                 g.DrawString(clrName, ft, Brushes.Black, r.X, r.Top)
                 g.FillRectangle(br, r.X + 110, r.Y + 5, r.Width - 10, r.Height - 10)
+                ft.Dispose()
+                br.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -151,6 +159,8 @@ Public Class FormDXCLUCOLORS
                 Dim br As Brush = New SolidBrush(col)
                 g.DrawString(clrName, ft, Brushes.Black, r.X, r.Top)
                 g.FillRectangle(br, r.X + 110, r.Y + 5, r.Width - 10, r.Height - 10)
+                ft.Dispose()
+                br.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -170,6 +180,8 @@ Public Class FormDXCLUCOLORS
                 Dim br As Brush = New SolidBrush(col)
                 g.DrawString(clrName, ft, Brushes.Black, r.X, r.Top)
                 g.FillRectangle(br, r.X + 110, r.Y + 5, r.Width - 10, r.Height - 10)
+                ft.Dispose()
+                br.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
