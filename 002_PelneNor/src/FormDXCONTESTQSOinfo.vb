@@ -33,13 +33,14 @@ Public Class FormDXCONTESTQSOinfo
         If Not File.Exists(strPath) Then Exit Sub
         Using cmd As New SQLiteCommand("SELECT * FROM info" & strcallbk & " ORDER BY id", Con1)
             If Con1.State <> ConnectionState.Open Then Con1.Open()
-            Dim mdr = cmd.ExecuteReader
-            ' Every row is read, so the last row by id supplies the coordinates.
-            While mdr.Read
-                OPLatitude = mdr("OPLatitude").ToString
-                OPLongitude = mdr("OPLongitude").ToString
-            End While
-            mdr.Close()
+            Using mdr = cmd.ExecuteReader
+                ' Every row is read, so the last row by id supplies the coordinates.
+                While mdr.Read
+                    OPLatitude = mdr("OPLatitude").ToString
+                    OPLongitude = mdr("OPLongitude").ToString
+                End While
+            End Using
+            Con1.Close()
         End Using
     End Sub
 
@@ -52,9 +53,15 @@ Public Class FormDXCONTESTQSOinfo
     End Sub
 
     Private Function Qsoominfwwww2() As String
-        ' On an error, execution resumes at the next statement, so the fields can keep values from
-        ' an earlier lookup.
+        ' On an error, execution resumes at the next statement; the fields are cleared first so
+        ' they hold no values from an earlier lookup.
         On Error Resume Next
+        BandLabel10 = String.Empty
+        UTCLabel10 = String.Empty
+        timeutcaddc = String.Empty
+        CALLopLabel5 = String.Empty
+        rcvd_rstLabel6 = String.Empty
+        rcvd_numberLabel8 = String.Empty
         Using Con1 = New SQLiteConnection($"Data Source= C:\BKHAMLOG\contest\{strcallbk}\DB{bklogcontest}.s3db")
             ' The text is used as a LIKE pattern, so % and _ act as wildcards. Only the newest row
             ' by id is returned.
@@ -163,7 +170,7 @@ Public Class FormDXCONTESTQSOinfo
             GG = Math.Atan(Math.Sqrt(1 - HH * HH) / HH) + PI / 2 * (1 - Math.Sign(HH))
             H9 = (Math.Sin(Lr) - HH * Math.Sin(Lt)) / Math.Sin(GG) / Math.Cos(Lt)
             If H9 < -0.9999999 Then
-                H9 = Math.Atan(PI / 2 * (1 - Math.Sign(H9)))
+                H9 = PI / 2 * (1 - Math.Sign(H9))
             Else
                 H9 = Math.Atan(Math.Sqrt(1 - H9 * H9) / H9) + PI / 2 * (1 - Math.Sign(H9))
             End If
