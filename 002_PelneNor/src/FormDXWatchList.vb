@@ -57,21 +57,23 @@ Public Class FormDXWatchList
                 Exit Sub
             End If
 
-            Dim connection As New SQLite.SQLiteConnection
+            Using connection As New SQLite.SQLiteConnection
             connection.ConnectionString = "Data Source= C:\bklogdata\PelneNorData.s3db"
 
             If connection.State <> ConnectionState.Open Then
                 connection.Open()
             End If
 
-            Dim command As SQLite.SQLiteCommand = connection.CreateCommand()
+            Using command As SQLite.SQLiteCommand = connection.CreateCommand()
             command.CommandText = "INSERT INTO DXwatch (wcall) Values (@wcall)"
             ' The text is already uppercase because of the box's CharacterCasing.
             command.Parameters.AddWithValue("@wcall", Me.DXlistText.Text)
 
             command.ExecuteNonQuery()
             command.Dispose()
+            End Using
             connection.Close()
+            End Using
 
             Dim dataSet As DataSet
             Dim dataAdapter As SQLite.SQLiteDataAdapter
@@ -117,20 +119,22 @@ Public Class FormDXWatchList
                 Exit Sub
             End If
 
-            Dim connection As New SQLite.SQLiteConnection
+            Using connection As New SQLite.SQLiteConnection
             connection.ConnectionString = "Data Source= C:\bklogdata\PelneNorData.s3db"
 
             If connection.State <> ConnectionState.Open Then
                 connection.Open()
             End If
 
-            Dim command As SQLite.SQLiteCommand = connection.CreateCommand()
+            Using command As SQLite.SQLiteCommand = connection.CreateCommand()
             command.CommandText = "DELETE FROM DXwatch where id=@id"
             command.Parameters.AddWithValue("@id", id)
 
             command.ExecuteNonQuery()
             command.Dispose()
+            End Using
             connection.Close()
+            End Using
 
             Dim dataSet As DataSet
             Dim dataAdapter As SQLite.SQLiteDataAdapter
