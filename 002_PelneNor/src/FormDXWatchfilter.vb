@@ -508,17 +508,23 @@ Public Class FormDXWatchfilter
             If My.Settings.m30Data = "N" Then Check30mData.Checked = False
 
             ' The select-all boxes are read after every band box, so their saved state has the
-            ' last word. A "Y" ticks the box, which runs CheckBox1/2/3_CheckedChanged and forces
-            ' every band of that mode to "Y", overriding the per-band values just read. An "N"
+            ' last word. A "Y" ticks the box with CheckBox1/2/3_CheckedChanged detached, so the
+            ' per-band values just read are kept. An "N"
             ' here never touches the band boxes: the box starts unchecked, and setting False on it
             ' raises no event.
             If My.Settings.DXALLDX1 = "N" Then CheckBox1.Checked = False
             If My.Settings.DXALLDX2 = "N" Then CheckBox2.Checked = False
             If My.Settings.DXALLDX3 = "N" Then CheckBox3.Checked = False
 
+            RemoveHandler CheckBox1.CheckedChanged, AddressOf CheckBox1_CheckedChanged
+            RemoveHandler CheckBox2.CheckedChanged, AddressOf CheckBox2_CheckedChanged
+            RemoveHandler CheckBox3.CheckedChanged, AddressOf CheckBox3_CheckedChanged
             If My.Settings.DXALLDX1 = "Y" Then CheckBox1.Checked = True
             If My.Settings.DXALLDX2 = "Y" Then CheckBox2.Checked = True
             If My.Settings.DXALLDX3 = "Y" Then CheckBox3.Checked = True
+            AddHandler CheckBox1.CheckedChanged, AddressOf CheckBox1_CheckedChanged
+            AddHandler CheckBox2.CheckedChanged, AddressOf CheckBox2_CheckedChanged
+            AddHandler CheckBox3.CheckedChanged, AddressOf CheckBox3_CheckedChanged
 
 
         Catch ex As Exception
@@ -551,7 +557,7 @@ Public Class FormDXWatchfilter
                 Check60mssb.Checked = True
                 Check160mssb.Checked = True
                 ' DXALLDX1 records only the select-all box itself. Unticking a single SSB band
-                ' later leaves it "Y", and the next load then ticks every SSB band again.
+                ' later leaves it "Y"; the next load ticks only this box and keeps the band values.
                 My.Settings.DXALLDX1 = "Y"
                 My.Settings.Save()
 
