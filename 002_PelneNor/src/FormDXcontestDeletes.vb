@@ -35,11 +35,13 @@ Public Class FormDXcontestDeletes
             ' tenth failure warns the operator and closes the form.
             For iaa = 1 To 10
                 Try
-                    My.Computer.FileSystem.DeleteFile(FileName)
+                    If My.Computer.FileSystem.FileExists(FileName) Then
+                        My.Computer.FileSystem.DeleteFile(FileName)
+                    End If
 
                     ' The settings row is removed only after the file delete succeeds, so a locked
                     ' file keeps its list entry.
-                    Dim connection As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", AllMod.strcallbk))
+                    Using connection As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", AllMod.strcallbk))
                     Dim SQLiteCommand17 As New SQLiteCommand("DELETE FROM DBSetting WHERE [contestnyear]=@contestnyear", connection)
                     SQLiteCommand17.Parameters.AddWithValue("@contestnyear", Me.ListBox1.Text)
 
@@ -49,6 +51,7 @@ Public Class FormDXcontestDeletes
 
                     Dim SQL4 As Integer = SQLiteCommand17.ExecuteNonQuery()
                     connection.Close()
+                    End Using
 
                     MsgBox("Deleted Done  ")
                     Me.Close()
