@@ -106,10 +106,9 @@ Public Class FormDXcontestsADIF
 
             FileClose(1)
 
-        End If
+            MsgBox("ADIF Export Done")
 
-        ' This is also reached when the save dialog is cancelled.
-        MsgBox("ADIF Export Done")
+        End If
 
         Me.Close()
 
