@@ -6,9 +6,9 @@ Public Class FormDXcontestsDXContinue
     Private ReadOnly connection As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
     Private Sub CmdConnect_Click(sender As Object, e As EventArgs) Handles cmdConnect.Click
 
-        ' Any failing statement is skipped and the next one runs, so a failed update still goes on
-        ' to close the windows and open the contest windows.
-        On Error Resume Next
+        ' A failing statement stops the remaining steps and shows the error, so the contest
+        ' windows are not opened.
+        On Error GoTo SaveFailed
 
         ' An empty selected value means no contests were listed, so the form closes without
         ' recording anything.
@@ -52,7 +52,7 @@ Public Class FormDXcontestsDXContinue
             BKLogfers.TelentTool = False
             BKLogfers.WorldMapTool = False
             BKLogfers.DXClusterTool = False
-            Using commbk1 As New SQLiteCommand(String.Format("UPDATE info{0} SET DXClusterTool=@DXClusterTool,WorldMapTool=@WorldMapTool,TelentTool=@TelentTool,WorkInfoTool=@WorkInfoTool,MyQSOTool=@MyQSOTool WHERE id=@id ", strcallbk), connbk)
+            Using commbk1 As New SQLiteCommand(String.Format("UPDATE info{0} SET DXClusterTool=@DXClusterTool,WorldMapTool=@WorldMapTool,TelentTool=@TelentTool,LogTool=@LogTool,WorkInfoTool=@WorkInfoTool,MyQSOTool=@MyQSOTool WHERE id=@id ", strcallbk), connbk)
                 If connbk.State <> ConnectionState.Open Then
                     connbk.Open()
                 End If
@@ -84,6 +84,10 @@ Public Class FormDXcontestsDXContinue
         FormDXcontestsQSOLAST.MdiParent = BKLogfers
 
         Close()
+        Exit Sub
+
+SaveFailed:
+        MsgBox(" Error  " + vbNewLine + vbNewLine + Err.Description)
 
     End Sub
 
