@@ -74,7 +74,7 @@ Public Class FormDXcontestsQSOLAST
         Dim intResponse As String
         intResponse = MsgBox("Are you sure to delete this data? ", vbYesNo + vbInformation, "Warning")
         If intResponse = vbNo Then Exit Sub
-        Dim qqq As New SQLiteConnection
+        Using qqq As New SQLiteConnection
         ' The contest database file name is built from the INI value, the same value Getscore uses
         ' as the contestnyear key.
         qqq.ConnectionString = "Data Source= C:\BKHAMLOG\contest\" & strcallbk & "\DB" & bklogcontest & ".s3db"
@@ -90,6 +90,7 @@ Public Class FormDXcontestsQSOLAST
             FormworkDXcontest.Bg6.RunWorkerAsync()
         End If
         qqq.Close()
+        End Using
 
 
         CallSign.Text = String.Empty
@@ -158,6 +159,7 @@ Public Class FormDXcontestsQSOLAST
     End Sub
 
     Private Sub DataGridView1_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Command7.Visible = True
         Command8.Visible = True
 
