@@ -42,7 +42,8 @@ Public Class FormDXcontestsQTCReceive
         If dbcon.State <> ConnectionState.Open Then
           dbcon.Open()
         End If
-        Return Convert.ToInt32((cmd.ExecuteScalar()))
+        Dim result As Object = cmd.ExecuteScalar()
+        Return If(IsDBNull(result), 0, Convert.ToInt32(result))
       End Using
     End Get
   End Property
@@ -53,7 +54,8 @@ Public Class FormDXcontestsQTCReceive
         dbcon.Open()
       End If
 
-      Return Convert.ToInt32((cmd.ExecuteScalar()))
+      Dim result As Object = cmd.ExecuteScalar()
+      Return If(IsDBNull(result), 0, Convert.ToInt32(result))
     End Using
   End Function
 
@@ -64,7 +66,8 @@ Public Class FormDXcontestsQTCReceive
         dbcon.Open()
       End If
 
-      Return Convert.ToInt32((cmd.ExecuteScalar()))
+      Dim result As Object = cmd.ExecuteScalar()
+      Return If(IsDBNull(result), 0, Convert.ToInt32(result))
     End Using
   End Function
   Private ReadOnly Property LastIdx As Integer
@@ -75,7 +78,8 @@ Public Class FormDXcontestsQTCReceive
           dbcon.Open()
         End If
 
-        Return Convert.ToInt32((cmd.ExecuteScalar()))
+        Dim result As Object = cmd.ExecuteScalar()
+        Return If(IsDBNull(result), 0, Convert.ToInt32(result))
       End Using
     End Get
   End Property
@@ -236,9 +240,8 @@ Public Class FormDXcontestsQTCReceive
         End If
       End If
     End If
-    ' Relabels the button before the insert, so the row switches to update mode even when no row
-    ' is inserted.
-    row.Cells(3).Style.NullValue = "Update"
+    ' The button is relabelled only after a row is inserted, so the row switches to update mode
+    ' only when it has an id.
     Dim utc = TryCast(row.Cells(0).Value, String)
 
 
@@ -275,6 +278,7 @@ Public Class FormDXcontestsQTCReceive
       cmdx.CommandText = "SELECT last_insert_rowid()"
       Dim newId As Integer = CInt(cmdx.ExecuteScalar())
       row.Tag = newId
+      row.Cells(3).Style.NullValue = "Update"
       ' Gives the highest point value in DBqsos plus one (a maximum of 7 gives 8). It is written
       ' onto the DBqsos row with the largest id, not onto the QTC row.
       Dim point1 As Integer = Val(Lastpoint()) + 1
@@ -290,7 +294,6 @@ Public Class FormDXcontestsQTCReceive
         FormworkDXcontest.Bg6.RunWorkerAsync()
       End If
       cmdx.ExecuteNonQuery()
-      row.Cells(3).Style.NullValue = "Update"
 
     End If
     ' conx is opened on demand and closed after each save.
@@ -406,7 +409,7 @@ Public Class FormDXcontestsQTCReceive
     FormworkDXcontest.DataGridView2.Rows(5).Cells(6).Value = "-"
 
     Dim cmdqi1 As SQLiteCommand = New SQLiteCommand("select score FROM DBSetting where contestnyear=@contestnyear ", conni)
-    cmdqi1.Parameters.AddWithValue("@contestnyear", bklogcontest)
+    cmdqi1.Parameters.AddWithValue("@contestnyear", Opencontest)
     If conni.State <> ConnectionState.Open Then
       conni.Open()
     End If
