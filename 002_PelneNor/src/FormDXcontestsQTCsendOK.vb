@@ -37,9 +37,9 @@ Public Class FormDXcontestsQTCsendOK
     End Property
     Private ReadOnly Property LastImulti1 As Integer
         Get
-            ' This is the sum of multi1 over all contacts. On an empty DBqsos, SUM returns
-            ' NULL, and Convert.ToInt32 throws InvalidCastException on DBNull.
-            Using conn As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)), command As SQLiteCommand = New SQLiteCommand("SELECT SUM(multi1) FROM DBqsos", conn)
+            ' This is the sum of multi1 over all contacts. On an empty DBqsos, IFNULL turns
+            ' the NULL sum into 0.
+            Using conn As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)), command As SQLiteCommand = New SQLiteCommand("SELECT IFNULL(SUM(multi1), 0) FROM DBqsos", conn)
                 ' 1 is ConnectionState.Open. A new connection starts closed, so this line
                 ' always opens it.
                 If conn.State <> 1 Then conn.Open()
@@ -50,32 +50,33 @@ Public Class FormDXcontestsQTCsendOK
     End Property
     ''' <summary>
     ''' This is the sum of points over all contacts, used for the total score. An empty table
-    ''' gives NULL and throws, as in LastImulti1.
+    ''' gives 0, as in LastImulti1.
     ''' </summary>
     Private Function Lastpoint1() As Integer
-        Using conn As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)), command As SQLiteCommand = New SQLiteCommand("SELECT SUM(point) FROM DBqsos", conn)
+        Using conn As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)), command As SQLiteCommand = New SQLiteCommand("SELECT IFNULL(SUM(point), 0) FROM DBqsos", conn)
             If conn.State <> 1 Then conn.Open()
             Dim result As Object = command.ExecuteScalar
             Return Convert.ToInt32(result)
         End Using
     End Function
     ''' <summary>
-    ''' This is the highest single point value. An empty table gives NULL and throws.
+    ''' This is the point value of the contact with the highest id. An empty table returns no
+    ''' row, which converts to 0.
     ''' </summary>
     Private Function Lastpoint() As Integer
-        Using conn As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)), command As SQLiteCommand = New SQLiteCommand("SELECT MAX(point)As point FROM DBqsos", conn)
+        Using conn As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)), command As SQLiteCommand = New SQLiteCommand("SELECT point FROM DBqsos ORDER BY id DESC LIMIT 1", conn)
             If conn.State <> 1 Then conn.Open()
             Dim result As Object = command.ExecuteScalar
             Return Convert.ToInt32(result)
         End Using
     End Function
     ''' <summary>
-    ''' This is the highest id in DBqsos, taken as the latest contact. An empty table gives NULL
-    ''' and throws.
+    ''' This is the highest id in DBqsos, taken as the latest contact. An empty table gives 0,
+    ''' which matches no row.
     ''' </summary>
     Private ReadOnly Property LastIdx As Integer
         Get
-            Using conn As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)), command As SQLiteCommand = New SQLiteCommand("SELECT max(id) FROM DBqsos", conn)
+            Using conn As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)), command As SQLiteCommand = New SQLiteCommand("SELECT IFNULL(max(id), 0) FROM DBqsos", conn)
                 If conn.State <> 1 Then conn.Open()
                 Dim result As Object = command.ExecuteScalar
                 Return Convert.ToInt32(result)
@@ -172,11 +173,9 @@ Public Class FormDXcontestsQTCsendOK
         Next
         Dim tmrtp2 = gBox1
         With tmrtp2
-            ' Only the first character of gBox1 is replaced, with that digit plus one. The
-            ' designer value "0" becomes "1". A "9" becomes "1", because the length-1 Mid$
-            ' keeps only the first character of "10". A non-digit first character makes CDbl
-            ' throw.
-            Mid$(.Text, 1, 1) = Val((CDbl(Mid(gBox1.Text, 1, 1)) + 1)).ToString("0")
+            ' gBox1 is replaced with its number plus one. The designer value "0" becomes "1",
+            ' and a "9" becomes "10". A non-numeric text counts as 0.
+            .Text = (Val(.Text) + 1).ToString("0")
         End With
 
         Label5.Text = Opcllom
@@ -238,6 +237,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox3.Text)
@@ -254,9 +254,8 @@ Public Class FormDXcontestsQTCsendOK
         cmdx.Parameters.AddWithValue("@nutcs", "S")
         cmdx.Parameters.AddWithValue("@QTCSR", 0)
         cmdx.Parameters.AddWithValue("@sent_number", TextBox4.Text)
-        ' Lastpoint returns the highest point value in the whole DBqsos table, not the points
-        ' of the last row. If the points are 1, 3 and 2 and the highest id holds 2, that row
-        ' is set to 4. Lastpoint and LastIdx open their own connections on the file named by
+        ' Lastpoint returns the points of the row with the highest id, so a row holding 2 is
+        ' set to 3. Lastpoint and LastIdx open their own connections on the file named by
         ' bklogcontest, while this update runs on conx, whose file is named by Opencontest.
         ' Both touch the same table only when the two names match.
         Dim updatePoint1 As Integer = Val(Lastpoint()) + 1
@@ -332,6 +331,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox7.Text)
@@ -405,6 +405,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox11.Text)
@@ -478,6 +479,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox15.Text)
@@ -551,6 +553,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox19.Text)
@@ -624,6 +627,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox23.Text)
@@ -700,6 +704,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox27.Text)
@@ -773,6 +778,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox31.Text)
@@ -846,6 +852,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox35.Text)
@@ -919,6 +926,7 @@ Public Class FormDXcontestsQTCsendOK
             MODEESC = FormworkDXcontest.ComboBox1.Text
         End If
         If conx.State <> 1 Then conx.Open()
+        cmdx.Parameters.Clear()
         cmdx.Parameters.AddWithValue("@station_callsign", strcallbk)
         cmdx.Parameters.AddWithValue("@UTCSR", timk)
         cmdx.Parameters.AddWithValue("@CALLop", TextBox39.Text)
@@ -1052,5 +1060,6 @@ Public Class FormDXcontestsQTCsendOK
 
         FormworkDXcontest.Label27.Visible = True
         FormworkDXcontest.Label27.Text = cmdoo.ExecuteScalar
+        conx.Close()
     End Sub
 End Class
