@@ -61,7 +61,13 @@ Public Class FormDXcontestsSTAYHOME
             sqlComm.Connection = sqlConn
             Dim adapter122 As New SQLiteDataAdapter(sqlComm)
             Dim dt122 As New DataTable
-            adapter122.Fill(dt122)
+            Try
+                adapter122.Fill(dt122)
+            Finally
+                adapter122.Dispose()
+                sqlComm.Dispose()
+                sqlConn.Dispose()
+            End Try
 
             ListBox3.DataSource = dt122
             ListBox3.DisplayMember = "CALLop"
@@ -77,7 +83,13 @@ Public Class FormDXcontestsSTAYHOME
             sqlComm.Connection = sqlConn
             Dim adapter122 As New SQLiteDataAdapter(sqlComm)
             Dim dt122 As New DataTable
-            adapter122.Fill(dt122)
+            Try
+                adapter122.Fill(dt122)
+            Finally
+                adapter122.Dispose()
+                sqlComm.Dispose()
+                sqlConn.Dispose()
+            End Try
 
             ListBox3.DataSource = dt122
             ListBox3.DisplayMember = "CALLop"
