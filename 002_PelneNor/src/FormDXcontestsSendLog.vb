@@ -5,9 +5,9 @@ Public Class FormDXcontestsSendLog
     Private ReadOnly connection As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
 
     Private Sub CmdConnect_Click(sender As Object, e As EventArgs) Handles cmdConnect.Click
-        ' Any error below, such as a failed Open or CREATE TABLE, is skipped and execution carries
-        ' on, so the details form still opens and this form still closes.
-        On Error Resume Next
+        ' Any error below, such as a failed Open or CREATE TABLE, jumps to OpenFailed, so the
+        ' details form does not open and this form stays open.
+        On Error GoTo OpenFailed
         ' SelectedValue is Nothing when the list is empty, and in VB Nothing = String.Empty is
         ' True, so an empty list also ends up here.
         If ListBox1.SelectedValue = String.Empty Then
@@ -33,7 +33,7 @@ Public Class FormDXcontestsSendLog
                     cmd.Connection = connDB
                     ' Every column except id is nullable, so a new table starts with no required
                     ' fields.
-                    cmd.CommandText = "CREATE TABLE DBsend (id INTEGER  PRIMARY KEY AUTOINCREMENT NOT NULL," _
+                    cmd.CommandText = "CREATE TABLE IF NOT EXISTS DBsend (id INTEGER  PRIMARY KEY AUTOINCREMENT NOT NULL," _
                 &
                 "score VARCHAR(30)  NULL," _
                 &
@@ -98,8 +98,11 @@ Public Class FormDXcontestsSendLog
             Dim FormDXcontests As New FormDXcontestsSendLoginfo With {.Opencontest = CStr(ListBox1.SelectedValue)}
             FormDXcontests.Show()
         End If
-        ' Reached on every path, so this form always hands off and closes.
+        ' Reached on every path without an error, so this form hands off and closes.
         Me.Close()
+        Exit Sub
+OpenFailed:
+        MsgBox(" Error  " + vbNewLine + vbNewLine + Err.Description)
     End Sub
 
     Private Sub FormDXcontestsDXContinue_Load(sender As Object, e As EventArgs) Handles Me.Load
