@@ -15,16 +15,16 @@ Public Class FormDXcontestschart
 
     Private Sub FormDXcontestschart_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Dim selectname As String = String.Format("C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk)
-        If System.IO.File.Exists(selectname) = True Then
+        ' The contest name comes from this INI key and picks the DB file below.
+        bklogcontest = GetFromINI("FunctionKeyText", "FunctionKeyText1", System.String.Empty, String.Format("C:\BKHAMLOG\contest\{0}\Do_Not_Use_Or_Erase.ini", strcallbk))
 
-            ' The contest name comes from this INI key and picks the DB file below.
-            bklogcontest = GetFromINI("FunctionKeyText", "FunctionKeyText1", System.String.Empty, String.Format("C:\BKHAMLOG\contest\{0}\Do_Not_Use_Or_Erase.ini", strcallbk))
+        Dim selectname As String = String.Format("C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
+        If System.IO.File.Exists(selectname) = True Then
 
             ' The series name must match the lookup used when points are added.
             Chart1.Series.Add("Expenses")
 
-            Dim connection1 As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest))
+            Using connection1 As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest))
 
             If connection1.State <> ConnectionState.Open Then
 
@@ -33,9 +33,9 @@ Public Class FormDXcontestschart
             End If
 
             ' With no ORDER BY, points are added in the table's stored order.
-            Dim mySqlCmd As SQLiteCommand = New SQLiteCommand("SELECT [UTC] , [point] FROM [DBqsos]", connection1)
+            Using mySqlCmd As SQLiteCommand = New SQLiteCommand("SELECT [UTC] , [point] FROM [DBqsos]", connection1)
 
-            Dim dRead As SQLiteDataReader = mySqlCmd.ExecuteReader()
+            Using dRead As SQLiteDataReader = mySqlCmd.ExecuteReader()
 
             While dRead.Read()
 
@@ -43,7 +43,12 @@ Public Class FormDXcontestschart
 
             End While
 
+            End Using
+            End Using
+
             connection1.Close()
+
+            End Using
 
         Else
 
