@@ -42,6 +42,9 @@ Public Class FormDXcontestsedit
             Dim da As New SQLiteDataAdapter(sqlcommand)
             Dim dt As New DataTable()
             da.Fill(dt)
+            da.Dispose()
+            sqlcommand.Dispose()
+            connection.Dispose()
 
             ListBox1.DataSource = dt
             ListBox1.DisplayMember = "contestnyear"
