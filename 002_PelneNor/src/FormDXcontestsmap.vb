@@ -3,11 +3,11 @@ Imports System.Data.SQLite
 Imports System.Math
 
 Public Class FormDXcontestsmap
-    Dim p1 As New Point(100, 100)
-    Dim p2 As New Point(500, 100)
+    Dim p1 As New Point
+    Dim p2 As New Point
     Dim dat As Date
 
-    Private ReadOnly piValue As Double = 3.141599265
+    Private ReadOnly piValue As Double = Math.PI
     Private ReadOnly RtoD As Double = 180 / piValue
     Private ReadOnly DtoR As Double = piValue / 180
     Private ReadOnly RE As Double = 6371.29
@@ -24,6 +24,7 @@ Public Class FormDXcontestsmap
     Private ReadOnly K As Double = Math.PI / 180
     Private OPLatitude As Integer
     Private OPLongitude As Integer
+    Private HomeLoaded As Boolean
     ''' <summary>
     ''' There are 101 slots. SN is the next free one, and each redraw clears it first.
     ''' </summary>
@@ -166,7 +167,7 @@ Public Class FormDXcontestsmap
             SpotMarker(SN) = New Label
             AddHandler SpotMarker(SN).Click, AddressOf Spotmarker_Click
             SpotMarker(SN).AutoSize = False
-            SpotMarker(SN).Tag = String.Format("Test{0}     Lat: {1}     Lon: {2}", SN, y, x)
+            SpotMarker(SN).Tag = String.Format("Test{0}     Lat: {1}     Lon: {2}", SN, latitude, longitude)
             SpotMarker(SN).Name = "SpotMarker-" & SN
             ToolTip1.SetToolTip(SpotMarker(SN), SpotMarker(SN).Tag)
             SpotMarker(SN).Visible = True
@@ -236,14 +237,15 @@ Public Class FormDXcontestsmap
             ' With dec above zero the sun is north, so the night lines run down toward the south
             ' edge. Otherwise they run up to the north edge.
             If dec > 0 Then sgn = 1 Else sgn = -1
-            Dim x1, x2, y1 As Single
+            Dim x1, x2, y1, y2 As Single
             For i As Integer = 0 To PictureBox1.Width
                 ' Column i is read as a longitude measured back from the antisolar point, SunLon -
                 ' 180, one degree per scaleX pixels.
                 x1 = SunLon - (CSng(i) / scaleX) - 180
                 x2 = SunLon - (CSng(i + 1) / scaleX) - 180
                 y1 = ComputeLat(x1, dec)
-                g.DrawLine(shadepen, i, ym - (y1 * scaleY), i + scaleX, ym - scaleY)
+                y2 = ComputeLat(x2, dec)
+                g.DrawLine(shadepen, i, ym - (y1 * scaleY), i + 1, ym - (y2 * scaleY))
                 g.DrawLine(shadepen, i, ym - (y1 * scaleY), i, ym + (sgn * PictureBox1.Height) - 2)
             Next
         Catch ex As Exception
@@ -264,7 +266,7 @@ Public Class FormDXcontestsmap
                 Next
                 Array.Clear(SpotMarker, 0, SpotMarker.Length)
                 SN = 0
-                If FormatNumber(Val(OPLatitude), 2) = String.Empty Then
+                If Not HomeLoaded Then
                     Exit Sub
                 Else
                     Mapcoords(OPLatitude, OPLongitude)
@@ -279,14 +281,15 @@ Public Class FormDXcontestsmap
                 SN = 0
                 ' The contact is plotted before home so that it takes p1 and home takes p2.
                 Mapcoords(LAT.Text, LON.Text)
-                If FormatNumber(Val(OPLatitude), 2) = String.Empty Then
+                If Not HomeLoaded Then
                 Else
                     Mapcoords(OPLatitude, OPLongitude)
                 End If
                 ' This drawing goes straight onto the window and is not repeated in Paint, so the
                 ' next Refresh wipes the line.
-                Dim g As Graphics = Graphics.FromHwnd(PictureBox1.Handle)
-                g.DrawLine(Pens.Red, p1, p2)
+                Using g As Graphics = Graphics.FromHwnd(PictureBox1.Handle)
+                    If HomeLoaded Then g.DrawLine(Pens.Red, p1, p2)
+                End Using
                 p1 = New Point
                 p2 = New Point
             End If
@@ -355,7 +358,11 @@ Public Class FormDXcontestsmap
                 While dbDataReader.Read()
                     OPLatitude = Val(dbDataReader("OPLatitude").ToString)
                     OPLongitude = Val(dbDataReader("OPLongitude").ToString)
+                    HomeLoaded = True
                 End While
+                dbDataReader.Close()
+                dbCommand.Dispose()
+                dbConnection.Close()
 
                 Dim diff As TimeSpan
                 diff = GMTNow() - DateTime.Now
