@@ -12,7 +12,7 @@ Public Class FormDXcontestsmlte
         ' DBABC.s3db.
         bklogcontest = GetFromINI("FunctionKeyText", "FunctionKeyText1", String.Empty,
                                   String.Format("C:\BKHAMLOG\contest\{0}\Do_Not_Use_Or_Erase.ini", strcallbk))
-        Dim connection As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db",
+        Using connection As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db",
                                                              strcallbk, bklogcontest))
 
 
@@ -84,5 +84,6 @@ Public Class FormDXcontestsmlte
 
         Label3.Text = String.Format("Total ITU Zone - {0}", mlte)
 
+        End Using
     End Sub
 End Class
