@@ -85,6 +85,9 @@ Public Class FormLOTWupload
                 TQSL.Text = reader("TQSL")
 
             End While
+            reader.Close()
+            cmd.Dispose()
+            conn.Close()
         End If
 
     End Sub
@@ -93,6 +96,10 @@ Public Class FormLOTWupload
 
         Me.Close()
 
+    End Sub
+
+    Private Sub FormLOTWupload_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        con.Close()
     End Sub
     Private InsertedCount As Integer = 0
     ''' <summary>
@@ -152,7 +159,7 @@ Public Class FormLOTWupload
                     DataGridView1.DataSource = ds.Tables(0)
                 End Using
 
-                Dim adifheader As String = $"<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{Len(ver)}>{ver}{vbCrLf}<eoh>"
+                Dim adifheader As String = $"<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{Len(ver)}>{ver}{vbCrLf}<eoh>"
 
 
                 SaveFileDialog1.FileName = $"{strcallbk}-LOTW-{dat}"
@@ -165,6 +172,7 @@ Public Class FormLOTWupload
                     ' File number 1 is opened for Output, which replaces any existing file of that
                     ' name.
                     FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
+                    Try
                     ' In ADIF, text before the first tag is a free-form header comment.
                     PrintLine(1, "ADIF Export from PELNENOR, conforming to ADIF standard specification V 2.00")
                     PrintLine(1, adifheader)
@@ -191,7 +199,7 @@ Public Class FormLOTWupload
                         For j As Integer = 0 To DataGridView1.ColumnCount - 1
 
 
-                            Dim V = DataGridView1(j, r).Value.Trim
+                            Dim V = Trim(Convert.ToString(DataGridView1(j, r).Value))
 
                             ' Dates are rewritten as yyyyMMdd with two-digit month and day. For
                             ' month 3, StrDup(2 - 1, "0") & "3" gives "03".
@@ -221,7 +229,9 @@ Public Class FormLOTWupload
 
                     ' The file is closed before tqsl is started, so tqsl reads the complete
                     ' contents.
-                    FileClose(1)
+                    Finally
+                        FileClose(1)
+                    End Try
 
                     Using cmdCount As SQLiteCommand = New SQLiteCommand(String.Format(" SELECT COUNT(*) FROM DB{0} WHERE [DateNumber] BETWEEN @Sdat AND @Edat", strcallbk), con)
                         cmdCount.Parameters.AddWithValue("@Sdat", Sdat)
@@ -237,9 +247,12 @@ Public Class FormLOTWupload
 
 
                         ' /u uploads, /d skips the date-range prompt and /l selects the TQSL
-                        ' station location named strcallbk. Process.Start returns without waiting,
-                        ' so the contacts below are marked sent whatever tqsl's result.
-                        Process.Start($"{TQSL.Text}\tqsl.exe", $" /d /u /l  {strcallbk}   ""{SaveFileDialog1.FileName}""  ")
+                        ' station location named strcallbk. The export waits for tqsl to exit,
+                        ' and the contacts below are marked sent only when its exit code is 0.
+                        Using tqslProc As Process = Process.Start($"{TQSL.Text}\tqsl.exe", $" /d /u /l  {strcallbk}   ""{SaveFileDialog1.FileName}""  ")
+                            tqslProc.WaitForExit()
+                            If tqslProc.ExitCode <> 0 Then Exit Sub
+                        End Using
 
                     Else
                         MsgBox("Must enterPath TQSL or Download TQSL ")
@@ -310,7 +323,7 @@ Public Class FormLOTWupload
                     DataGridView1.DataSource = ds.Tables(0)
                 End Using
 
-                Dim adifheader As String = $"<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{Len(ver)}>{ver} {vbCrLf}<eoh>"
+                Dim adifheader As String = $"<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{Len(ver)}>{ver} {vbCrLf}<eoh>"
                 Dim dat = System.Text.RegularExpressions.Regex.Replace(Startd.Text, "/", "-")
 
                 SaveFileDialog1.FileName = $"{strcallbk}-LOTW-{dat}"
@@ -368,7 +381,7 @@ Public Class FormLOTWupload
 
                 End If
 
-                Using cmdCount As SQLiteCommand = New SQLiteCommand(String.Format(" SELECT COUNT(*) FROM DB{0} WHERE [DateNumber] BETWEEN @Sdat AND @Edat", strcallbk), con)
+                Using cmdCount As SQLiteCommand = New SQLiteCommand(String.Format(" SELECT COUNT(*) FROM DB{0}", strcallbk), con)
                     cmdCount.Parameters.AddWithValue("@Sdat", Sdat)
                     cmdCount.Parameters.AddWithValue("@Edat", Edat)
                     If con.State <> ConnectionState.Open Then
@@ -380,7 +393,10 @@ Public Class FormLOTWupload
                 If My.Computer.FileSystem.FileExists(TQSL.Text & "\tqsl.exe") Then
 
 
-                    Process.Start($"{TQSL.Text}\tqsl.exe", $" /d /u /l  {strcallbk}   ""{SaveFileDialog1.FileName}""  ")
+                    Using tqslProc As Process = Process.Start($"{TQSL.Text}\tqsl.exe", $" /d /u /l  {strcallbk}   ""{SaveFileDialog1.FileName}""  ")
+                        tqslProc.WaitForExit()
+                        If tqslProc.ExitCode <> 0 Then Exit Sub
+                    End Using
 
                 Else
                     MsgBox("Must enterPath TQSL or Download TQSL ")
@@ -444,7 +460,7 @@ Public Class FormLOTWupload
                     DataGridView1.DataSource = ds.Tables(0)
                 End Using
 
-                Dim adifheader As String = $"<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{Len(ver)}>{ver}{vbCrLf}<eoh>"
+                Dim adifheader As String = $"<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{Len(ver)}>{ver}{vbCrLf}<eoh>"
                 Dim dat = System.Text.RegularExpressions.Regex.Replace(Startd.Text, "/", "-")
 
                 SaveFileDialog1.FileName = $"{strcallbk}-LOTW-{dat}"
@@ -514,7 +530,10 @@ Public Class FormLOTWupload
                 If My.Computer.FileSystem.FileExists(TQSL.Text & "\tqsl.exe") Then
 
 
-                    Process.Start($"{TQSL.Text}\tqsl.exe", $" /d /u /l  {strcallbk}   ""{SaveFileDialog1.FileName}""  ")
+                    Using tqslProc As Process = Process.Start($"{TQSL.Text}\tqsl.exe", $" /d /u /l  {strcallbk}   ""{SaveFileDialog1.FileName}""  ")
+                        tqslProc.WaitForExit()
+                        If tqslProc.ExitCode <> 0 Then Exit Sub
+                    End Using
 
                 Else
                     MsgBox("Must enterPath TQSL or Download TQSL ")
