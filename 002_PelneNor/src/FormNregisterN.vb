@@ -70,9 +70,9 @@ Public Class FormNregisterN
             Dim dbnewphoto As String = String.Format("C:\BKHAMLOG\settings\info{0}.s3db", Stadd)
             Dim dbnewphot As String = String.Format("C:\BKHAMLOG\DB{0}.s3db", Stadd)
 
-            ' The log counts as existing only when both the settings file and the log file are
+            ' The log counts as existing when either the settings file or the log file is
             ' present.
-            If File.Exists(dbnewphot) AndAlso File.Exists(dbnewphoto) Then
+            If File.Exists(dbnewphot) OrElse File.Exists(dbnewphoto) Then
                 MsgBox(" Error  " + vbCrLf + vbCrLf + " This log Available ", MsgBoxStyle.Critical)
                 ' The button is still enabled at this point, so the user can correct the call sign
                 ' and try again.
@@ -438,15 +438,23 @@ Public Class FormNregisterN
         ' "Q0/XYZ" is looked up as "Q0/". This handler runs on every keystroke, so the lookup is
         ' repeated as the call sign is typed.
         clastercal = Strings.Left(Trim(OPCallSignbk.Text), 3)
-        ' CallParser is assigned in the Load handler, which runs before any text can be typed
-        ' here.
+        ' CallParser is assigned in the Load handler and stays Nothing if the parser could not be
+        ' created.
+        If CallParser Is Nothing Then Exit Sub
         CallParser.Callsign = clastercal
 
         WORKinfo.Text1.Text = String.Empty
         Dim loopix As Integer
         ' Every hit adds one line to WORKinfo.Text1, but each hit also overwrites the hidden
-        ' boxes, so the last hit decides what is saved. With zero hits the loop does nothing and
-        ' the boxes keep the values of the previous lookup.
+        ' boxes, so the last hit decides what is saved. The boxes are cleared first, so with zero
+        ' hits they stay empty.
+        OPLatitude.Text = String.Empty
+        OPLongitude.Text = String.Empty
+        OPPRF.Text = String.Empty
+        OPCountry.Text = String.Empty
+        CQZone.Text = String.Empty
+        ITUZone.Text = String.Empty
+        OPContinent.Text = String.Empty
         For loopix = 0 To CallParser.HitCount - 1
             Dim PData As PrefixInfo
             PData = CallParser.Info(loopix)
