@@ -11,8 +11,7 @@ Public Class FormSPCsend
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If CheckInternetConnection() = True Then
             Try
-                Dim SmtpMail As New SmtpClient()
-                Dim MailMsg As New MailMessage()
+                Using SmtpMail As New SmtpClient(), MailMsg As New MailMessage()
                 SmtpMail.UseDefaultCredentials = False
                 SmtpMail.Credentials = New NetworkCredential("error@mail.example", "YOUR_SMTP_PASSWORD")
                 SmtpMail.Port = 587
@@ -41,6 +40,7 @@ Public Class FormSPCsend
                 ' The form closes only after Send returns. If Send throws, the form stays open
                 ' with the typed values for another try.
                 Me.Close()
+                End Using
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
