@@ -36,9 +36,12 @@ Public Class Formautoupdat
                     conn.Open()
                 End If
                 reader = cmd.ExecuteReader()
-                While reader.Read()
-                    idu = reader.Item("id").ToString
-                End While
+                Using reader
+                    While reader.Read()
+                        idu = reader.Item("id").ToString
+                    End While
+                End Using
+                cmd.Dispose()
             End Using
 
             Button2.Enabled = False
@@ -73,9 +76,11 @@ Public Class Formautoupdat
                 Try
                     yourDb.ExecuteNonQuery()
                 Catch ex As System.Exception
-                    If ex.HResult = -2147467259 Then
+                    If ex.HResult = -2147467259 AndAlso ex.Message.Contains("duplicate column") Then
                         My.Settings.updatedtable = CStr(1)
                         My.Settings.Save()
+                    Else
+                        MsgBox(ex.Message)
                     End If
                 End Try
 
@@ -84,9 +89,11 @@ Public Class Formautoupdat
                 Try
                     yourDb1.ExecuteNonQuery()
                 Catch ex As System.Exception
-                    If ex.HResult = -2147467259 Then
+                    If ex.HResult = -2147467259 AndAlso ex.Message.Contains("duplicate column") Then
                         My.Settings.updatedtable = CStr(1)
                         My.Settings.Save()
+                    Else
+                        MsgBox(ex.Message)
                     End If
                 End Try
 
@@ -113,7 +120,7 @@ Public Class Formautoupdat
 
 
                 Dim downloadsDir As String = Path.GetFullPath(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))
-                Dim installerPath As String = Path.GetFullPath(String.Format("{0}\Downloads\{1}.exe", Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src))
+                Dim installerPath As String = Path.GetFullPath(String.Format("{0}\Downloads\{1}.exe", Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src.Trim()))
                 If Not String.Equals(Path.GetDirectoryName(installerPath), downloadsDir, StringComparison.OrdinalIgnoreCase) Then
                     Throw New InvalidDataException("The version name does not name an installer in the Downloads folder.")
                 End If
@@ -138,13 +145,14 @@ Public Class Formautoupdat
                 FormDXclustbk.Button3.PerformClick()
                 Login.Close()
                 BKChoose.Close()
+                ' BKLogfers.Close() runs its FormClosing, which kills the process, so the cleanup comes first.
+                If File.Exists("C:\BKHAMLOG\form.jpg") Then File.Delete("C:\BKHAMLOG\form.jpg")
                 BKLogfers.Close()
                 Dim proc As Process
                 proc = Process.GetCurrentProcess()
-                proc.Kill()
 
-                If File.Exists("C:\BKHAMLOG\form.jpg") Then File.Delete("C:\BKHAMLOG\form.jpg")
                 Me.Close()
+                proc.Kill()
             End If
         Catch Ex As Exception
             MsgBox(Ex.Message)
@@ -177,9 +185,11 @@ Public Class Formautoupdat
             Try
                 yourDb.ExecuteNonQuery()
             Catch ex As System.Exception
-                If ex.HResult = -2147467259 Then
+                If ex.HResult = -2147467259 AndAlso ex.Message.Contains("duplicate column") Then
                     My.Settings.updatedtable2 = CStr(1)
                     My.Settings.Save()
+                Else
+                    MsgBox(ex.Message)
                 End If
             End Try
             Dim yourDb1 = conDt.CreateCommand
@@ -187,9 +197,11 @@ Public Class Formautoupdat
             Try
                 yourDb1.ExecuteNonQuery()
             Catch ex As System.Exception
-                If ex.HResult = -2147467259 Then
+                If ex.HResult = -2147467259 AndAlso ex.Message.Contains("duplicate column") Then
                     My.Settings.updatedtable2 = CStr(1)
                     My.Settings.Save()
+                Else
+                    MsgBox(ex.Message)
                 End If
             End Try
 
