@@ -51,8 +51,8 @@ Public Class FormcheckCountry
         Dim info As CallPars.PrefixInfo
         Dim country As String = String.Empty
         Dim Temp1 As String = String.Empty
-        ' Only the first three characters go to the parser, e.g. "VK2ABC" is looked up as "VK2".
-        CallParser.Callsign = Strings.Left(DataGridView1.Rows(i).Cells(0).Value, 3)
+        ' The whole callsign goes to the parser.
+        CallParser.Callsign = Convert.ToString(DataGridView1.Rows(i).Cells(0).Value)
         ' With several hits the last hit's territory wins, and with none an empty country is
         ' written.
         For j As Integer = 0 To CallParser.HitCount - 1
@@ -99,5 +99,10 @@ Public Class FormcheckCountry
                 End With
             End Using
         End If
+    End Sub
+
+    Private Sub FormcheckCountry_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        cmdInsert.Dispose()
+        cnsss.Dispose()
     End Sub
 End Class
