@@ -21,8 +21,8 @@ Public Class FormclublogUpload
 
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' From here on, any failing statement is skipped and the next one runs.
-        On Error Resume Next
+        ' From here on, any failing statement jumps to ErrHandler and the rest of the upload is skipped.
+        On Error GoTo ErrHandler
         If CheckInternetConnection() Then
             ' Both credential fields must be non-empty. They are filled in Load from the settings
             ' database and are hidden from the user.
@@ -61,13 +61,13 @@ Public Class FormclublogUpload
                         Dim profil1 As String
                         ' Each ADIF header field states its value length, so version "1.2" is
                         ' written as "<PROGRAM VERSION:3>1.2".
-                        profil1 = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbCrLf)
+                        profil1 = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbCrLf)
                         Dim sVAR1 As String
                         Dim sVAR2 As String
                         sVAR1 = Regex.Replace(Startd.Text, "/", "-")
                         SaveFileDialog1.FileName = String.Format("{0}-ClubLog-{1}", strcallbk, sVAR1)
                         SaveFileDialog1.Filter = "ADI files (*.ADI)|*.ADI"
-                        SaveFileDialog1.ShowDialog()
+                        If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
                         If SaveFileDialog1.FileName <> String.Empty Then
                             ' Output mode replaces any existing file, and file number 1 stays in
                             ' use until FileClose.
@@ -227,13 +227,13 @@ Public Class FormclublogUpload
                         End Using
 
                         Dim profil1 As String
-                        profil1 = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbCrLf)
+                        profil1 = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbCrLf)
                         Dim sVAR1 As String
                         Dim sVAR2 As String
                         sVAR1 = Regex.Replace(Startd.Text, "/", "-")
                         SaveFileDialog1.FileName = String.Format("{0}-ClubLog-{1}", strcallbk, sVAR1)
                         SaveFileDialog1.Filter = "ADI files (*.ADI)|*.ADI"
-                        SaveFileDialog1.ShowDialog()
+                        If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
                         If SaveFileDialog1.FileName <> String.Empty Then
                             FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
                             PrintLine(1, "ADIF Export from PELNENOR, conforming to ADIF standard specification V 2.00")
@@ -345,13 +345,13 @@ Public Class FormclublogUpload
                         End Using
 
                         Dim profil1 As String
-                        profil1 = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbCrLf)
+                        profil1 = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbCrLf)
                         Dim sVAR1 As String
                         Dim sVAR2 As String
                         sVAR1 = Regex.Replace(Startd.Text, "/", "-")
                         SaveFileDialog1.FileName = String.Format("{0}-ClubLog-{1}", strcallbk, sVAR1)
                         SaveFileDialog1.Filter = "ADI files (*.ADI)|*.ADI"
-                        SaveFileDialog1.ShowDialog()
+                        If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
                         If SaveFileDialog1.FileName <> String.Empty Then
                             FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
                             PrintLine(1, "ADIF Export from PELNENOR, conforming to ADIF standard specification V 2.00")
@@ -440,11 +440,16 @@ Public Class FormclublogUpload
 
 
                 Else
-                    MsgBox("Computer is not connected to the internet !!!")
+                    MsgBox("Select an upload option.")
                 End If
             End If
 
+        Else
+            MsgBox("Computer is not connected to the internet !!!")
         End If
+        Exit Sub
+ErrHandler:
+        MsgBox(Err.Description)
     End Sub
     ''' <summary>
     ''' Runs off the UI thread. The one-second wait gives the file chooser time to appear. The keys
@@ -455,7 +460,7 @@ Public Class FormclublogUpload
 
         Thread.Sleep(1000)
 
-        SendKeys.SendWait(SaveFileDialog1.FileName)
+        SendKeys.SendWait(Regex.Replace(SaveFileDialog1.FileName, "[+^%~(){}\[\]]", "{$0}"))
         SendKeys.SendWait(vbCr)
     End Sub
     ''' <summary>
@@ -539,12 +544,19 @@ Public Class FormclublogUpload
                 clublogE.Text = reader("clublogE").ToString()
                 clublogP.Text = reader("clublogP").ToString()
             End While
+            reader.Close()
+            cmd.Dispose()
+            cnn.Close()
         End If
 
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Me.Close()
+    End Sub
+
+    Private Sub FormclublogUpload_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        con.Close()
     End Sub
 
 

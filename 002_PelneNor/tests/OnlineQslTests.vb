@@ -111,7 +111,7 @@ Public Class OnlineQslTests
         Assert.Equal(Date.Now.ToString("yyyy/MM/dd"), Sql("C:\BKHAMLOG\settings\infoN0CALL.s3db", "SELECT eqsld FROM infoN0CALL"))
     End Sub
 
-    ' Club Log's page part fails without a browser engine (Mono), which its On Error Resume Next passes over.
+    ' Club Log's page part fails without a browser engine (Mono): the error is shown and nothing is marked sent.
     <Fact>
     Public Sub ClublogUploadExportsAndMarksSent()
         Station()
@@ -121,7 +121,8 @@ Public Class OnlineQslTests
         Dim file = SaveAs(f.SaveFileDialog1, "clublog.ADI")
         f.Button1.PerformClick()
         Assert.Contains(" <CALL:7>DL0TEST <band:3>20M <mode:3>SSB <qso_date:8>" & Day & " <time_on:4>1430<eor>", IO.File.ReadAllText(file))
-        Assert.Equal("Y", Qso("clublog_qsl_sent"))
+        Assert.Equal("N", Qso("clublog_qsl_sent"))
+        f.Close()
     End Sub
 
     ' eQSL's and HamQTH's uploads stop at the page (no browser engine under Mono), after the export.
