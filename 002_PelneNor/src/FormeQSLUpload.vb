@@ -53,7 +53,7 @@ Public Class FormeQSLUpload
                 ' The header carries the program name and version, ADIF version 2.00, and the strg
                 ' and strdx fields filled from strcallbk and eqslp. Each field gets the same
                 ' length prefix as the records.
-                Dim strADIF As String = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:" & Len(ver) & ">" & ver & "{0} <ADIF_VER:8>2.00{0} <{1}:{2}>{3}<{4}:{5}>{6} {0} <EOH> ", _
+                Dim strADIF As String = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:" & Len(ver) & ">" & ver & "{0} <ADIF_VER:4>2.00{0} <{1}:{2}>{3}<{4}:{5}>{6} {0} <EOH> ", _
                                                       vbCrLf, strg, Len(strcallbk), Convert.ToString(strcallbk), strdx, Len(Convert.ToString(eqslp.Text)), Convert.ToString(eqslp.Text))
                 ' The default file name is the call, "-EQSL-", and the start date with "/"
                 ' replaced by "-".
@@ -190,7 +190,7 @@ Public Class FormeQSLUpload
                         da.Fill(ds, String.Format("DB{0}", strcallbk))
                         DataGridView1.DataSource = ds.Tables(0)
                     End Using
-                    Dim strADIF As String = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:" & Len(ver) & ">" & ver & "{0} <ADIF_VER:8>2.00{0} <{1}:{2}>{3}<{4}:{5}>{6} {0} <EOH> ", _
+                    Dim strADIF As String = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:" & Len(ver) & ">" & ver & "{0} <ADIF_VER:4>2.00{0} <{1}:{2}>{3}<{4}:{5}>{6} {0} <EOH> ", _
                                                       vbCrLf, strg, Len(strcallbk), Convert.ToString(strcallbk), strdx, Len(Convert.ToString(eqslp.Text)), Convert.ToString(eqslp.Text))
                     Dim datfn As String = Regex.Replace(Startd.Text, "/", "-")
                     'open file to write
@@ -281,7 +281,7 @@ Public Class FormeQSLUpload
                         da.Fill(ds, String.Format("DB{0}", strcallbk))
                         DataGridView1.DataSource = ds.Tables(0)
                     End Using
-                    Dim strADIF As String = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:" & Len(ver) & ">" & ver & "{0} <ADIF_VER:8>2.00{0} <{1}:{2}>{3}<{4}:{5}>{6} {0} <EOH> ", _
+                    Dim strADIF As String = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:" & Len(ver) & ">" & ver & "{0} <ADIF_VER:4>2.00{0} <{1}:{2}>{3}<{4}:{5}>{6} {0} <EOH> ", _
                                                       vbCrLf, strg, Len(strcallbk), Convert.ToString(strcallbk), strdx, Len(Convert.ToString(eqslp.Text)), Convert.ToString(eqslp.Text))
                     Dim datfn As String = Regex.Replace(Startd.Text, "/", "-")
                     'open file to write
@@ -369,7 +369,7 @@ Public Class FormeQSLUpload
     ''' </summary>
     Private Sub SendK()
         Threading.Thread.Sleep(1000)
-        SendKeys.SendWait(SaveFileDialog1.FileName)
+        SendKeys.SendWait(Regex.Replace(SaveFileDialog1.FileName, "[+^%~(){}\[\]]", "{$0}"))
         SendKeys.SendWait(vbCr)
     End Sub
 
@@ -440,10 +440,16 @@ Public Class FormeQSLUpload
                 eqslp.Text = dr("eqslpas").ToString
                 eqslq.Text = dr("eqslqth").ToString
             End While
+            dr.Close()
+            cmd.Dispose()
+            cnn.Close()
         End If
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Me.Close()
+    End Sub
+    Private Sub FormeQSLUpload_FormClosed(ByVal sender As System.Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        con.Close()
     End Sub
 
 
