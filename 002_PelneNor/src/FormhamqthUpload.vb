@@ -21,6 +21,7 @@ Public Class FormhamqthUpload
             If (HAMGU.Text = String.Empty) Or (HAMGP.Text = String.Empty) Then
                 message = "Must enter call sign."
                 MsgBox(message, MsgBoxStyle.OkOnly, "Call Sign")
+                Exit Sub
             End If
             If CheckBox1.Checked = True Then
                 If (String.IsNullOrEmpty(HAMGU.Text)) Then
@@ -41,15 +42,15 @@ Public Class FormhamqthUpload
                         cmd9.Fill(ds9, String.Format("DB{0}", strcallbk))
                         DataGridView1.DataSource = ds9.Tables(0)
                     End Using
-                    ' "PELNENOR " including its trailing space is 6 characters. The version length is
+                    ' "PELNENOR" is 8 characters, followed by a separating space. The version length is
                     ' computed, so a version of "1.2.3" gives <PROGRAM VERSION:5>.
-                    Dim str4Begin As String = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbNewLine)
+                    Dim str4Begin As String = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbNewLine)
                     Dim NOMFICH As String = (Regex.Replace(Me.Startd.Text, "/", "-"))
                     ' Suggests a file name from the call sign and the start date with dashes in
                     ' place of slashes.
                     SaveFileDialog1.FileName = String.Format("{0}-HamQTH-{1}", strcallbk, NOMFICH)
                     SaveFileDialog1.Filter = "ADI files (*.ADI)|*.ADI"
-                    SaveFileDialog1.ShowDialog()
+                    If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
                     If (SaveFileDialog1.FileName) <> String.Empty Then
                         ' Output mode replaces any existing file with the same name.
                         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -188,11 +189,11 @@ Public Class FormhamqthUpload
                         cmd9.Fill(ds9, String.Format("DB{0}", strcallbk))
                         DataGridView1.DataSource = ds9.Tables(0)
                     End Using
-                    Dim str4Begin As String = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{0}>{1} {2}<eoh>", Len(ver), ver, vbNewLine)
+                    Dim str4Begin As String = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{0}>{1} {2}<eoh>", Len(ver), ver, vbNewLine)
                     Dim NOMFICH As String = (Regex.Replace(Me.Startd.Text, "/", "-"))
                     SaveFileDialog1.FileName = String.Format("{0}-HamQTH-{1}", strcallbk, NOMFICH)
                     SaveFileDialog1.Filter = "ADI files (*.ADI)|*.ADI"
-                    SaveFileDialog1.ShowDialog()
+                    If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
                     If (SaveFileDialog1.FileName) <> String.Empty Then
                         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
                         PrintLine(1, "ADIF Export from PELNENOR, conforming to ADIF standard specification V 2.00")
@@ -292,11 +293,11 @@ Public Class FormhamqthUpload
                         cmd9.Fill(ds9, String.Format("DB{0}", strcallbk))
                         DataGridView1.DataSource = ds9.Tables(0)
                     End Using
-                    Dim str4Begin As String = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbNewLine)
+                    Dim str4Begin As String = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbNewLine)
                     Dim NOMFICH As String = (Regex.Replace(Me.Startd.Text, "/", "-"))
                     SaveFileDialog1.FileName = String.Format("{0}-HamQTH-{1}", strcallbk, NOMFICH)
                     SaveFileDialog1.Filter = "ADI files (*.ADI)|*.ADI"
-                    SaveFileDialog1.ShowDialog()
+                    If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
                     If (SaveFileDialog1.FileName) <> String.Empty Then
                         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
                         PrintLine(1, "ADIF Export from PELNENOR, conforming to ADIF standard specification V 2.00")
@@ -394,12 +395,12 @@ Public Class FormhamqthUpload
     ''' <summary>
     ''' Runs off the UI thread while the file chooser is open. It waits 1000 ms for the chooser to
     ''' appear, then types the saved path and Enter into whichever window is active. In SendKeys,
-    ''' the characters + ^ % ~ ( ) { } have special meaning, so a path containing them is not typed
-    ''' literally.
+    ''' the characters + ^ % ~ ( ) { } [ ] have special meaning, so each is enclosed in braces to be
+    ''' typed literally.
     ''' </summary>
     Private Sub SendK()
         System.Threading.Thread.Sleep(1000)
-        System.Windows.Forms.SendKeys.SendWait(SaveFileDialog1.FileName)
+        System.Windows.Forms.SendKeys.SendWait(Regex.Replace(SaveFileDialog1.FileName, "[+^%~(){}\[\]]", "{$0}"))
         System.Windows.Forms.SendKeys.SendWait(vbCr)
     End Sub
     ''' <summary>
@@ -473,7 +474,14 @@ Public Class FormhamqthUpload
                 HAMGU.Text = readinfo("hamqthu").ToString
                 HAMGP.Text = readinfo("hamqthp").ToString
             End While
+            readinfo.Close()
+            cmdI.Dispose()
+            conI.Close()
         End If
+    End Sub
+
+    Private Sub FormhamqthUpload_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        con.Close()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
