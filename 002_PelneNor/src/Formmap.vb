@@ -1,10 +1,10 @@
 Imports System.Data.SQLite
 Imports System.IO
 Public Class Formmap
-    Private p1 As New Point(100, 100)
-    Private p2 As New Point(500, 100)
+    Private p1 As New Point
+    Private p2 As New Point
     Private dat As Date
-    Private ReadOnly pi As Double = 3.141599265
+    Private ReadOnly pi As Double = Math.PI
     Private ReadOnly RtoD As Double = 180 / pi
     Private ReadOnly DtoR As Double = pi / 180
     Private ReadOnly RE As Double = 6371.29
@@ -22,6 +22,7 @@ Public Class Formmap
     Private ReadOnly K As Double = 0.017453292519943295
     Private OPLatitude As Integer
     Private OPLongitude As Integer
+    Private HomeLoaded As Boolean
     Private ReadOnly SpotMarker(100) As Label 'all Marker in an array
     Private ReadOnly Homemarker As Label 'Home coordinates white marker
     Private SN As Integer
@@ -170,7 +171,11 @@ Public Class Formmap
                 While sqlitereader.Read
                     OPLatitude = CInt(Val(sqlitereader("OPLatitude").ToString)) 'Φ  
                     OPLongitude = CInt(Val(sqlitereader("OPLongitude").ToString)) 'Λ
+                    HomeLoaded = True
                 End While
+                sqlitereader.Close()
+                sqlitecmd.Dispose()
+                conssqlite.Close()
                 dt = GMTNow()
                 Dim timeDiff = dt - Date.Now
                 ' This is UTC minus local time, rounded to whole hours; a clock at UTC+2 gives -2.
@@ -196,7 +201,7 @@ Public Class Formmap
             SpotMarker(SN) = New Label
             AddHandler SpotMarker(SN).Click, AddressOf Spotmarker_Click
             SpotMarker(SN).AutoSize = False
-            SpotMarker(SN).Tag = String.Format("Test{0}     Lat: {1}     Lon: {2}", SN, y, x)
+            SpotMarker(SN).Tag = String.Format("Test{0}     Lat: {1}     Lon: {2}", SN, latitude, longitude)
             SpotMarker(SN).Name = "SpotMarker-" & SN
             Me.ToolTip1.SetToolTip(SpotMarker(SN), SpotMarker(SN).Tag)
             SpotMarker(SN).Visible = True
@@ -205,8 +210,8 @@ Public Class Formmap
             SpotMarker(SN).BackColor = Color.Red
             PictureBox1.Controls.Add(SpotMarker(SN))
             SN += 1
-            ' A point equal to (0,0) counts as unset. The starting values are not (0,0), so
-            ' nothing is stored here until Timer2 has reset both points.
+            ' A point equal to (0,0) counts as unset. Both points start at (0,0), and Timer2
+            ' resets them after each line is drawn.
             If p1 = New Point Then
                 p1 = New Point(CInt(x) - 1, CInt(y) - 1)
             ElseIf p2 = New Point Then
@@ -290,7 +295,7 @@ Public Class Formmap
                 x0 = SunLon - (i / xscale) - 180
                 y0 = SunLon - ((i + 1) / xscale) - 180
                 Lat = ComputeLat(x0, dec)
-                g.DrawLine(shadepen, i, ymid - (Lat * yscale), (i + xscale), ymid - (yscale))
+                g.DrawLine(shadepen, i, ymid - (Lat * yscale), (i + 1), ymid - (ComputeLat(y0, dec) * yscale))
                 g.DrawLine(shadepen, i, ymid - (Lat * yscale), i, ymid + (sign * PictureBox1.Height) - 2)
             Next
         Catch ex As Exception
@@ -313,7 +318,7 @@ Public Class Formmap
                 Next
                 Array.Clear(SpotMarker, 0, SpotMarker.Length)
                 SN = 0
-                If FormatNumber(Val(OPLatitude), 2) = String.Empty Then
+                If Not HomeLoaded Then
                 Else
                     Mapcoords(OPLatitude, OPLongitude)
                 End If
@@ -329,14 +334,15 @@ Public Class Formmap
                 ' Non-numeric LAT or LON text makes CDbl throw, which ends in the message box
                 ' below.
                 Mapcoords(CDbl(LAT.Text), CDbl(LON.Text))
-                If FormatNumber(Val(OPLatitude), 2) = String.Empty Then
+                If Not HomeLoaded Then
                 Else
                     Mapcoords(OPLatitude, OPLongitude)
                 End If
                 ' This line is drawn outside the Paint handler, so the next refresh of
                 ' PictureBox1, such as the one on the minute tick, paints over it.
                 Dim g As Graphics = Graphics.FromHwnd(PictureBox1.Handle)
-                g.DrawLine(System.Drawing.Pens.Red, p1, p2)
+                If HomeLoaded Then g.DrawLine(System.Drawing.Pens.Red, p1, p2)
+                g.Dispose()
                 p1 = New Point
                 p2 = New Point
             End If
@@ -386,8 +392,11 @@ Public Class Formmap
             sqlitecmd.Parameters.AddWithValue("@FormmapSizeHeight", Me.Size.Height)
             ' Only the row whose id equals Getid is updated; with no such row nothing is saved.
             sqlitecmd.Parameters.AddWithValue("@id", Getid)
-            sqlitecmd.ExecuteNonQuery()
-            conssqlite.Close()
+            Try
+                sqlitecmd.ExecuteNonQuery()
+            Finally
+                conssqlite.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
