@@ -196,7 +196,7 @@ Public Class FormqsoList_NEW
 
         For n As Double = s To e
             ' The last page may be short. Stop at the end of dt instead of indexing past it.
-            If n = dt.Rows.Count Then
+            If n >= dt.Rows.Count Then
                 Exit For
             End If
             Dim row As DataRow = dt.Rows(n)
@@ -378,9 +378,9 @@ Public Class FormqsoList_NEW
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' "Today" and "Yesterday" are tested before "On" because all three are substring tests.
         If ComboBox2.Text.Contains("Today") Then
-            ' Reads the date from qso_date2 rather than the clock. Load sets that box to the date
-            ' of that moment.
-            cv = Regex.Replace(qso_date2.Text, "/", String.Empty)
+            ' Takes the date from the local clock, formatted the same way as at load, and
+            ' stripped to yyyyMMdd.
+            cv = Regex.Replace(Date.Today.ToString("yyyy/MM/dd", CultureInfo.GetCultureInfo("en-US").DateTimeFormat), "/", String.Empty)
 
             lst1.FullRowSelect = True
             lbl_start.Text = "0 / 0"

@@ -73,13 +73,20 @@ Public Class LogbookTests
                                           pages = list.lbl_start.Text & " " & list.lst1.Items.Count
                                           list.btn_next.PerformClick()
                                           pages &= ", " & list.lbl_start.Text & " " & list.lst1.Items.Count
+                                          ' A search with no rows, then the paging buttons.
+                                          list.ComboBox1.Text = "Equals"
+                                          list.OPCallSignbk.Text = "ZZ9ZZ"
+                                          list.BSearch.PerformClick()
+                                          list.btn_next.PerformClick()
+                                          list.btn_last.PerformClick()
+                                          pages &= ", " & list.lst1.Items.Count
                                       End Sub))
         main.Invoke(New MethodInvoker(Sub()
                                           main.MyAppNotifyIcon.Dispose()
                                           main.Close()
                                       End Sub))
         Assert.True(app.Join(10000))
-        Assert.Equal("1 / 2 50, 2 / 2 1", pages)
+        Assert.Equal("1 / 2 50, 2 / 2 1, 0", pages)
     End Sub
 
     <Fact>
