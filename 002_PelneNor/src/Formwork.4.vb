@@ -24,10 +24,10 @@ Partial Public Class Formwork
                             frmDXspot.DXfreq.Text = Strings.Left(Trim(NumericUpDown1.Value), 5)
                         Else
                             If NumericUpDown1.Text.Length = "9" Then
-                                frmDXspot.DXfreq.Text = Strings.Left(Trim(NumericUpDown1.Value), 4)
+                                frmDXspot.DXfreq.Text = Strings.Left(Trim(NumericUpDown1.Value), 6)
                             Else
                                 If NumericUpDown1.Text.Length = "10" Then
-                                    frmDXspot.DXfreq.Text = Strings.Left(Trim(NumericUpDown1.Value), 5)
+                                    frmDXspot.DXfreq.Text = Strings.Left(Trim(NumericUpDown1.Value), 7)
                                 End If
                             End If
                         End If
@@ -107,7 +107,7 @@ Partial Public Class Formwork
             If NumericUpDown1.Value >= 430000000 And NumericUpDown1.Value < 450000000 Then
                 bands.Text = "70CM"
             End If
-            If NumericUpDown1.Value >= 2300 And NumericUpDown1.Value < 2450 Then
+            If NumericUpDown1.Value >= 2300000000D And NumericUpDown1.Value < 2450000000D Then
                 bands.Text = "13CM"
             End If
             ' Every change is saved at once, so the zero fallback and the next start see it.
@@ -125,9 +125,8 @@ Partial Public Class Formwork
             If Not Bg10.IsBusy Then
                 Bg10.RunWorkerAsync()
             End If
-            ' The refresh invoked by Bg10 waits for this handler to finish, so this counts the
-            ' rows shown before the refresh.
-            WORKQSO.Label18.Text = WORKQSO.DataGridView1.Rows.Count - 1
+            ' The refresh invoked by Bg10 waits for this handler to finish and sets the row count
+            ' itself once the grid is reloaded.
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -268,6 +267,7 @@ Partial Public Class Formwork
                 adapter.SelectCommand.Parameters.AddWithValue("@limit", Combomix)
                 Dim ds As New DataSet()
                 adapter.Fill(ds, String.Format("DB{0}", strcallbk))
+                adapter.Dispose()
                 WORKQSO.DataGridView1.DataSource = ds.Tables(String.Format("DB{0}", strcallbk)).DefaultView
                 With WORKQSO.DataGridView1
                     ' Column indexes follow the select list, so index 0 is Qso_id and index 11 is
@@ -298,15 +298,21 @@ Partial Public Class Formwork
                     .Columns(11).Visible = False
 
                 End With
+                ' The rebound grid has new columns: the ones hidden through WORKQSO's column menu
+                ' are hidden again.
+                WORKQSO.ApplyColumnMenu()
+                ' AllowUserToAddRows is False in WORKQSO, so Rows.Count is the number of loaded QSOs.
+                WORKQSO.Label18.Text = WORKQSO.DataGridView1.Rows.Count
 
             End Using
 
             Using conns As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", strcallbk))
-                Dim SQL As New SQLiteCommand(String.Format(" SELECT status FROM info{0}", strcallbk), conns)
-                ' ExecuteScalar returns the first column of the first row, or Nothing when the
-                ' table is empty.
-                If conns.State <> ConnectionState.Open Then conns.Open()
-                lblDisplay.Text = SQL.ExecuteScalar()
+                Using SQL As New SQLiteCommand(String.Format(" SELECT status FROM info{0}", strcallbk), conns)
+                    ' ExecuteScalar returns the first column of the first row, or Nothing when the
+                    ' table is empty.
+                    If conns.State <> ConnectionState.Open Then conns.Open()
+                    lblDisplay.Text = SQL.ExecuteScalar()
+                End Using
 
             End Using
 
