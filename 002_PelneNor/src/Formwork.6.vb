@@ -31,9 +31,8 @@ Partial Public Class Formwork
         Label16.Text = String.Empty
         Label19.Text = String.Empty
         Formmap.LAT.Text = String.Empty
-        ' The entry-row count is one less than the grid's row count; it is refreshed here so the
-        ' shown total includes the contact just saved.
-        WORKQSO.Label18.Text = WORKQSO.DataGridView1.Rows.Count - 1
+        ' The QSO count in WORKQSO is set by the grid refresh (CheckstatusgetRefreshData), once
+        ' the grid is reloaded.
         ' This re-enables the save button that Addinfoqso disables on entry, so a successful save
         ' lands here before another save is possible.
         Button2.Enabled = True
@@ -221,10 +220,10 @@ Partial Public Class Formwork
 
             ' RSet keeps only the leftmost characters when the text is longer than the width. So
             ' "7074000" (7) gives "7074", "14074000" (8) gives "14074", and "144174000" (9) gives
-            ' "144174". Shorter texts pass through unchanged.
+            ' "144174", and "2300000000" (10) gives "2300000". Shorter texts pass through unchanged.
             Dim bins As String = NumericUpDown1.Value.ToString()
             If bins.Length = 10 Then
-                timekKk = RSet(bins, 5)
+                timekKk = RSet(bins, 7)
             ElseIf bins.Length = 9 Then
                 timekKk = RSet(bins, 6)
             ElseIf bins.Length = 8 Then
@@ -399,6 +398,7 @@ Partial Public Class Formwork
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Button2.Enabled = True
         End Try
 
     End Sub
@@ -621,10 +621,12 @@ Partial Public Class Formwork
                 cvVV = Regex.Replace(ReplaceDatetxt, "/", "")
 
                 ' A decimal point is put back into the frequency: "7074" becomes "7.074", "14074"
-                ' becomes "14.074", "144174" becomes "14.4174". Any other length leaves stg with
-                ' its previous value.
-                If timekKk.Length = 6 Then
-                    stg = timekKk.Insert(2, ".")
+                ' becomes "14.074", "144174" becomes "144.174", "2300000" becomes "2300.000". Any
+                ' other length leaves stg with its previous value.
+                If timekKk.Length = 7 Then
+                    stg = timekKk.Insert(4, ".")
+                ElseIf timekKk.Length = 6 Then
+                    stg = timekKk.Insert(3, ".")
                 ElseIf timekKk.Length = 5 Then
                     stg = timekKk.Insert(2, ".")
                 ElseIf timekKk.Length = 4 Then
