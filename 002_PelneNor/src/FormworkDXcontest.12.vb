@@ -23,6 +23,7 @@ Partial Public Class FormworkDXcontest
         ' Each station folder and contest has its own database. Every "already worked" count below
         ' covers only this contest's log.
         ConDB4 = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", AllMod.strcallbk, bklogcontest))
+        Try
         ' A newly created connection is always closed, so this line always opens it.
         If ConDB4.State = ConnectionState.Open Then Else ConDB4.Open()
 
@@ -275,7 +276,7 @@ Partial Public Class FormworkDXcontest
                 End If
                 If OMContinent = "EU" Then : Points.Text = "5"
                 End If
-                If OMContinent = "OC" Then : Points.Text = "2"
+                If OMContinent = "OC" Then : Points.Text = "5"
                 End If
                 If OMContinent = "AS" Then : Points.Text = "5"
                 End If
@@ -1143,7 +1144,7 @@ Partial Public Class FormworkDXcontest
             Next
             If Exchange_r.Text = String.Empty Then : Multi22.BackColor = Color.Empty
             ElseIf IsNumeric(Exchange_r.Text) Then : Multi22.BackColor = Color.Empty
-            ElseIf Letters And nums Then
+            ElseIf Letters Then
                 Dim sSQLCom6 As New SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE rcvd_number = @rcvd_number and Band = @Band", ConDB4)
                 sSQLCom6.Parameters.AddWithValue("rcvd_number", Trim(Exchange_r.Text))
                 sSQLCom6.Parameters.AddWithValue("Band", bands.Text)
@@ -1305,5 +1306,8 @@ Partial Public Class FormworkDXcontest
             End If
         End If
 
+        Finally
+            ConDB4.Dispose()
+        End Try
     End Sub
 End Class
