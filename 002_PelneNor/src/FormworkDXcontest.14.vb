@@ -24,7 +24,7 @@ Partial Public Class FormworkDXcontest
         ' Each call sign and contest has its own database file, built from strcallbk and
         ' bklogcontest under C:\BKHAMLOG\contest. Every query below counts rows of its DBqsos
         ' table.
-        Dim csonexds As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest))
+        Using csonexds As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest))
         If csonexds.State <> ConnectionState.Open Then
             csonexds.Open()
         End If
@@ -167,9 +167,9 @@ Partial Public Class FormworkDXcontest
             If Continentx1 = "SA" Then
                 If OMContinent = "EU" Then Points.Text = "5"
                 If OMContinent = "NA" Then Points.Text = "5"
-                If OMContinent = "SA" Then Points.Text = "5"
+                If OMContinent = "SA" Then Points.Text = "3"
                 If OMContinent = "OC" Then Points.Text = "5"
-                If OMContinent = "AS" Then Points.Text = "3"
+                If OMContinent = "AS" Then Points.Text = "5"
                 If OMContinent = "AF" Then Points.Text = "5"
                 If OMcountry = "Slovak Rep." Then Points.Text = "10"
                 If OMcountry = "Czech Rep." Then Points.Text = "10"
@@ -724,7 +724,7 @@ Partial Public Class FormworkDXcontest
                     Dim numberx As String = Exchange_r.Text
 
                     ' The "0#" format pads to at least two digits: 7 gives "07", 123 stays "123".
-                    number = String.Format("{0:0#}", CInt(Exchange_r.Text))
+                    number = String.Format("{0:0#}", Val(Exchange_r.Text))
                     ' The lookup uses the trimmed raw exchange per band. The padded number only
                     ' goes to Multi22.Text.
                     Dim comx As New SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE rcvd_number = @rcvd_number and  Band = @Band", csonexds)
@@ -734,7 +734,7 @@ Partial Public Class FormworkDXcontest
                     Dim rowCoun1 As Integer = Convert.ToInt32(comx.ExecuteScalar())
                     If rowCoun1 = 0 Then
 
-                        Multi22.Visible = False
+                        Multi22.Visible = True
                         Multi22.Text = number
                         Multi22.BackColor = Color.Yellow
                     Else
@@ -1381,9 +1381,9 @@ Partial Public Class FormworkDXcontest
                     If PFXX = OMPFX Then Points.Text = "2"
                 End If
                 If OMbands = "40M" Then
-                    If OMContinent = "AS" Then Points.Text = "6"
+                    If OMContinent = "AS" Then Points.Text = "10"
                     If OMContinent = "NA" Then Points.Text = "10"
-                    If OMContinent = "SA" Then Points.Text = "10"
+                    If OMContinent = "SA" Then Points.Text = "6"
                     If OMContinent = "EU" Then Points.Text = "10"
                     If OMContinent = "OC" Then Points.Text = "10"
                     If OMContinent = "AF" Then Points.Text = "10"
@@ -1737,5 +1737,6 @@ Partial Public Class FormworkDXcontest
         End If
 
 
+        End Using
     End Sub
 End Class
