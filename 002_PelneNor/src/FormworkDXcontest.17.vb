@@ -8,11 +8,11 @@ Partial Public Class FormworkDXcontest
     Inherits Form
 
     ''' <summary>
-    ''' Runs until the settings flag reads "1". A failed ALTER with this HResult sets the flag,
-    ''' which stops the upgrade on later calls.
+    ''' Runs on every call, so each contest database gets the columns. A failed ALTER with this
+    ''' HResult still sets the settings flag.
     ''' </summary>
     Private Sub Ubdetcol()
-        If My.Settings.updatedtable3 <> "1" Then
+        If True Then
             Dim SQLconex As New SQLiteConnection
             SQLconex.ConnectionString = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
             If SQLconex.State <> ConnectionState.Open Then
