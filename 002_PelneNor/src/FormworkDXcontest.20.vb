@@ -63,9 +63,11 @@ Partial Public Class FormworkDXcontest
         If OmniRigC = "Y" Then
             Dim freq As Integer
 
-            ' Rounds down to a whole thousand, e.g. "14025678" gives 14025000. CDbl throws on
-            ' empty or non-numeric text, and CInt overflows above Integer.MaxValue.
-            freq = CInt(Int(CDbl(frequp.Text) / 1000) * 1000)
+            ' Rounds down to a whole thousand, e.g. "14025678" gives 14025000. Empty or
+            ' non-numeric text is ignored, and CInt overflows above Integer.MaxValue.
+            Dim freqValue As Double
+            If Not Double.TryParse(frequp.Text, freqValue) Then Exit Sub
+            freq = CInt(Int(freqValue / 1000) * 1000)
 
             Rig.SetSimplexMode(freq)
         End If
