@@ -21,7 +21,7 @@ Partial Public Class FormworkDXcontest
             ' Each contest has its own database file. bklogcontest names the file, and strcallbk
             ' names the folder under C:\BKHAMLOG\contest.
             Dim sourcedata = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
-            Dim sqlqBand As New SQLiteConnection(sourcedata)
+            Using sqlqBand As New SQLiteConnection(sourcedata)
             ' SUM over no matching rows returns NULL, not 0. A band with no contacts therefore
             ' shows an empty cell rather than zero.
             Dim sqlcBand As New SQLiteCommand("select SUM(multi2) FROM DBqsos where band='40M' ", sqlqBand)
@@ -144,10 +144,11 @@ Partial Public Class FormworkDXcontest
             ' The connection is closed only after the last read, because every ExecuteScalar above
             ' needs it open.
             sqlqBand.Close()
+            End Using
         Else
             '------------------------------------------------
             Dim sourcedata = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
-            Dim sqlqBand As New SQLiteConnection(sourcedata)
+            Using sqlqBand As New SQLiteConnection(sourcedata)
             Dim sqlcBand As New SQLiteCommand("select SUM(multi2) FROM DBqsos where band='40M' ", sqlqBand)
             If sqlqBand.State = ConnectionState.Open Then
             Else
@@ -236,6 +237,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(3).Cells(7).Value = String.Empty
             End If
             sqlqBand.Close()
+            End Using
         End If
     End Sub
 
@@ -257,7 +259,7 @@ Partial Public Class FormworkDXcontest
             ' The score comes from the shared DBDXContest.s3db file in the station's folder, not
             ' from the per-contest file Button7k reads.
             Dim sourcedata = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk)
-            Dim sqlqBand As New SQLiteConnection(sourcedata)
+            Using sqlqBand As New SQLiteConnection(sourcedata)
             ' contestnyear is matched against bklogcontest, the same value that names the
             ' per-contest file. If no setting row matches, ExecuteScalar returns Nothing and the
             ' cell shows "-".
@@ -281,6 +283,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(5).Cells(9).Value = "-"
             End If
             sqlqBand.Close()
+            End Using
         Else
             ' Only columns 1 to 6 get "-" here, because column 7 receives the score below.
             DataGridView2.Rows(5).Cells(3).Value = "-"
@@ -290,7 +293,7 @@ Partial Public Class FormworkDXcontest
             DataGridView2.Rows(5).Cells(5).Value = "-"
             DataGridView2.Rows(5).Cells(6).Value = "-"
             Dim sourcedata = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk)
-            Dim sqlqBand As New SQLiteConnection(sourcedata)
+            Using sqlqBand As New SQLiteConnection(sourcedata)
             ' This is the same lookup as the VHF branch; only the target column differs.
             Dim sqlcBand As New SQLiteCommand("select score FROM DBSetting where contestnyear=@contestnyear ", sqlqBand)
             sqlcBand.Parameters.AddWithValue("@contestnyear", If(bklogcontest, String.Empty))
@@ -309,6 +312,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(5).Cells(7).Value = "-"
             End If
             sqlqBand.Close()
+            End Using
         End If
     End Sub
 
