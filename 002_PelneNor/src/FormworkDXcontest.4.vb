@@ -19,6 +19,7 @@ Partial Public Class FormworkDXcontest
             ' The file path is built from AllMod.strcallbk and bklogcontest, so both must be set
             ' before this runs.
             Dim ketnoicontest As New SQLite.SQLiteConnection(strsqlcontest)
+            Try
 
             ' Each band query converts every txttime to seconds with STRFTIME('%s'), sums them and
             ' formats the sum back as HH:MM:SS. TIME() keeps only the time of day, so a sum of
@@ -130,7 +131,9 @@ Partial Public Class FormworkDXcontest
             End If
 
 
-            ketnoicontest.Close()
+            Finally
+                ketnoicontest.Close()
+            End Try
 
         Else
             '---------get info 
@@ -139,6 +142,7 @@ Partial Public Class FormworkDXcontest
             ' This branch runs the same band queries into the same cells as the VHF branch, minus
             ' 6M and 2M.
             Dim ketnoicontest As New SQLite.SQLiteConnection(strsqlcontest)
+            Try
 
             Dim truymcc40 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='40M' ", ketnoicontest)
             If Not (ketnoicontest.State = ConnectionState.Open) Then
@@ -220,7 +224,9 @@ Partial Public Class FormworkDXcontest
             End If
 
 
-            ketnoicontest.Close()
+            Finally
+                ketnoicontest.Close()
+            End Try
         End If
 
     End Sub
