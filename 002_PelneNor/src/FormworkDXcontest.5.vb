@@ -17,7 +17,7 @@ Partial Public Class FormworkDXcontest
             ' Each contest log is its own database file, kept in the strcallbk folder and named
             ' after bklogcontest.
             strKetnoi = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
-            Dim conn As SQLiteConnection = New SQLiteConnection(strKetnoi)
+            Using conn As SQLiteConnection = New SQLiteConnection(strKetnoi)
             'xu ly sum(multi3)
             dienthoai400 = New SQLiteCommand("select SUM(multi3) FROM DBqsos where band='40M' ", conn)
             ' The connection only has to be open before the first ExecuteScalar; building a
@@ -75,11 +75,12 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(7).Value = dienthoaitotall.ExecuteScalar
             End If
             conn.Close()
+            End Using
         ElseIf contestnx = "CQ World Wide VHF Contest" Then
             Dim strKetnoi As String
             Dim dienthoai400, dienthoai200, dienthoai1600, dienthoai800, dienthoai150, dienthoai100 As SQLiteCommand
             strKetnoi = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
-            Dim conn As SQLiteConnection = New SQLiteConnection(strKetnoi)
+            Using conn As SQLiteConnection = New SQLiteConnection(strKetnoi)
             ' In this contest the cells hold summed operating time rather than points.
             ' STRFTIME('%s') turns each txttime into seconds, and TIME(...,'unixepoch') turns the
             ' total back into HH:MM:SS. A time with no date counts as 2000-01-01, which is a whole
@@ -150,11 +151,12 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(9).Value = dienthoaitotall.ExecuteScalar
             End If
             conn.Close()
+            End Using
         Else
             Dim strKetnoi As String
             Dim dienthoai400, dienthoai200, dienthoai1600, dienthoai800, dienthoai150, dienthoai100 As SQLiteCommand
             strKetnoi = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
-            Dim conn As SQLiteConnection = New SQLiteConnection(strKetnoi)
+            Using conn As SQLiteConnection = New SQLiteConnection(strKetnoi)
             dienthoai400 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='40M' ", conn)
             If conn.State <> ConnectionState.Open Then conn.Open()
             If IsDBNull(dienthoai400.ExecuteScalar) OrElse dienthoai400.ExecuteScalar Is Nothing OrElse dienthoai400.ExecuteScalar.ToString().Trim() = String.Empty Then
@@ -206,6 +208,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(7).Value = dienthoaitotall.ExecuteScalar
             End If
             conn.Close()
+            End Using
         End If
 
     End Sub
