@@ -21,7 +21,7 @@ Partial Public Class FormworkDXcontest
         ' Each contest log is a separate SQLite file. It sits in a folder named by
         ' AllMod.strcallbk and is named DB followed by bklogcontest, so bklogcontest 7 opens
         ' DB7.s3db. All multiplier counts below come only from that file.
-        Dim DX As New SQLite.SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", AllMod.strcallbk, bklogcontest))
+        Using DX As New SQLite.SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", AllMod.strcallbk, bklogcontest))
         If DX.State = ConnectionState.Open Then
         Else
             ' Every query below runs on this one connection and expects a DBqsos table in the
@@ -350,7 +350,7 @@ Partial Public Class FormworkDXcontest
 
                 ' Membership multiplier: it is new when no QSO in the log has inputmembre TRC for
                 ' this country, mode and band.
-                Dim commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE country=@country AND MODE=@MODE AND inputmembre=@inputmembre and  Band=@Band", DX)
+                Using commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE country=@country AND MODE=@MODE AND inputmembre=@inputmembre and  Band=@Band", DX)
                 commandM.Parameters.AddWithValue("country", OMcountry)
                 commandM.Parameters.AddWithValue("mode", sMODECUSB)
                 commandM.Parameters.AddWithValue("inputmembre", "TRC")
@@ -370,6 +370,7 @@ Partial Public Class FormworkDXcontest
                     Multi22.BackColor = Color.Yellow
                     Multi22.Text = "TRC"
                 End If
+                End Using
 
 
             End If
@@ -453,7 +454,7 @@ Partial Public Class FormworkDXcontest
                 ' values must match the text produced here exactly.
                 number = String.Format("{00:00#}", excqz)
 
-                Dim commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE cqz = @cqz AND Band = @Band", DX)
+                Using commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE cqz = @cqz AND Band = @Band", DX)
                 commandM.Parameters.AddWithValue("cqz", Trim(number))
                 commandM.Parameters.AddWithValue("Band", bands.Text)
                 Dim rowCount As Integer = Convert.ToInt32(commandM.ExecuteScalar)
@@ -466,6 +467,7 @@ Partial Public Class FormworkDXcontest
                     Multi22.Text = number
                     Multi22.BackColor = Color.Yellow
                 End If
+                End Using
             End If
         End If
         '.......................Baltic Contest........................
@@ -925,7 +927,7 @@ Partial Public Class FormworkDXcontest
                 If Not IsNumeric(Exchange_r.Text) Then
 
 
-                    Dim commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE rcvd_number = @rcvd_number AND Band = @Band", DX)
+                    Using commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE rcvd_number = @rcvd_number AND Band = @Band", DX)
                     commandM.Parameters.AddWithValue("rcvd_number", Trim(Exchange_r.Text))
                     commandM.Parameters.AddWithValue("Band", bands.Text)
                     Dim rowCount As Integer = Convert.ToInt32(commandM.ExecuteScalar)
@@ -939,6 +941,7 @@ Partial Public Class FormworkDXcontest
                         Multi22.Text = Exchange_r.Text
                         Multi22.BackColor = Color.Yellow
                     End If
+                    End Using
                 End If
             End If
         End If
@@ -1021,7 +1024,7 @@ out1:
                 If IsNumeric(Exchange_r.Text) Then GoTo out12
                 If Not IsNumeric(Exchange_r.Text) Then
 
-                    Dim commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE rcvd_number = @rcvd_number AND Band = @Band", DX)
+                    Using commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE rcvd_number = @rcvd_number AND Band = @Band", DX)
                     commandM.Parameters.AddWithValue("rcvd_number", Trim(Exchange_r.Text))
                     commandM.Parameters.AddWithValue("Band", bands.Text)
                     Dim rowCount As Integer = Convert.ToInt32(commandM.ExecuteScalar)
@@ -1033,6 +1036,7 @@ out1:
                         Multi22.Text = Exchange_r.Text
                         Multi22.BackColor = Color.Yellow
                     End If
+                    End Using
                 End If
             End If
         End If
@@ -1354,19 +1358,19 @@ out12:
                 End If
             End If
 
-            ' Same test as in the CQ WW block. Only a Nothing or blank Exchange_r skips the zone
-            ' lookup.
+            ' Same test as in the CQ WW block, plus a numeric check. A Nothing, blank or
+            ' non-numeric Exchange_r skips the zone lookup.
             If Not (IsDBNull(Exchange_r.Text) = False AndAlso Not (Exchange_r.Text Is Nothing)) _
-                OrElse Exchange_r.Text.Trim() = String.Empty Then
+                OrElse Exchange_r.Text.Trim() = String.Empty OrElse Not IsNumeric(Exchange_r.Text) Then
 
             Else
 
                 excqz = Exchange_r.Text
                 ' CInt followed by the 0# format pads the zone to two digits, so 5 becomes 05 and
                 ' 14 stays 14. The cqz column must hold that form for a worked zone to be found. A
-                ' non-numeric entry makes CInt throw before the query runs.
+                ' non-numeric entry never reaches CInt, because the test above skips it.
                 number = String.Format("{0:0#}", CInt(excqz))
-                Dim commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE cqz = @cqz AND Band = @Band", DX)
+                Using commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE cqz = @cqz AND Band = @Band", DX)
                 commandM.Parameters.AddWithValue("cqz", Trim(number))
                 commandM.Parameters.AddWithValue("Band", bands.Text)
                 Dim rowCount As Integer = Convert.ToInt32(commandM.ExecuteScalar)
@@ -1378,6 +1382,7 @@ out12:
                     Multi22.Text = number
                     Multi22.BackColor = Color.Yellow
                 End If
+                End Using
             End If
         End If
 
@@ -1485,7 +1490,7 @@ out12:
                 If Not IsNumeric(Exchange_r.Text) Then
 
 
-                    Dim commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE rcvd_number = @rcvd_number AND Band = @Band", DX)
+                    Using commandM As New System.Data.SQLite.SQLiteCommand("SELECT COUNT(*) FROM DBqsos WHERE rcvd_number = @rcvd_number AND Band = @Band", DX)
                     commandM.Parameters.AddWithValue("rcvd_number", Trim(Exchange_r.Text))
                     commandM.Parameters.AddWithValue("Band", bands.Text)
 
@@ -1504,10 +1509,12 @@ out12:
                         Multi22.Text = Exchange_r.Text
                         Multi22.BackColor = Color.Yellow
                     End If
+                    End Using
                 End If
 
             End If
         End If
 out:
+        End Using
     End Sub
 End Class
