@@ -24,7 +24,7 @@ Partial Public Class FormworkDXcontest
         ' folder on drive C. The path is built by plain text substitution, so both values must be
         ' usable as folder and file names. Every count below reads the DBqsos table of this file,
         ' and a zero count is what marks a multiplier as new.
-        Dim myConn = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest))
+        Using myConn As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest))
 
         ' A connection created on the line above always starts closed, so Open always runs here.
         ' Open throws if the file cannot be opened, and nothing in this method catches it.
@@ -49,7 +49,7 @@ Partial Public Class FormworkDXcontest
             ' makes it a new multiplier, shown by copying the prefix into Multi on the Info
             ' background.
             If rowCount <> 0 Then
-                Multi22.BackColor = Nothing
+                Multi.BackColor = Nothing
                 Multi.Text = String.Empty
             Else
                 Multi.Text = prfxBox.Text
@@ -4762,6 +4762,8 @@ Partial Public Class FormworkDXcontest
             End If
 
         End If
+
+        End Using
 
     End Sub
 
