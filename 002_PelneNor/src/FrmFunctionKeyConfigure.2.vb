@@ -67,6 +67,9 @@ Public Class FrmFunctionKeyConfigure
                 ' nor "no".
                 dxcontestx = SQLite6reader("dxcontest").ToString
             End While
+            SQLite6reader.Close()
+            SQLite6Cmd.Dispose()
+            Mysqliteconn6.Dispose()
         End If
 
         ' In DX-contest mode the "@" wild card is described as sending the exchange instead of my
