@@ -208,11 +208,18 @@ Public Class InfobkPadd
         ' Text1 is cleared on every keystroke so that hits from the previous call text do not pile
         ' up.
         Text1.Text = String.Empty
+        LAT.Text = String.Empty
+        LON.Text = String.Empty
+        PFX.Text = String.Empty
+        country.Text = String.Empty
+        Lcqzone.Text = String.Empty
+        Lituzone.Text = String.Empty
+        Continent.Text = String.Empty
+        dxcc.Text = String.Empty
         Dim index As Integer
 
         ' Every hit overwrites the location fields, so the last hit wins. Text1 collects one line
-        ' per hit. With zero hits the loop does not run, and the fields keep the values from the
-        ' previous call text.
+        ' per hit. With zero hits the loop does not run, and the fields stay empty.
         For index = 0 To CallParser.HitCount - 1
             With CallParser.Item(index)
 
@@ -264,13 +271,13 @@ Public Class InfobkPadd
             freq.Text = "3.5"
         End If
         If bands.Text = "60M" Then
-            freq.Text = "5354"
+            freq.Text = "5.354"
         End If
         If bands.Text = "160M" Then
             freq.Text = "1.8"
         End If
         If bands.Text = "2M" Then
-            freq.Text = "141"
+            freq.Text = "144"
         End If
         If bands.Text = "70CM" Then
             freq.Text = "430"
