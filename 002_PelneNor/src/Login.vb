@@ -31,9 +31,9 @@ Public Class Login
             Dim fis = d.GetFiles()
             For Each fi As FileInfo In fis
                 If fi.Extension = ".s3db" Then
-                    ' Removes every "DB" in the file name before dropping the extension, so
-                    ' "K1ABCDB.s3db" is listed as "K1ABC".
-                    Dim noPr = Regex.Replace(fi.Name, "DB", String.Empty)
+                    ' Removes the "DB" at the start of the file name, then drops the extension, so
+                    ' "DBK1ABC.s3db" is listed as "K1ABC" and "DBDB1ABC.s3db" as "DB1ABC".
+                    Dim noPr = Regex.Replace(fi.Name, "^DB", String.Empty)
                     OPCallSignbk.Items.Add(Path.GetFileNameWithoutExtension(noPr))
                 End If
             Next
@@ -42,9 +42,10 @@ Public Class Login
                 Checkauto.Checked = False
             ElseIf My.Settings.CheckautoS = "Y" Then
                 Checkauto.Checked = True
-                ' Runs the login during Load, using the callsign restored above. Any setting other
+                ' Queues the login to run once Load has finished and the form is shown, using the
+                ' callsign restored above. Any setting other
                 ' than "Y" or "N" leaves the box as designed and does not log in.
-                Button1.PerformClick()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Button1.PerformClick))
 
             End If
 
@@ -103,7 +104,7 @@ Public Class Login
 
 
             Using m_dbconn As New SQLiteConnection
-                Dim cmd As New SQLiteCommand
+                Using cmd As New SQLiteCommand
 
                 ' Settings are saved before the database lookup, so they persist even if the login
                 ' then fails.
@@ -134,6 +135,7 @@ Public Class Login
                 cmd.Parameters.AddWithValue("@call", OPCallSignbk.Text)
 
                 lrd = cmd.ExecuteReader()
+                Using lrd
 
                 If lrd.HasRows Then
 
@@ -151,8 +153,10 @@ Public Class Login
                     OPCallSignbk.Text = String.Empty
 
                 End If
+                End Using
 
                 m_dbconn.Close()
+                End Using
             End Using
         Catch ex As Exception
             Dim errorMessage As String
