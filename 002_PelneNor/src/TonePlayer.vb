@@ -68,7 +68,7 @@ Public Class TonePlayer
             audioBuffer.AudioBytes = pcmData.Length
             audioBuffer.Flags = BufferFlags.EndOfStream
             audioBuffer.LoopBegin = 0
-            ' Loop length counts sample frames, not bytes: 200 bytes / 2 = 100 frames.
+            ' Loop length counts sample frames, not bytes: 4410 bytes / 2 = 2205 frames.
             audioBuffer.LoopLength = pcmData.Count \ format.BlockAlignment
             audioBuffer.LoopCount = 255 ' XAudio2.LoopInfinite
 
@@ -80,13 +80,16 @@ Public Class TonePlayer
     End Sub
 
     Private Function CreateSineData16Bit(ByVal format As WaveFormat, ByVal frequency As Double) As Byte()
-        ' Samples per cycle, truncated: 44100 \ 440 = 100. A frequency that rounds to 0 throws
-        ' here, so no voice is created and the message box shows the error.
-        Dim period As Integer = CInt(format.SamplesPerSecond \ Math.Round(frequency))
+        ' Samples holding a whole number of cycles: 440 Hz gives 22 cycles in 2205 samples. A
+        ' frequency that rounds to 0 throws here, so no voice is created and the message box
+        ' shows the error.
+        Dim roundedFrequency As Long = CLng(Math.Round(frequency))
+        Dim cycles As Long = roundedFrequency \ Gcd(format.SamplesPerSecond, roundedFrequency)
+        Dim period As Integer = CInt((cycles * format.SamplesPerSecond) \ roundedFrequency)
         Dim data As Byte() = New Byte((format.BlockAlignment * period) - 1) {}
 
         Dim theta As Double = 0
-        Dim dTheta As Double = frequency * twoPi / format.SamplesPerSecond
+        Dim dTheta As Double = cycles * twoPi / period
 
         For i As Integer = 0 To data.Length - 1 Step format.BlockAlignment
             ' Short.MaxValue times a sine stays within -32767..32767, so CShort cannot overflow.
@@ -101,6 +104,15 @@ Public Class TonePlayer
             Next
         Next
         Return data
+    End Function
+
+    Private Shared Function Gcd(ByVal a As Long, ByVal b As Long) As Long
+        While b <> 0
+            Dim t As Long = a Mod b
+            a = b
+            b = t
+        End While
+        Return a
     End Function
 
     Public Sub Start()
