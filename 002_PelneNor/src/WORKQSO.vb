@@ -4,7 +4,8 @@ Imports System.Text.RegularExpressions
 
 Public Class WORKQSO
     Private Delegate Sub checkstatusDelgetinfolast()
-    Private Combomix As String
+    ' -1 means no row limit in SQLite. It applies until the settings supply a value.
+    Private Combomix As String = "-1"
 
     ''' <summary>
     ''' Loads the newest QSOs into the grid, capped at the Combomix setting, and builds the column
@@ -111,8 +112,21 @@ Public Class WORKQSO
             Dim ht As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
             If ht.Type = DataGridViewHitTestType.ColumnHeader Then
                 DataGridView1.ContextMenuStrip = mnuColumn
+            Else
+                DataGridView1.ContextMenuStrip = Nothing
             End If
         End If
+    End Sub
+
+    Friend Sub ApplyColumnMenu()
+        For Each item As ToolStripItem In mnuColumn.Items
+            Dim mi = TryCast(item, ToolStripMenuItem)
+            If mi IsNot Nothing AndAlso Not mi.Checked Then
+                For c As Integer = 0 To DataGridView1.Columns.Count - 1
+                    If DataGridView1.Columns(c).HeaderText = mi.Text Then DataGridView1.Columns(c).Visible = False
+                Next
+            End If
+        Next
     End Sub
 
     ''' <summary>
@@ -195,6 +209,7 @@ Public Class WORKQSO
                         Label18.Text = DataGridView1.Rows.Count - 0
                         Me.Text = String.Format("Number of QSO : {0}  ", Label18.Text)
                     End With
+                    ApplyColumnMenu()
                 End Using
 
             End If
@@ -326,6 +341,7 @@ Public Class WORKQSO
                 Label18.Text = DataGridView1.Rows.Count - 0
                 Me.Text = String.Format("Number of QSO : {0}  ", Label18.Text)
             End With
+            ApplyColumnMenu()
         End Using
         CallSign.Text = String.Empty
         qsoDate.Text = String.Empty
