@@ -130,7 +130,7 @@ Public Class WORKinfo
             ' Values at or below -0.9999999 skip the square root, where 1 - H9*H9 is close to
             ' zero.
             If H9 < -0.9999999 Then
-                H9 = Math.Atan(PI / 2 * (1 - Math.Sign(H9)))
+                H9 = PI / 2 * (1 - Math.Sign(H9))
             Else
                 H9 = Math.Atan(Math.Sqrt(1 - H9 * H9) / H9) + PI / 2 * (1 - Math.Sign(H9))
             End If
@@ -251,6 +251,7 @@ Public Class WORKinfo
                         OPLongitude = rd("OPLongitude").ToString()
 
                     End While
+                    rd.Close()
 
                 End Using
 
@@ -273,7 +274,7 @@ Public Class WORKinfo
             ' ticks. Whichever timer reaches it hides its own label and resets the count.
             totalBlinkCount += 1
             If totalBlinkCount = maxNumberOfBlinksCount Then
-                Timer2.Stop()
+                Timer4.Stop()
                 Label7.Visible = False
                 totalBlinkCount = 0
 
@@ -296,7 +297,7 @@ Public Class WORKinfo
 
             totalBlinkCount += 1
             If totalBlinkCount = maxNumberOfBlinksCount Then
-                Timer2.Stop()
+                Timer6.Stop()
                 Label8.Visible = False
                 totalBlinkCount = 0
 
@@ -318,7 +319,7 @@ Public Class WORKinfo
 
             totalBlinkCount += 1
             If totalBlinkCount = maxNumberOfBlinksCount Then
-                Timer2.Stop()
+                Timer5.Stop()
                 Label10.Visible = False
                 totalBlinkCount = 0
 
