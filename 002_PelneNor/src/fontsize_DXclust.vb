@@ -19,8 +19,8 @@ Public Class fontsize_DXclust
 
             fontsizecb.Text = My.Settings.clsterFontZ
         End If
-        ' Offers 0, 2, 4 up to 14; at 16 the loop stops because 16 exceeds 15.
-        Dim i As Integer = 0
+        ' Offers 2, 4 up to 14; at 16 the loop stops because 16 exceeds 15.
+        Dim i As Integer = 2
         While i <= 15
             fontsizecb.Items.Add(i)
             i += 2
