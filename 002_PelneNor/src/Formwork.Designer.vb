@@ -177,7 +177,7 @@ Partial Class Formwork
         Me.NumericUpDown1.BackColor = System.Drawing.SystemColors.Info
         Me.NumericUpDown1.Increment = New Decimal(New Integer() {1000, 0, 0, 0})
         Me.NumericUpDown1.Location = New System.Drawing.Point(150, 76)
-        Me.NumericUpDown1.Maximum = New Decimal(New Integer() {1000000000, 0, 0, 0})
+        Me.NumericUpDown1.Maximum = New Decimal(New Integer() {-1844967296, 0, 0, 0})
         Me.NumericUpDown1.Name = "NumericUpDown1"
         Me.NumericUpDown1.Size = New System.Drawing.Size(100, 20)
         Me.NumericUpDown1.TabIndex = 9

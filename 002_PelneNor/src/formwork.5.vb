@@ -451,7 +451,7 @@ Partial Public Class Formwork
                 NumericUpDown1.Value = "450000000"
             End If
             If bands.Text = "13CM" Then
-                NumericUpDown1.Value = "2300"
+                NumericUpDown1.Value = "2300000000"
             End If
 
         Catch ex As Exception
@@ -462,18 +462,24 @@ Partial Public Class Formwork
     End Sub
     Private Sub Frequp_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frequp.TextChanged
         Try
-            If OmniRigC = "Y" Then
+            If OmniRigC = "Y" AndAlso Not frequp.Modified Then
                 ' This truncates to a whole kHz, e.g. "14074567" gives 14074000. Empty or
                 ' non-numeric text throws on the division, and values above Integer.MaxValue
                 ' overflow. Either way the message box appears and nothing is sent.
                 freq = Int(frequp.Text / 1000) * 1000
-                ' This runs on every text change, so typing a frequency digit by digit sends each
-                ' partial value to the rig.
+                ' While the user is typing in the field (Modified) nothing is sent. Frequp_Leave
+                ' sends the typed value when the field is left; a text set from elsewhere goes at once.
                 Rig.SetSimplexMode(freq)
             End If
 
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+    End Sub
+    Private Sub Frequp_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frequp.Leave
+        If frequp.Modified Then
+            frequp.Modified = False
+            Frequp_TextChanged(sender, e)
+        End If
     End Sub
 End Class
