@@ -80,13 +80,13 @@ Public Class FrmDXspot
 
         Using sqlite_connInfo As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", strcallbk))
 
-            Dim sqlite_cmdinfo As New SQLiteCommand(String.Format("SELECT * FROM info{0} ORDER BY id", strcallbk), sqlite_connInfo)
+            Using sqlite_cmdinfo As New SQLiteCommand(String.Format("SELECT * FROM info{0} ORDER BY id", strcallbk), sqlite_connInfo)
             If sqlite_connInfo.State <> ConnectionState.Open Then
 
                 sqlite_connInfo.Open()
 
             End If
-            Dim readerinfo As SQLiteDataReader = sqlite_cmdinfo.ExecuteReader()
+            Using readerinfo As SQLiteDataReader = sqlite_cmdinfo.ExecuteReader()
             While readerinfo.Read()
 
                 ' Each row overwrites the previous value, so the row with the highest id decides
@@ -94,6 +94,8 @@ Public Class FrmDXspot
                 dxcontestx = readerinfo("dxcontest").ToString
 
             End While
+            End Using
+            End Using
         End Using
 
     End Sub
