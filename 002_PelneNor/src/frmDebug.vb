@@ -60,8 +60,11 @@ Public Class frmDebug
             ' throws, the resizing after it is skipped.
             Dim shot As Rectangle = Screen.FromControl(Me).Bounds
             Dim img As New Bitmap(shot.Width, shot.Height)
-            Graphics.FromImage(img).CopyFromScreen(shot.Location, Point.Empty, shot.Size)
+            Using shotGraphics As Graphics = Graphics.FromImage(img)
+                shotGraphics.CopyFromScreen(shot.Location, Point.Empty, shot.Size)
+            End Using
             img.Save("C:\BKHAMLOG\form.jpg")
+            img.Dispose()
 
             Dim longestLine As String = String.Empty
             For Each line As String In rtfError.Lines
@@ -73,6 +76,7 @@ Public Class frmDebug
             Dim g As Graphics = rtfError.CreateGraphics()
             desiredWidthInPixels = CInt(g.MeasureString(longestLine, rtfError.Font).Width) + 88
             desiredHeightInPixels = CInt(g.MeasureString(rtfError.Text, rtfError.Font).Height) + 200
+            g.Dispose()
 
             Dim workScreen As Screen = Screen.FromControl(Me)
             ' The form only grows, never shrinks, and stops 88 pixels short of the working area,
@@ -107,8 +111,8 @@ Public Class frmDebug
             If CheckInternetConnection() Then
 
                 Try
-                    Dim SmtpServer As New System.Net.Mail.SmtpClient()
-                    Dim mail As New System.Net.Mail.MailMessage()
+                    Using SmtpServer As New System.Net.Mail.SmtpClient()
+                    Using mail As New System.Net.Mail.MailMessage()
                     SmtpServer.UseDefaultCredentials = False
                     SmtpServer.Credentials = New Net.NetworkCredential("error@support.example", "YOUR_SMTP_PASSWORD")
                     ' Port 587 with EnableSsl makes SmtpClient upgrade the connection with
@@ -120,12 +124,14 @@ Public Class frmDebug
                     mail.[To].Add("error@support.example")
                     mail.Subject = "PelneNor ERROR"
                     mail.IsBodyHtml = False
-                    mail.Body = rtfError.Text & 0
+                    mail.Body = rtfError.Text
                     Dim attachment As System.Net.Mail.Attachment
                     attachment = New System.Net.Mail.Attachment("C:\BKHAMLOG\form.jpg")
                     mail.Attachments.Add(attachment)
                     SmtpServer.Send(mail)
                     MsgBox("Mail Sent Thanks 73 --  تم ارسال الرساله شكرا لك 73 ")
+                    End Using
+                    End Using
                 Catch ex As Exception
                     ' Send and attachment failures show the full exception text here, while the
                     ' outer handler shows only the message.
