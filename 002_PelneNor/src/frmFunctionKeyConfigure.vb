@@ -49,7 +49,7 @@ Public Class frmFunctionKeyConfigure
         ' gives C:\BKHAMLOG\settings\infoABC.s3db with table infoABC.
         Dim i3 As String = String.Format("C:\BKHAMLOG\settings\info{0}.s3db", AllMod.strcallbk)
         If File.Exists(i3) Then
-            Dim myConnection3 As SQLiteConnection = New SQLiteConnection((String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", AllMod.strcallbk)))
+            Using myConnection3 As SQLiteConnection = New SQLiteConnection((String.Format("Data Source= C:\BKHAMLOG\settings\info{0}.s3db", AllMod.strcallbk)))
             Dim dbser As String
             Dim dbThai As String
             ' The table name comes from the callsign, so a callsign with characters that SQL does
@@ -64,11 +64,14 @@ Public Class frmFunctionKeyConfigure
             End If
             Dim myReader3 As SQLiteDataReader = Nothing
             myReader3 = myCommand3.ExecuteReader()
+            Using myReader3
             ' Every row overwrites the value, so with ORDER BY id the dxcontest flag of the row
             ' with the highest id wins.
             While myReader3.Read()
                 dxcontestx = CType(myReader3("dxcontest"), Object).ToString()
             End While
+            End Using
+            End Using
         End If
 
         ' The match is exact and case-sensitive. A stored value such as "Yes" or " yes" selects
