@@ -48,7 +48,7 @@ Public Class BKprintgenral
         With PrintDocument1
             .OriginAtMargins = True
             ' Margin values are in hundredths of an inch and are rounded to Integer.
-            .DefaultPageSettings.Margins = New Margins(leftx.Value, BottomX.Value, topx.Value, RightX.Value)
+            .DefaultPageSettings.Margins = New Margins(leftx.Value, RightX.Value, topx.Value, BottomX.Value)
             '---------------------------
             .DefaultPageSettings.PaperSize = (From PSz In .PrinterSettings.PaperSizes.Cast(Of PaperSize)() Where PSz.RawKind = PaperKind.A4).FirstOrDefault()
 
@@ -299,7 +299,7 @@ Public Class BKprintgenral
 
         With PrintDocument1
             .OriginAtMargins = True
-            .DefaultPageSettings.Margins = New Margins(leftx.Value, BottomX.Value, topx.Value, RightX.Value)
+            .DefaultPageSettings.Margins = New Margins(leftx.Value, RightX.Value, topx.Value, BottomX.Value)
             .DefaultPageSettings.PaperSize = (From PSz In .PrinterSettings.PaperSizes.Cast(Of PaperSize)() Where PSz.RawKind = PaperKind.A4).FirstOrDefault()
         End With
         PrintPreviewControl1.InvalidatePreview()
@@ -310,7 +310,7 @@ Public Class BKprintgenral
         PrepareDataForPrint()
         With PrintDocument1
             .OriginAtMargins = True
-            .DefaultPageSettings.Margins = New Margins(leftx.Value, BottomX.Value, topx.Value, RightX.Value)
+            .DefaultPageSettings.Margins = New Margins(leftx.Value, RightX.Value, topx.Value, BottomX.Value)
             .DefaultPageSettings.PaperSize = (From PSz In .PrinterSettings.PaperSizes.Cast(Of PaperSize)() Where PSz.RawKind = PaperKind.A4).FirstOrDefault()
         End With
         PrintPreviewDialog1.WindowState = FormWindowState.Maximized

@@ -36,8 +36,6 @@ Public Class BKprintold
         PrintDocument1.OriginAtMargins = True
         ' OriginAtMargins makes drawing coordinates start at the top-left margin corner. Margins
         ' are in hundredths of an inch.
-        PrintDocument1.DefaultPageSettings.Margins = New Margins(leftx.Value, BottomX.Value, topx.Value, RightX.Value)
-
         ' This takes the first paper size whose RawKind matches A4.
         PrintDocument1.DefaultPageSettings.PaperSize = PrintDocument1 _
             .PrinterSettings _
@@ -71,7 +69,10 @@ Public Class BKprintold
                 RightX.Value = reader1("Right").ToString
                 BottomX.Value = reader1("Bottom").ToString
             End While
+            reader1.Close()
+            Connstrcd.Close()
         End If
+        PrintDocument1.DefaultPageSettings.Margins = New Margins(leftx.Value, RightX.Value, topx.Value, BottomX.Value)
         Dim localTime As New DateTimeOffset(Now)
         Dim utcTime As DateTimeOffset = localTime.ToUniversalTime
         ' "/" in a custom format is replaced by the current culture's date separator.
@@ -278,6 +279,7 @@ Public Class BKprintold
 
                 ctrl.lbl_Title.Font = TitleFontDialog.Font
                 ctrl.lbl_Title.Text &= Row.omcall
+                ctrl.omCall_DataGridView.DefaultCellStyle.Font = StickerFontDialog.Font
 
                 For Each FRow As DataRow In FoundRows
                     ctrl.AddPrintqsoRow(FRow)
@@ -289,6 +291,10 @@ Public Class BKprintold
 
         ' The panel is parented to the form so the sticker grids get handles and a layout, because
         ' the print pass reads cell rectangles from them. It sits off-screen so it stays hidden.
+        If FLPanel IsNot Nothing Then
+            Controls.Remove(FLPanel)
+            FLPanel.Dispose()
+        End If
         FLPanel = New Panel With {.Left = -1000, .Top = -1000}
         FLPanel.Controls.AddRange(UserControlList.ToArray)
         Me.Controls.Add(FLPanel)
@@ -300,6 +306,8 @@ Public Class BKprintold
             ' Rebuilding here resets Last_Sticker_Index to 0 and applies the current size settings
             ' before printing.
             PrepareDataForPrint() : PrintDocument1.Print()
+        Else
+            Exit Sub
         End If
         Dim SQLiteconnstr As SQLiteConnection = AllMod.Getdbcall
         Dim command16 As New SQLiteCommand("UPDATE DB" & AllMod.strcallbk & " SET qsl_sent=@qsl_sent,qsl_sent_date=@qsl_sent_date WHERE Qso_id=@Qso_id  ", SQLiteconnstr)
