@@ -53,8 +53,8 @@ Public Class FormcheckCQzones
     Private Sub AddData(ByVal i As Integer)
         Button3.Enabled = False
         Dim value As String = String.Empty
-        ' Only the first three characters go to the parser; the last hit wins.
-        CallParser.Callsign = Strings.Left(DataGridView1.Rows(i).Cells(0).Value, 3)
+        ' The whole callsign goes to the parser; the last hit wins.
+        CallParser.Callsign = Convert.ToString(DataGridView1.Rows(i).Cells(0).Value)
         For j As Integer = 0 To CallParser.HitCount - 1
             value = Zone(CallParser.Item(j))
         Next

@@ -69,8 +69,8 @@ Public Class FormcheckContinent
         Dim s As String = String.Empty
 
 
-        ' Only the first three characters are parsed. A shorter callsign is passed whole.
-        CallParser.Callsign = Microsoft.VisualBasic.Left(DataGridView1.Rows(i).Cells(0).Value, 3)
+        ' The whole callsign goes to the parser.
+        CallParser.Callsign = Convert.ToString(DataGridView1.Rows(i).Cells(0).Value)
 
         For ii = 0 To CallParser.HitCount - 1
             l = CallParser.Item(ii)
