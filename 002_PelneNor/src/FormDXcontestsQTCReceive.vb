@@ -61,7 +61,7 @@ Public Class FormDXcontestsQTCReceive
 
   Private Function Lastpoint() As Integer
     Using dbcon As SQLiteConnection = New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest))
-      Dim cmd As New SQLiteCommand("SELECT MAX(point)As point FROM DBqsos", dbcon)
+      Dim cmd As New SQLiteCommand("SELECT point FROM DBqsos ORDER BY id DESC LIMIT 1", dbcon)
       If dbcon.State <> ConnectionState.Open Then
         dbcon.Open()
       End If
@@ -279,8 +279,8 @@ Public Class FormDXcontestsQTCReceive
       Dim newId As Integer = CInt(cmdx.ExecuteScalar())
       row.Tag = newId
       row.Cells(3).Style.NullValue = "Update"
-      ' Gives the highest point value in DBqsos plus one (a maximum of 7 gives 8). It is written
-      ' onto the DBqsos row with the largest id, not onto the QTC row.
+      ' Gives the points of the DBqsos row with the largest id plus one (7 gives 8), written onto
+      ' that row, not onto the QTC row.
       Dim point1 As Integer = Val(Lastpoint()) + 1
       cmdx.CommandText = "UPDATE DBqsos SET point=@point WHERE id=@id "
       cmdx.Parameters.Clear()

@@ -1027,9 +1027,8 @@ Public Class FormDXcontestsQTCsendOK
         ' OverflowException on this assignment.
         Dim updatescore As Integer = Val(Lastpoint1()) * Val(LastImulti1)
         Dim conn As New SQLiteConnection(String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DBDXContest.s3db", strcallbk))
-        ' The score is written to the DBSetting row keyed by Opencontest but read back below
-        ' with bklogcontest. The shown score matches the one just written only when both names
-        ' are equal.
+        ' The score is written to the DBSetting row keyed by Opencontest and read back below
+        ' with the same key.
         Dim cmm As New SQLiteCommand("UPDATE DBSetting SET score=@score WHERE contestnyear=@contestnyear ", conn)
         If conn.State <> 1 Then conn.Open()
         cmm.Parameters.AddWithValue("@score", updatescore)
@@ -1043,7 +1042,7 @@ Public Class FormDXcontestsQTCsendOK
         FormworkDXcontest.DataGridView2.Rows(5).Cells(5).Value = "-"
         FormworkDXcontest.DataGridView2.Rows(5).Cells(6).Value = "-"
         Dim commandScore As SQLiteCommand = New SQLiteCommand("select score FROM DBSetting where contestnyear=@contestnyear ", conn)
-        commandScore.Parameters.AddWithValue("@contestnyear", bklogcontest)
+        commandScore.Parameters.AddWithValue("@contestnyear", Opencontest)
         If conn.State <> 1 Then conn.Open()
         ' If there is no DBSetting row for bklogcontest, or its score is NULL, "-" is shown.
         If IsDBNull(commandScore.ExecuteScalar) = False AndAlso commandScore.ExecuteScalar IsNot Nothing AndAlso Not commandScore.ExecuteScalar.ToString.Trim = String.Empty Then

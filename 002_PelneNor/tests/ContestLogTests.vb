@@ -96,7 +96,7 @@ Public Class ContestLogTests
         Forms.FormDXcontestsADIF.cmdConnect.PerformClick()
         Assert.Contains("ADIF Export Done", Messages)
         Dim adi = File.ReadAllText("c.ADI")
-        Assert.Contains("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:4>1.52", adi)
+        Assert.Contains("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:4>1.52", adi)
         Assert.Contains($"<CALL:5>K1ABC <qso_date:8>{Date.UtcNow:yyyyMMdd}", adi)
         Assert.Contains("<band:3>20M <mode:2>CW <freq:5>14.03 <station_callsign:6>N0CALL", adi)
     End Sub
@@ -146,7 +146,7 @@ Public Class ContestLogTests
     End Sub
 
     ' WAE from Germany: K1ABC passes a QTC line; it is stored, corrected, and sent in the Cabrillo log. The QTC
-    ' raises the last QSO's point to the top point plus one: score (1+1) x 1.
+    ' raises the last QSO's point by one: score (1+1) x 1.
     <Fact>
     Public Sub ReceivedQtcGoesIntoTheLogAndTheCabrillo()
         Dim w = C.Open("Worked All Europe DX Contest CW", "Germany", "DL", "14")
