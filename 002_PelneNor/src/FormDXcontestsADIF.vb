@@ -42,7 +42,7 @@ Public Class FormDXcontestsADIF
 
             ' The length prefix is the character count of ver; a ver of "1.2.3" gives a length of
             ' 5.
-            Dim header As String = String.Format("<PROGRAMID:6>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbCrLf)
+            Dim header As String = String.Format("<PROGRAMID:8>PELNENOR <PROGRAM VERSION:{0}>{1}{2}<eoh>", Len(ver), ver, vbCrLf)
 
             SaveFileDialog1.FileName = String.Format("{0}-{1}", strcallbk, ListBox1.SelectedValue)
             SaveFileDialog1.Filter = "ADI files (*.ADI)|*.ADI"

@@ -34,7 +34,7 @@ Public Class FrmExport
         DataGridView2.DataSource = ds.Tables(0)
         ' ADIF header. Len(ver) supplies the length, so a 5-character version gives "<PROGRAM
         ' VERSION:5>". The header ends at <eoh>.
-        Dim Program_Version As String = "<PROGRAMID:6>PELNENOR <PROGRAM VERSION:" & Len(ver) & ">" & ver & vbNewLine & "<eoh>"
+        Dim Program_Version As String = "<PROGRAMID:8>PELNENOR <PROGRAM VERSION:" & Len(ver) & ">" & ver & vbNewLine & "<eoh>"
         SaveFileDialog1.FileName = strcallbk & DateNow
         SaveFileDialog1.Filter = "ADI files (*.ADI)|*.ADI"
         If SaveFileDialog1.ShowDialog() = DialogResult.OK AndAlso SaveFileDialog1.FileName <> String.Empty Then
