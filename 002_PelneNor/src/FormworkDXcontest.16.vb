@@ -811,6 +811,7 @@ Partial Public Class FormworkDXcontest
             End If
 
         End If
+        conx.Close()
 
 
     End Sub
