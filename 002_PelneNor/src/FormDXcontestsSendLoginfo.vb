@@ -208,8 +208,8 @@ Public Class FormDXcontestsSendLoginfo
             If result = DialogResult.OK Then
                 Console.WriteLine(savef.FileName)
             End If
-            ' Cancelling or an empty name skips writing the file, but the message box and Close
-            ' below still run.
+            ' Cancelling or an empty name skips writing the file and its message; Close below
+            ' still runs.
             If result <> DialogResult.OK OrElse savef.FileName = String.Empty Then
             Else
                 ' Output mode creates the file or overwrites an existing one. File number 1 is
@@ -247,9 +247,9 @@ Public Class FormDXcontestsSendLoginfo
                 Next
                 PrintLine(1, "END-OF-LOG:")
                 FileClose(1)
+                MsgBox("ADIF Export Done ")
             End If
 
-            MsgBox("ADIF Export Done ")
             Me.Close()
 
         Else
@@ -388,9 +388,9 @@ Public Class FormDXcontestsSendLoginfo
                 Next
                 PrintLine(1, "END-OF-LOG:")
                 FileClose(1)
+                MsgBox("ADIF Export Done ")
             End If
 
-            MsgBox("ADIF Export Done ")
             Me.Close()
         End If
 
