@@ -56,6 +56,7 @@ Public Class Formrtty
                     ElseIf dxcontestx = "no" Then
                         Formwork.Button2.PerformClick()
                     End If
+                    c = String.Empty
             End Select
 
             ' Each character or substituted field goes out as its own SendString call.
