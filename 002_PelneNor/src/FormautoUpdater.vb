@@ -40,7 +40,7 @@ Public Class FormautoUpdater
 
         If CheckInternetConnection() Then
             Button1.Enabled = True
-            src = GetSrcc(My.Settings.UpdateUrl & "version.txt")
+            src = GetSrcc(My.Settings.UpdateUrl & "version.txt").Trim()
             If src.Contains(UpdaterN) Then
                 MsgBox("The latest updates have already been installed")
 

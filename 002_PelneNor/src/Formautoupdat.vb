@@ -116,11 +116,11 @@ Public Class Formautoupdat
                 MessageBox.Show("Please Close the WSJT-X QSO FT8 MODE before")
             Else
 
-                src = GetSrcc(My.Settings.UpdateUrl & "version.txt")
+                src = GetSrcc(My.Settings.UpdateUrl & "version.txt").Trim()
 
 
                 Dim downloadsDir As String = Path.GetFullPath(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))
-                Dim installerPath As String = Path.GetFullPath(String.Format("{0}\Downloads\{1}.exe", Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src.Trim()))
+                Dim installerPath As String = Path.GetFullPath(String.Format("{0}\Downloads\{1}.exe", Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), src))
                 If Not String.Equals(Path.GetDirectoryName(installerPath), downloadsDir, StringComparison.OrdinalIgnoreCase) Then
                     Throw New InvalidDataException("The version name does not name an installer in the Downloads folder.")
                 End If
