@@ -17,11 +17,14 @@ Partial Public Class Formwork
 
 
             If hrdcodeC = "" Then Exit Sub
-            ' Worked example: "123456" becomes "12.3456", "12345" becomes "12.345" and "1234"
-            ' becomes "1.234". For any other length stg keeps the value from the previous upload.
+            ' Worked example: "1234567" becomes "1234.567", "123456" becomes "123.456", "12345"
+            ' becomes "12.345" and "1234" becomes "1.234". For any other length stg keeps the
+            ' value from the previous upload.
             ' A Nothing timekKk throws here.
-            If timekKk.Length = 6 Then
-                stg = timekKk.Insert(2, ".")
+            If timekKk.Length = 7 Then
+                stg = timekKk.Insert(4, ".")
+            ElseIf timekKk.Length = 6 Then
+                stg = timekKk.Insert(3, ".")
             ElseIf timekKk.Length = 5 Then
                 stg = timekKk.Insert(2, ".")
             ElseIf timekKk.Length = 4 Then
@@ -201,8 +204,10 @@ Partial Public Class Formwork
         If My.Settings.Hamqthrtf = "Y" Then
             ' The same conversion as in HrdLog, e.g. "1234" becomes "1.234". Here a Nothing
             ' timekKk throws out to the catch in BackgroundWorker5_DoWork.
-            If timekKk.Length = 6 Then
-                stg = timekKk.Insert(2, ".")
+            If timekKk.Length = 7 Then
+                stg = timekKk.Insert(4, ".")
+            ElseIf timekKk.Length = 6 Then
+                stg = timekKk.Insert(3, ".")
             ElseIf timekKk.Length = 5 Then
                 stg = timekKk.Insert(2, ".")
             ElseIf timekKk.Length = 4 Then
