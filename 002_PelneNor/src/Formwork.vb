@@ -155,7 +155,8 @@ Partial Public Class Formwork
     ''' </summary>
     Private ReadOnly con As New System.Data.SQLite.SQLiteConnection("Data Source= C:\BKHAMLOG\settings\info" + AllMod.strcallbk + ".s3db")
 
-    Private Combomix As String
+    ' -1 means no row limit in SQLite. It applies until the settings supply a value.
+    Private Combomix As String = "-1"
     Private MOODCOO As String
     Private lotw_qsl_sent As String
     Private lotw_qsl_rcvd As String
