@@ -60,7 +60,9 @@ Partial Public Class FormworkDXcontest
 
     Private Sub Frequp_TextChanged(sender As Object, e As EventArgs) Handles frequp.TextChanged
         ' The radio is driven only when OmniRigC is "Y"; Rig is used without further checks.
-        If OmniRigC = "Y" Then
+        ' While the user is typing in the field (Modified) nothing is sent. Frequp_Leave sends
+        ' the typed value when the field is left; a text set from elsewhere goes at once.
+        If OmniRigC = "Y" AndAlso Not frequp.Modified Then
             Dim freq As Integer
 
             ' Rounds down to a whole thousand, e.g. "14025678" gives 14025000. Empty or
@@ -70,6 +72,12 @@ Partial Public Class FormworkDXcontest
             freq = CInt(Int(freqValue / 1000) * 1000)
 
             Rig.SetSimplexMode(freq)
+        End If
+    End Sub
+    Private Sub Frequp_Leave(sender As Object, e As EventArgs) Handles frequp.Leave
+        If frequp.Modified Then
+            frequp.Modified = False
+            Frequp_TextChanged(sender, e)
         End If
     End Sub
 
