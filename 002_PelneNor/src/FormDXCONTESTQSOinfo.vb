@@ -52,7 +52,7 @@ Public Class FormDXCONTESTQSOinfo
         My.Settings.Save()
     End Sub
 
-    Private Function Qsoominfwwww2() As String
+    Private Function LastQsoByCall() As String
         ' On an error, execution resumes at the next statement; the fields are cleared first so
         ' they hold no values from an earlier lookup.
         On Error Resume Next
@@ -90,7 +90,7 @@ Public Class FormDXCONTESTQSOinfo
         End Using
     End Function
 
-    Private Function Qsoominfwwww() As String
+    Private Function LastQsoByPrefix() As String
         Using Con1 = New SQLiteConnection($"Data Source= C:\BKHAMLOG\contest\{strcallbk}\DB{bklogcontest}.s3db")
             Dim dad = New SQLiteDataAdapter("SELECT Band,UTC,CALLop ,rcvd_rst,rcvd_number FROM DBqsos WHERE PFX like @pfx ORDER BY id DESC LIMIT 0 , 1 ", Con1)
             dad.SelectCommand.Parameters.AddWithValue("@pfx", PFX.Text)
@@ -117,7 +117,7 @@ Public Class FormDXCONTESTQSOinfo
 
     Private Sub Timer12_Tick(sender As Object, e As EventArgs) Handles Timer12.Tick
         If PFX.Text = String.Empty Then Exit Sub
-        Label5.Text = Qsoominfwwww()
+        Label5.Text = LastQsoByPrefix()
     End Sub
 
     Private Sub PFX_TextChanged(sender As Object, e As EventArgs) Handles PFX.TextChanged
@@ -135,7 +135,7 @@ Public Class FormDXCONTESTQSOinfo
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         If TextBox1.Text = String.Empty Then Exit Sub
-        Label6.Text = Qsoominfwwww2()
+        Label6.Text = LastQsoByCall()
     End Sub
 
     Private Sub TextBox1_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles TextBox1.PreviewKeyDown

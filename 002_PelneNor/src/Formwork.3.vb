@@ -640,7 +640,7 @@ pooto:
 
             If My.Settings.BKChoose = String.Empty Then
             Else
-                MOODCOO = My.Settings.BKChoose
+                qsoMode = My.Settings.BKChoose
             End If
 
 

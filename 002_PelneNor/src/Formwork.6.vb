@@ -223,15 +223,15 @@ Partial Public Class Formwork
             ' "144174", and "2300000000" (10) gives "2300000". Shorter texts pass through unchanged.
             Dim bins As String = NumericUpDown1.Value.ToString()
             If bins.Length = 10 Then
-                timekKk = RSet(bins, 7)
+                freqKHz = RSet(bins, 7)
             ElseIf bins.Length = 9 Then
-                timekKk = RSet(bins, 6)
+                freqKHz = RSet(bins, 6)
             ElseIf bins.Length = 8 Then
-                timekKk = RSet(bins, 5)
+                freqKHz = RSet(bins, 5)
             ElseIf bins.Length = 7 Then
-                timekKk = RSet(bins, 4)
+                freqKHz = RSet(bins, 4)
             Else
-                timekKk = bins
+                freqKHz = bins
             End If
 
 
@@ -288,7 +288,7 @@ Partial Public Class Formwork
             cmdx.Parameters.AddWithValue("@qso_date", ReplaceDate)
             cmdx.Parameters.AddWithValue("@timek", time_on.Text)
             cmdx.Parameters.AddWithValue("@bands", bands.Text)
-            cmdx.Parameters.AddWithValue("@modes", MOODCOO)
+            cmdx.Parameters.AddWithValue("@modes", qsoMode)
 
             cmdx.Parameters.AddWithValue("@Lfullname", Trim(Lfullname.Text))
             cmdx.Parameters.AddWithValue("@station_callsign", station_callsign)
@@ -320,7 +320,7 @@ Partial Public Class Formwork
 
 
             ' freq gets the shortened frequency text from above, not the spinner's full value.
-            cmdx.Parameters.AddWithValue("@freq", timekKk)
+            cmdx.Parameters.AddWithValue("@freq", freqKHz)
             cmdx.Parameters.AddWithValue("@DateNumber", RemoveSlach)
             cmdx.Parameters.AddWithValue("@iota", WORKinfo.Liota.Text)
 
@@ -618,24 +618,24 @@ Partial Public Class Formwork
                 ' With both separators removed, a date like "yyyy-mm-dd" becomes "yyyymmdd".
                 Dim ReplaceDatetxt As String = Regex.Replace(qso_date.Text, "-", "/") 'replace "-" to "/" 
 
-                cvVV = Regex.Replace(ReplaceDatetxt, "/", "")
+                qsoDateDigits = Regex.Replace(ReplaceDatetxt, "/", "")
 
                 ' A decimal point is put back into the frequency: "7074" becomes "7.074", "14074"
                 ' becomes "14.074", "144174" becomes "144.174", "2300000" becomes "2300.000". Any
-                ' other length leaves stg with its previous value.
-                If timekKk.Length = 7 Then
-                    stg = timekKk.Insert(4, ".")
-                ElseIf timekKk.Length = 6 Then
-                    stg = timekKk.Insert(3, ".")
-                ElseIf timekKk.Length = 5 Then
-                    stg = timekKk.Insert(2, ".")
-                ElseIf timekKk.Length = 4 Then
-                    stg = timekKk.Insert(1, ".")
+                ' other length leaves freqMHz with its previous value.
+                If freqKHz.Length = 7 Then
+                    freqMHz = freqKHz.Insert(4, ".")
+                ElseIf freqKHz.Length = 6 Then
+                    freqMHz = freqKHz.Insert(3, ".")
+                ElseIf freqKHz.Length = 5 Then
+                    freqMHz = freqKHz.Insert(2, ".")
+                ElseIf freqKHz.Length = 4 Then
+                    freqMHz = freqKHz.Insert(1, ".")
                 End If
                 ' Each ADIF field is written as <name:length>value, where length is the value's
                 ' character count; for example band "20M" is written with length 3. The record
                 ' ends with <eor>.
-                adif = "<" + strb + ":" + CStr(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + CStr(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + str + ":" + CStr(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + stQ + ":" + CStr(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strf + ":" + CStr(Len(Convert.ToString(stg))) + ">" + Convert.ToString(stg) + "<" + strS + ":" + CStr(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strT + ":" + CStr(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
+                adif = "<" + strb + ":" + CStr(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + CStr(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + str + ":" + CStr(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + stQ + ":" + CStr(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strf + ":" + CStr(Len(Convert.ToString(freqMHz))) + ">" + Convert.ToString(freqMHz) + "<" + strS + ":" + CStr(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strT + ":" + CStr(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
 
                 ' Only the key is URI-escaped; the ADIF record is appended as it is.
                 strFormData = "KEY=" + System.Uri.EscapeUriString(qrzAPIkeyC) + "&ACTION=" + System.Uri.EscapeUriString("INSERT") + "&ADIF=" + adif + ""

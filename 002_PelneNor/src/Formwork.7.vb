@@ -18,28 +18,28 @@ Partial Public Class Formwork
 
             If hrdcodeC = "" Then Exit Sub
             ' Worked example: "1234567" becomes "1234.567", "123456" becomes "123.456", "12345"
-            ' becomes "12.345" and "1234" becomes "1.234". For any other length stg keeps the
+            ' becomes "12.345" and "1234" becomes "1.234". For any other length freqMHz keeps the
             ' value from the previous upload.
-            ' A Nothing timekKk throws here.
-            If timekKk.Length = 7 Then
-                stg = timekKk.Insert(4, ".")
-            ElseIf timekKk.Length = 6 Then
-                stg = timekKk.Insert(3, ".")
-            ElseIf timekKk.Length = 5 Then
-                stg = timekKk.Insert(2, ".")
-            ElseIf timekKk.Length = 4 Then
-                stg = timekKk.Insert(1, ".")
+            ' A Nothing freqKHz throws here.
+            If freqKHz.Length = 7 Then
+                freqMHz = freqKHz.Insert(4, ".")
+            ElseIf freqKHz.Length = 6 Then
+                freqMHz = freqKHz.Insert(3, ".")
+            ElseIf freqKHz.Length = 5 Then
+                freqMHz = freqKHz.Insert(2, ".")
+            ElseIf freqKHz.Length = 4 Then
+                freqMHz = freqKHz.Insert(1, ".")
             End If
 
 
             ' Both "-" and "/" separators are removed, so "YYYY-MM-DD" and "YYYY/MM/DD" both
             ' become "YYYYMMDD".
             Dim strda As String = Regex.Replace(qso_date.Text, "-", "/")
-            cvVV = Regex.Replace(strda, "/", "")
+            qsoDateDigits = Regex.Replace(strda, "/", "")
             ' Each field is written as <name:length>value, where length is the character count of
             ' value. For example, "CQ" gives "<name:2>CQ". An empty or Nothing value gives length
             ' 0 and no text, so the field is still sent.
-            QSOADIF = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strS + ":" + Convert.ToString(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strf + ":" + Convert.ToString(Len(Convert.ToString(stg))) + ">" + Convert.ToString(stg) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strg + ":" + Convert.ToString(Len(Convert.ToString(gridsq))) + ">" + Convert.ToString(gridsq) + "<" + strdx + ":" + Convert.ToString(Len(Convert.ToString(dxccno))) + ">" + Convert.ToString(dxccno) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
+            QSOADIF = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strS + ":" + Convert.ToString(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strf + ":" + Convert.ToString(Len(Convert.ToString(freqMHz))) + ">" + Convert.ToString(freqMHz) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strg + ":" + Convert.ToString(Len(Convert.ToString(gridsq))) + ">" + Convert.ToString(gridsq) + "<" + strdx + ":" + Convert.ToString(Len(Convert.ToString(dxccno))) + ">" + Convert.ToString(dxccno) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
             Dim strHRD As String
 
             strFormData = "Callsign=" & Uri.EscapeUriString(strcallbk) +
@@ -97,7 +97,7 @@ Partial Public Class Formwork
         Try
 
             ' Because all uploads run through Invoke on the single UI thread, they execute one at
-            ' a time. The shared fields stg, cvVV and adif are therefore never written by two
+            ' a time. The shared fields freqMHz, qsoDateDigits and adif are therefore never written by two
             ' uploads at once.
             Me.Invoke(New Clublogow(AddressOf Clublog))
         Catch ex As Exception
@@ -110,9 +110,9 @@ Partial Public Class Formwork
         ' setting, skips it silently.
         If My.Settings.Clublogrtf = "Y" Then
             Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
-            cvVV = Regex.Replace(strdx, "/", "")
+            qsoDateDigits = Regex.Replace(strdx, "/", "")
             ' Clublog receives fewer fields than HRDLog: no frequency, reports, grid or dxcc.
-            adif = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strS + ":" + Convert.ToString(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
+            adif = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strS + ":" + Convert.ToString(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
             Dim strclublog As String
             strFormData = "email=" & Uri.EscapeUriString(clublogEX) + "&password=" & Uri.EscapeUriString(clublogPX) + "&callsign=" & Uri.EscapeUriString(strcallbk) + "&api=" & Uri.EscapeUriString("YOUR_CLUBLOG_API_KEY") + "&adif=" & Uri.EscapeUriString(adif)
             strclublog = strFormData
@@ -154,11 +154,11 @@ Partial Public Class Formwork
     Private Sub Eqsl()
         If My.Settings.Eqslrtf = "Y" Then
             Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
-            cvVV = Regex.Replace(strdx, "/", "")
+            qsoDateDigits = Regex.Replace(strdx, "/", "")
 
             ' The declared lengths count characters: 8 for "PELNENOR" and 4 for "1.00". The whole
             ' body goes out as raw form text, and only the user name and password are escaped.
-            adif = "ADIFData=Test upload <PROGRAMID:8>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strMSG + ":" + Convert.ToString(Len(Convert.ToString(eqslQSLMSGC))) + ">" + Convert.ToString(eqslQSLMSGC) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>" + "&EQSL_USER=" + Uri.EscapeUriString(eqslux) + "&EQSL_PSWD=" + Uri.EscapeUriString(eqslpx) + ""
+            adif = "ADIFData=Test upload <PROGRAMID:8>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strMSG + ":" + Convert.ToString(Len(Convert.ToString(eqslQSLMSGC))) + ">" + Convert.ToString(eqslQSLMSGC) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>" + "&EQSL_USER=" + Uri.EscapeUriString(eqslux) + "&EQSL_PSWD=" + Uri.EscapeUriString(eqslpx) + ""
             ServicePointManager.Expect100Continue = False
 
             Dim stradif As String
@@ -203,20 +203,20 @@ Partial Public Class Formwork
     Private Sub Hamqth()
         If My.Settings.Hamqthrtf = "Y" Then
             ' The same conversion as in HrdLog, e.g. "1234" becomes "1.234". Here a Nothing
-            ' timekKk throws out to the catch in BackgroundWorker5_DoWork.
-            If timekKk.Length = 7 Then
-                stg = timekKk.Insert(4, ".")
-            ElseIf timekKk.Length = 6 Then
-                stg = timekKk.Insert(3, ".")
-            ElseIf timekKk.Length = 5 Then
-                stg = timekKk.Insert(2, ".")
-            ElseIf timekKk.Length = 4 Then
-                stg = timekKk.Insert(1, ".")
+            ' freqKHz throws out to the catch in BackgroundWorker5_DoWork.
+            If freqKHz.Length = 7 Then
+                freqMHz = freqKHz.Insert(4, ".")
+            ElseIf freqKHz.Length = 6 Then
+                freqMHz = freqKHz.Insert(3, ".")
+            ElseIf freqKHz.Length = 5 Then
+                freqMHz = freqKHz.Insert(2, ".")
+            ElseIf freqKHz.Length = 4 Then
+                freqMHz = freqKHz.Insert(1, ".")
             End If
 
             Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
-            cvVV = Regex.Replace(strdx, "/", "")
-            adif = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strf + ":" + Convert.ToString(Len(Convert.ToString(stg))) + ">" + Convert.ToString(stg) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
+            qsoDateDigits = Regex.Replace(strdx, "/", "")
+            adif = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strf + ":" + Convert.ToString(Len(Convert.ToString(freqMHz))) + ">" + Convert.ToString(freqMHz) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
             Dim strhanqth As String
             ' HamQTH takes its credentials, callsign and record as separate form fields.
             ' cmd=insert adds the record.
@@ -261,10 +261,10 @@ Partial Public Class Formwork
     Private Sub Socialhams()
         If My.Settings.socialhamsrtf = "Y" Then
             Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
-            cvVV = Regex.Replace(strdx, "/", "")
+            qsoDateDigits = Regex.Replace(strdx, "/", "")
             ' This uses the same header layout as the eQSL body, with the record in adif_rt_import
             ' and the credentials appended as SH_USERNAME and SH_PWD.
-            adif = "adif_rt_import=Test upload <PROGRAMID:8>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(MOODCOO))) + ">" + Convert.ToString(MOODCOO) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(cvVV))) + ">" + Convert.ToString(cvVV) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>" + "&SH_USERNAME=" + Uri.EscapeUriString(socialhamsUC) + "&SH_PWD=" + Uri.EscapeUriString(socialhamsPC) + ""
+            adif = "adif_rt_import=Test upload <PROGRAMID:8>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>" + "&SH_USERNAME=" + Uri.EscapeUriString(socialhamsUC) + "&SH_PWD=" + Uri.EscapeUriString(socialhamsPC) + ""
 
             ServicePointManager.Expect100Continue = False
 

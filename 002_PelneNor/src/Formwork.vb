@@ -92,14 +92,14 @@ Partial Public Class Formwork
     Friend WithEvents BackgroundWorker5 As System.ComponentModel.BackgroundWorker
     Friend WithEvents BackgroundWorker6 As System.ComponentModel.BackgroundWorker
 
-    Dim stg As String
+    Dim freqMHz As String
     Dim ccaall As String
     Dim rstsent, rstrcvd, gridsq, dxccno As String
     Dim a3call As String
 
     Private strFormData As String
     Private QSOADIF As String
-    Dim cvVV As String
+    Dim qsoDateDigits As String
     ''' <summary>
     ''' These hold the ADIF field names as literal text. The mixed casing is kept exactly as written
     ''' wherever these constants are used.
@@ -121,7 +121,7 @@ Partial Public Class Formwork
     Private hrdcodeC As String
     Private eqslQSLMSGC As String
     Private logincookie As CookieContainer
-    Dim timekKk As String
+    Dim freqKHz As String
     Dim freq As Integer
     ''' <summary>
     ''' Status starts at 0 for every new form instance.
@@ -157,7 +157,7 @@ Partial Public Class Formwork
 
     ' -1 means no row limit in SQLite. It applies until the settings supply a value.
     Private Combomix As String = "-1"
-    Private MOODCOO As String
+    Private qsoMode As String
     Private lotw_qsl_sent As String
     Private lotw_qsl_rcvd As String
 

@@ -43,7 +43,7 @@ Partial Public Class Formwork
                 ' Only an open Formrtty is closed: Mono cannot make its MMTTY (AxHost) controls.
                 My.Forms.m_Formrtty?.Close()
                 BKCWSEND.Close()
-                MOODCOO = "SSB"
+                qsoMode = "SSB"
 
             ElseIf ComboBox1.Text = "LSB" Then
                 FormDXclustbk.modes.Text = "LSB"
@@ -55,7 +55,7 @@ Partial Public Class Formwork
 
                 My.Settings.BKChoose = String.Empty
                 My.Settings.Save()
-                MOODCOO = "SSB"
+                qsoMode = "SSB"
             ElseIf ComboBox1.Text = "USB" Then
                 FormDXclustbk.modes.Text = "USB"
                 BKPSKRTTY.Close()
@@ -65,7 +65,7 @@ Partial Public Class Formwork
                 rst_rcvd.Text = "59"
                 My.Settings.BKChoose = String.Empty
                 My.Settings.Save()
-                MOODCOO = "SSB"
+                qsoMode = "SSB"
 
             ElseIf ComboBox1.Text = "FT8" Then
                 FormDXclustbk.modes.Text = "FT8"
@@ -96,7 +96,7 @@ Partial Public Class Formwork
                 ' clear it, and keyed modes set "CW", "PSK" or "RTTY".
                 My.Settings.BKChoose = "CW"
                 My.Settings.Save()
-                MOODCOO = "CW"
+                qsoMode = "CW"
             ElseIf ComboBox1.Text = "PSK31" OrElse ComboBox1.Text = "PSK63" OrElse ComboBox1.Text = "PSK125" OrElse ComboBox1.Text = "QPSK31" OrElse ComboBox1.Text = "QPSK125" OrElse ComboBox1.Text = "QPSK63" Then
                 FormDXclustbk.modes.Text = "PSK31"
                 BKChoose.Show()
@@ -104,7 +104,7 @@ Partial Public Class Formwork
                 rst_rcvd.Text = "599"
                 My.Settings.BKChoose = "PSK"
                 My.Settings.Save()
-                MOODCOO = "PSK31"
+                qsoMode = "PSK31"
             ElseIf ComboBox1.Text = "JT9" Or ComboBox1.Text = "JT65" Then
                 FormDXclustbk.modes.Text = "JT65"
                 BKPSKRTTY.Close()
@@ -118,7 +118,7 @@ Partial Public Class Formwork
                 rst_sent.Text = "599"
                 rst_rcvd.Text = "599"
                 My.Settings.BKChoose = "RTTY"
-                MOODCOO = "RTTY"
+                qsoMode = "RTTY"
                 My.Settings.Save()
 
             ElseIf ComboBox1.Text = "RTTY-R" Then
@@ -128,7 +128,7 @@ Partial Public Class Formwork
                 rst_rcvd.Text = "599"
                 My.Settings.BKChoose = "RTTY"
                 My.Settings.Save()
-                MOODCOO = "RTTY"
+                qsoMode = "RTTY"
             ElseIf ComboBox1.Text = "LSB-D" OrElse ComboBox1.Text = "USB-D" Then
                 FormDXclustbk.modes.Text = "PSK31"
                 BKChoose.Show()
