@@ -58,7 +58,7 @@ Public Class WORKQSO
 
                     ' AllowUserToAddRows is False, so Rows.Count is exactly the number of loaded
                     ' QSOs, with no blank new-row line.
-                    Label18.Text = DataGridView1.Rows.Count - 0
+                    Label18.Text = DataGridView1.Rows.Count
                     Me.Text = String.Format("Number of QSO : {0}  ", Label18.Text)
                 End With
             End Using
@@ -155,7 +155,7 @@ Public Class WORKQSO
             Bg10.RunWorkerAsync()
         End If
 
-        Label18.Text = DataGridView1.Rows.Count - 0
+        Label18.Text = DataGridView1.Rows.Count
         Me.Text = String.Format("Number of QSO : {0}  ", Label18.Text)
     End Sub
 
@@ -206,7 +206,7 @@ Public Class WORKQSO
                         .Columns(10).HeaderCell.Value = ("LOTW R")
                         DataGridView1.Columns(10).Width = CInt("100")
                         .Columns(11).Visible = CBool("false")
-                        Label18.Text = DataGridView1.Rows.Count - 0
+                        Label18.Text = DataGridView1.Rows.Count
                         Me.Text = String.Format("Number of QSO : {0}  ", Label18.Text)
                     End With
                     ApplyColumnMenu()
@@ -338,7 +338,7 @@ Public Class WORKQSO
                 DataGridView1.Columns(10).Width = CInt("100")
                 .Columns(11).Visible = CBool("false")
 
-                Label18.Text = DataGridView1.Rows.Count - 0
+                Label18.Text = DataGridView1.Rows.Count
                 Me.Text = String.Format("Number of QSO : {0}  ", Label18.Text)
             End With
             ApplyColumnMenu()
