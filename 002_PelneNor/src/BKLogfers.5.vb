@@ -254,7 +254,7 @@ Partial Public Class BKLogfers
             Dim sdaydb As String = DateTime.Now.ToString("yyyy/MM/dd", CultureInfo.GetCultureInfo("en-US"))
             ' A backup runs when a stored due date df is set and today is on or after it. A start
             ' on a later day still runs the missed backup.
-            If df <> String.Empty AndAlso String.CompareOrdinal(df, CStr(sdaydb)) <= 0 Then
+            If df <> String.Empty AndAlso String.CompareOrdinal(df, sdaydb) <= 0 Then
                 Dim BCfolder As String = $"{tf}\BKHAMLOG\{Backupdate}"
                 If Not System.IO.Directory.Exists(BCfolder) Then
                     System.IO.Directory.CreateDirectory(BCfolder)
@@ -268,8 +268,8 @@ Partial Public Class BKLogfers
                 ' backup matches.
                 Dim dateE As DateTime = DateAdd(DateInterval.Day, 1, DateTime.Today)
                 Dim dateEw As DateTime = DateAdd(DateInterval.Day, 7, DateTime.Today)
-                Dim sdaydbbk As String = CStr(dateE.ToString("yyyy/MM/dd", CultureInfo.GetCultureInfo("en-US")))
-                Dim sdaydbbkw As String = CStr(dateEw.ToString("yyyy/MM/dd", CultureInfo.GetCultureInfo("en-US")))
+                Dim sdaydbbk As String = dateE.ToString("yyyy/MM/dd", CultureInfo.GetCultureInfo("en-US"))
+                Dim sdaydbbkw As String = dateEw.ToString("yyyy/MM/dd", CultureInfo.GetCultureInfo("en-US"))
                 Dim dt1 As String = String.Empty
                 Dim Df1 As String = String.Empty
                 If dt = "Day" Then
