@@ -6,6 +6,7 @@ Public Module Harness
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly Seen As New HashSet(Of Form)
     Private WithEvents Watcher As Timer
+    Private Answering As Boolean
 
     Public Function RepoDir() As String
         Dim d = New DirectoryInfo(Path.GetDirectoryName(GetType(Harness).Assembly.Location))
@@ -39,6 +40,7 @@ Public Module Harness
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim t = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If Seen.Add(f) Then Messages.Add(CStr(t.GetValue(f)))
+                If Answering OrElse f.DialogResult <> DialogResult.None Then Continue For
                 If f.InvokeRequired Then f.BeginInvoke(New MethodInvoker(AddressOf f.Close)) Else f.Close()
             End If
         Next
@@ -82,14 +84,15 @@ Public Module Harness
         t.Start()
     End Sub
 
-    ' Answers the next message box Yes before the watcher, restarted here, closes it.
+    ' Answers the next message box Yes; the watcher leaves it open until then. Mono keeps closed boxes in OpenForms:
+    ' only a box opened after this call is answered.
     Public Sub AnswerYes()
-        Watcher.Stop()
-        Watcher.Start()
+        Answering = True
+        Dim before = Application.OpenForms.Cast(Of Form).ToList()
         Dim w As New Windows.Forms.Timer With {.Interval = 1}
         AddHandler w.Tick, Sub()
-                               Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                               If box IsNot Nothing Then w.Stop() : box.DialogResult = DialogResult.Yes
+                               Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Not before.Contains(f))
+                               If box IsNot Nothing Then w.Stop() : box.DialogResult = DialogResult.Yes : Answering = False
                            End Sub
         w.Start()
     End Sub
