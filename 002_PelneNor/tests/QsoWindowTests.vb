@@ -295,7 +295,7 @@ Public Class QsoWindowTests
             P.My.MySettings.Default.RIG1 = "Y"
             Dim w = Work(), rig = CreateObject("OmniRig.OmniRigX").Rig1
             Dim files = {"qrzlog", "hrdlog", "clublog", "eqsl", "hamqth", "socialhams"}.Select(Function(n) Path.Combine(Services.Store, n & ".txt"))
-            For Each q In {("DL1ABC", 14200000, "57"), ("JA1QRP", 7074000, "55")}
+            For Each q In {("DL1ABC", 14200000, "57"), ("JA1QRP", 7074000, "55"), ("OH2BH", 144174000, "59")}
                 rig.SetSimplexMode(q.Item2)
                 w.calls.Text = q.Item1
                 w.rst_sent.Text = q.Item3
@@ -304,7 +304,7 @@ Public Class QsoWindowTests
                 w.Button2.PerformClick()
                 WaitFor(Function() files.All(Function(f) File.Exists(f) AndAlso File.ReadAllText(f).Contains(q.Item1)))
             Next
-            Assert.Equal("14200|7074", Sql(Log, "SELECT group_concat(freq,'|') FROM DBN0CALL"))
+            Assert.Equal("14200|7074|144174", Sql(Log, "SELECT group_concat(freq,'|') FROM DBN0CALL"))
             Dim day = "<qso_date:8>" & Date.UtcNow.ToString("yyyyMMdd")
             For Each f In files
                 Assert.Contains("<call:6>DL1ABC", File.ReadAllText(f))
@@ -316,6 +316,10 @@ Public Class QsoWindowTests
             Assert.Contains("<FREQ:5>7.074<RST_SENT:2>55", hrd(1))
             Assert.Contains("<FREQ:5>7.074", File.ReadAllLines(files(0))(1))
             Assert.Contains("<FREQ:5>7.074", File.ReadAllLines(files(4))(1))
+            ' A 2 m frequency: the decimal point after the MHz.
+            For Each f In {files(0), files(1), files(4)}
+                Assert.Contains("<FREQ:7>144.174", File.ReadAllLines(f)(2))
+            Next
             Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55", File.ReadAllText(files(3)))
             Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55", File.ReadAllText(files(5)))
             Assert.Empty(Messages)
