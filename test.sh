@@ -8,12 +8,21 @@ dotnet build PelneNor.slnx -nologo -v q
 out=002_PelneNor/tests/bin/Debug/net48
 runner="$(find ~/.nuget/packages/xunit.runner.console -path '*tools/net48/xunit.console.exe' | head -1)"
 set +e
-# Mono's native code can crash (SIGSEGV) while two test threads drive windows: a run that ends with no results, not timed out, runs again, once.
+# Mono's native code can crash (SIGSEGV, or a double free) while two test threads drive windows: a run that ends
+# with no results, not timed out, runs again, once. After a double free Mono's crash reporter can hang: it is killed.
 for attempt in 1 2; do
   rm -f "$out/results.xml"
-  (cd "$out" && xvfb-run -a -s "-screen 0 1280x1024x24" timeout -s QUIT -k 60 2400 mono "$runner" PelneNor.Tests.dll -noshadow -parallel none -verbose -xml results.xml)
-  rc=$?
-  if [ -f "$out/results.xml" ] || [ $rc = 124 ] || [ $rc = 137 ]; then break; fi
+  log="$out/run.log"
+  : > "$log"
+  (while sleep 10; do
+     if grep -q 'Native Crash Reporting' "$log"; then sleep 20; pkill -KILL -f 'xunit.console.exe PelneNor.Tests.dll'; break; fi
+   done) &
+  watch=$!
+  (cd "$out" && xvfb-run -a -s "-screen 0 1280x1024x24" timeout -s QUIT -k 60 2400 mono "$runner" PelneNor.Tests.dll -noshadow -parallel none -verbose -xml results.xml) 2>&1 | tee "$log"
+  rc=${PIPESTATUS[0]}
+  kill $watch 2>/dev/null
+  crashed=$(grep -c 'Native Crash Reporting' "$log")
+  if [ -f "$out/results.xml" ] || { [ "$crashed" = 0 ] && { [ $rc = 124 ] || [ $rc = 137 ]; }; }; then break; fi
   echo "test run $attempt ended with no results (exit $rc)"
   sleep 60 # the stand-ins' fixed ports (mail 587, cluster 7300) free again
 done
