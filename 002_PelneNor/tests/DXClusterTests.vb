@@ -95,6 +95,8 @@ Public Class DXClusterTests
     <Fact>
     Public Sub LogInConnectsWithCallsignAndCloseDisconnects()
         Station()
+        ' A cluster window another test made and never showed is not the one a start makes.
+        M.Forms.FormDXclustbk = Nothing
         ' BKLogfers' closing ends the process: its handler is taken off, and it is closed at the end.
         Dim w = M.Forms.BKLogfers
         RemoveHandler w.FormClosing, CType([Delegate].CreateDelegate(GetType(FormClosingEventHandler), w, "BKLogfers_FormClosing"), FormClosingEventHandler)
