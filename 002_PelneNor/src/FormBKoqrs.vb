@@ -440,14 +440,14 @@ Public Class FormBKoqrs
         End If
         Try
             Smtp_Server.UseDefaultCredentials = False
-            Smtp_Server.Credentials = New Net.NetworkCredential("service@contact.example", "your_password")
+            Smtp_Server.Credentials = New Net.NetworkCredential("service@contact.example", My.Settings.OqrsSmtpPassword)
             ' With EnableSsl on port 587, SmtpClient upgrades the connection using STARTTLS.
             Smtp_Server.Port = 587
             Smtp_Server.EnableSsl = True
             Smtp_Server.Host = My.Settings.OqrsSmtpHost
 
             ' MailAddress throws on a malformed address. The Catch below shows it in a message
-            ' box.
+            ' box, and the mail is then not sent.
             e_mail.From = New System.Net.Mail.MailAddress(opemail.Text)
             e_mail.To.Add("service@contact.example")
             e_mail.Subject = "BK QSL MANAGER PelneNor " & yourcall.Text

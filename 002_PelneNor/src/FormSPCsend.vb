@@ -13,7 +13,7 @@ Public Class FormSPCsend
             Try
                 Using SmtpMail As New SmtpClient(), MailMsg As New MailMessage()
                 SmtpMail.UseDefaultCredentials = False
-                SmtpMail.Credentials = New NetworkCredential("error@mail.example", "YOUR_SMTP_PASSWORD")
+                SmtpMail.Credentials = New NetworkCredential("error@mail.example", My.Settings.SpcSmtpPassword)
                 SmtpMail.Port = 587
                 SmtpMail.EnableSsl = True
                 SmtpMail.Host = My.Settings.SpcSmtpHost

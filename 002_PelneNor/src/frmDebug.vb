@@ -114,7 +114,7 @@ Public Class frmDebug
                     Using SmtpServer As New System.Net.Mail.SmtpClient()
                     Using mail As New System.Net.Mail.MailMessage()
                     SmtpServer.UseDefaultCredentials = False
-                    SmtpServer.Credentials = New Net.NetworkCredential("error@support.example", "YOUR_SMTP_PASSWORD")
+                    SmtpServer.Credentials = New Net.NetworkCredential("error@support.example", My.Settings.ErrorSmtpPassword)
                     ' Port 587 with EnableSsl makes SmtpClient upgrade the connection with
                     ' STARTTLS.
                     SmtpServer.Port = 587

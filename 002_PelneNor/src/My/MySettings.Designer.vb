@@ -2035,6 +2035,42 @@ Namespace My
             End Set
         End Property
         
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_SMTP_PASSWORD")>  _
+        Public Property ErrorSmtpPassword() As String
+            Get
+                Return CType(Me("ErrorSmtpPassword"),String)
+            End Get
+            Set
+                Me("ErrorSmtpPassword") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_SMTP_PASSWORD")>  _
+        Public Property SpcSmtpPassword() As String
+            Get
+                Return CType(Me("SpcSmtpPassword"),String)
+            End Get
+            Set
+                Me("SpcSmtpPassword") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("your_password")>  _
+        Public Property OqrsSmtpPassword() As String
+            Get
+                Return CType(Me("OqrsSmtpPassword"),String)
+            End Get
+            Set
+                Me("OqrsSmtpPassword") = value
+            End Set
+        End Property
+        
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("1.52")>  _
