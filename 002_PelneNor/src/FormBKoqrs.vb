@@ -164,6 +164,9 @@ Public Class FormBKoqrs
             ' filter.
             Label10.Text = yourcall.Text
             If (CheckInternetConnection()) Then
+                ' A second load replaces the QSOs of the first.
+                table.Clear()
+                dgvSelectAll.Rows.Clear()
                 BackgroundWorker2.RunWorkerAsync()
             End If
         End If
@@ -463,6 +466,7 @@ Public Class FormBKoqrs
             BackgroundWorker3.ReportProgress(100)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            e.Cancel = True
         End Try
     End Sub
     Private Sub BackgroundWorker3_ProgressChanged(ByVal sender As System.Object,
@@ -479,7 +483,7 @@ Public Class FormBKoqrs
                                                Handles BackgroundWorker3.RunWorkerCompleted
         ProgressBar3.Visible = False
         ' Send runs on the UI thread after DoWork, so the form waits until the server answers.
-        Smtp_Server.Send(e_mail)
+        If Not e.Cancelled Then Smtp_Server.Send(e_mail)
         Button8.Visible = True
         Button9.Visible = True
         Labe3.Text = "DONE!"

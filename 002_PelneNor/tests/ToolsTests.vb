@@ -256,12 +256,34 @@ Public Class ToolsTests
         While qsos.Rows.Count < 2 AndAlso Now < until
             Pump(100)
         End While
+        ' Back, and loading again, shows the same QSOs once.
+        until = Now.AddSeconds(20)
+        o.Button5.PerformClick()
+        o.Button1.PerformClick()
+        While o.BackgroundWorker2.IsBusy AndAlso Now < until
+            Pump(100)
+        End While
+        Pump()
+        Assert.Equal(2, qsos.Rows.Count)
         qsos.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value.ToString() = "2024/01/02").Cells(5).Value = True
         CType(o.Controls.Find("btnGV1toGV2", True)(0), Button).PerformClick()
         o.Button4.PerformClick()
         o.Button6.PerformClick()
         Assert.Contains("Must enter Full Name.", Messages)
         o.fname.Text = "Joe Test"
+        ' A malformed address: its error is shown, and nothing is sent.
+        o.opemail.Text = "n0call at example.org"
+        until = Now.AddSeconds(20)
+        o.Button6.PerformClick()
+        While o.Labe3.Text <> "DONE!" AndAlso Now < until
+            Pump(100)
+        End While
+        Assert.Equal("DONE!", o.Labe3.Text)
+        Assert.Contains(Messages, Function(m) m.Contains("FormatException"))
+        ' Back, and the address mended.
+        o.Labe3.Text = ""
+        o.Button9.PerformClick()
+        until = Now.AddSeconds(20)
         o.opemail.Text = "n0call@example.org"
         o.Button6.PerformClick()
         While o.Labe3.Text <> "DONE!" AndAlso Now < until
