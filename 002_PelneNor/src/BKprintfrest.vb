@@ -662,9 +662,10 @@ Public Class BKprintfrest
             StickerLocation.Y = row * StickerHeight + CInt(IIf(row = 0, 0, NUD_TheSpaceBetweenStickers.Value * row))
 
             'check if we reached the bottom of the page
-            If e.MarginBounds.Top + (StickerLocation.Y + StickerHeight) > e.MarginBounds.Bottom Then
+            If CtrlIdx > 0 AndAlso e.MarginBounds.Top + (StickerLocation.Y + StickerHeight) > e.MarginBounds.Bottom Then
                 ' Last_Sticker_Index is not advanced for the sticker that did not fit, so it
-                ' becomes the first sticker on the next page.
+                ' becomes the first sticker on the next page. The first sticker of a page is always
+                ' drawn, even when it is taller than the page, so that every page moves the index on.
                 e.HasMorePages = True 'more pages i need to print
                 Exit For
             End If

@@ -142,8 +142,9 @@ Public Class BKprintgenral
             ' The graphics origin sits at the top-left margin because OriginAtMargins is True, so
             ' the sticker's page position is MarginBounds.Top plus its Y. If the sticker would
             ' cross the bottom margin, the page ends here. Last_Sticker_Index is not advanced, so
-            ' that same sticker opens the next page.
-            If e.MarginBounds.Top + (StickerLocation.Y + StickerHeight) > e.MarginBounds.Bottom Then
+            ' that same sticker opens the next page. The first sticker of a page is always drawn,
+            ' even when it is taller than the page, so that every page moves the index on.
+            If i > 0 AndAlso e.MarginBounds.Top + (StickerLocation.Y + StickerHeight) > e.MarginBounds.Bottom Then
                 'New Page
                 e.HasMorePages = True
                 Exit Sub
@@ -279,6 +280,7 @@ Public Class BKprintgenral
                 Dim omcall_ctrl As New Omcall_UserControlTest With {.Size = StickerSize}
                 omcall_ctrl.lbl_Title.Font = TitleFontDialog.Font
                 omcall_ctrl.lbl_Title.Text += row.omcall
+                omcall_ctrl.omCall_DataGridView.DefaultCellStyle.Font = StickerFontDialog.Font
                 For Each Row2 As DataRow In Omcall_Data_List
                     omcall_ctrl.AddPrintqsoRow(Row2)
                 Next
@@ -288,6 +290,10 @@ Public Class BKprintgenral
 
         ' The panel is placed off-screen and added to the form, so the sticker controls are hosted
         ' without being seen. The drawing code reads their cell rectangles and label positions.
+        If FLPanel IsNot Nothing Then
+            Controls.Remove(FLPanel)
+            FLPanel.Dispose()
+        End If
         FLPanel = New Panel() With {.Left = -1000, .Top = -1000}
         FLPanel.Controls.AddRange(UserControlList.ToArray)
         Controls.Add(FLPanel)

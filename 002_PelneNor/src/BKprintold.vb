@@ -143,8 +143,9 @@ Public Class BKprintold
 
             ' When the loop ends without overflowing, HasMorePages stays False and printing stops.
             ' On overflow the index is not advanced, so the sticker that did not fit is printed
-            ' first on the next page.
-            If e.MarginBounds.Top + (StickerLocation.Y + StickerHeight) > e.MarginBounds.Bottom Then 'the y range of current sticker is out of the page print area then ask for new page
+            ' first on the next page. The first sticker of a page is always drawn, even when it is
+            ' taller than the page, so that every page moves the index on.
+            If i > 0 AndAlso e.MarginBounds.Top + (StickerLocation.Y + StickerHeight) > e.MarginBounds.Bottom Then 'the y range of current sticker is out of the page print area then ask for new page
                 e.HasMorePages = True
                 Exit For
             End If

@@ -312,6 +312,19 @@ Public Class QslPrintTests
         Assert.All(printed, Sub(x) Assert.InRange(x, 0.9, 1))
         fm.Button3.PerformClick()
         Assert.Equal("1|600.0", Db("SELECT NUD_NumberOfRowsPerSticker||'|'||NUD_StickerHeight FROM infoN0CALL", "C:\BKHAMLOG\settings\infoN0CALL.s3db"))
+        ' Labels taller than the page: one a page, each in the chosen font, and one hidden panel of labels.
+        Dim pages = 0
+        AddHandler fm.PrintDocument1.PrintPage, Sub(s, e)
+                                                    pages += 1
+                                                    If pages > 10 Then e.HasMorePages = False
+                                                End Sub
+        fm.StickerFontDialog.Font = New Drawing.Font(fm.Font.FontFamily, 11)
+        fm.NUD_StickerHeight.Value = 2000
+        fm.Btn_TestOptions.PerformClick()
+        Pump()
+        Assert.Equal("Total Pages : 3", fm.lbl_TotalPages.Text)
+        Assert.All(Stickers(Of Omcall_UserControlTest)(fm), Sub(s) Assert.Equal(11.0F, s.omCall_DataGridView.DefaultCellStyle.Font.Size))
+        Assert.Single(fm.Controls.OfType(Of Panel)().Where(Function(p) p.Left = -1000))
         fm.Close()
     End Sub
 End Class
