@@ -66,11 +66,12 @@ Public Class FormDXcontestseditlast
         TextBox3.Text = item.SubItems(3).Text
         TextBox4.Text = item.SubItems(4).Text
         TextBox5.Text = item.SubItems(5).Text
+        ' Set before TextBox6. When the text matches a list item, the selection change can run
+        ' TextBox8_SelectedIndexChanged and put the band value in TextBox6, which the row's MHz
+        ' then replaces.
+        TextBox8.Text = item.SubItems(8).Text
         TextBox6.Text = item.SubItems(6).Text
         TextBox7.Text = item.SubItems(7).Text
-        ' Set after TextBox6. When the text matches a list item, the selection change can run
-        ' TextBox8_SelectedIndexChanged and replace the row's MHz with the band value.
-        TextBox8.Text = item.SubItems(8).Text
         TextBox9.Text = item.SubItems(9).Text
         TextBox10.Text = item.SubItems(10).Text
         TextBox11.Text = item.SubItems(11).Text
@@ -150,8 +151,8 @@ Public Class FormDXcontestseditlast
 
         For index As Integer = minIndex To maxIndex
             ' Stops on a short last page: 10 rows on page 3 show rows 8 and 9, then index 10 ends
-            ' the loop.
-            If index = Dt1.Rows.Count Then
+            ' the loop. A search with no rows keeps the page count, so the index can be past the end.
+            If index >= Dt1.Rows.Count Then
                 Exit Sub
             End If
 

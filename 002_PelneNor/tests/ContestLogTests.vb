@@ -54,12 +54,20 @@ Public Class ContestLogTests
         Assert.Equal("Loaded QSOs : 5", f.Label13.Text)
         f.btn_next.PerformClick()
         Assert.Equal("K5CC", f.lst1.Items.Cast(Of ListViewItem).Single().SubItems(2).Text)
+        ' A search with no rows, then Last: the list stays empty.
+        f.OPCallSignbk.Text = "ZZ9"
+        f.BSearch.PerformClick()
+        f.btn_last.PerformClick()
+        Assert.Empty(f.lst1.Items)
+        f.OPCallSignbk.Text = ""
         f.BSearch.PerformClick()
         Assert.Contains("Must enter call sign.", Messages)
         f.OPCallSignbk.Text = "K2"
         f.BSearch.PerformClick()
         f.lst1.Items(0).Selected = True
         Assert.Equal("2", f.TextBox15.Text)
+        ' The row's own frequency, not its band's.
+        Assert.Equal("14030", f.TextBox6.Text)
         f.TextBox2.Text = "K2XYY"
         f.TextBox8.SelectedIndex = 2
         f.BEdit.PerformClick()
