@@ -790,8 +790,7 @@ Partial Public Class FormworkDXcontest
             ' TRC scoring depends first on the sent exchange. A non-numeric sent exchange gets the
             ' continent table: 1 for the operator's own continent, 2 otherwise. With a numeric
             ' sent exchange, a non-numeric received exchange gives 10, and a numeric one gets the
-            ' same continent table. An operator in NA matches no table, so Points is left
-            ' unchanged.
+            ' same continent table.
             If IsNumeric(Exchange_s.Text) = False Then
 
                 If Continentx1 = "AS" Then
@@ -838,6 +837,15 @@ Partial Public Class FormworkDXcontest
                     If OMContinent = "OC" Then Points.Text = "2"
                     If OMContinent = "AS" Then Points.Text = "2"
                     If OMContinent = "AF" Then Points.Text = "1"
+
+                End If
+                If Continentx1 = "NA" Then
+                    If OMContinent = "EU" Then Points.Text = "2"
+                    If OMContinent = "NA" Then Points.Text = "1"
+                    If OMContinent = "SA" Then Points.Text = "2"
+                    If OMContinent = "OC" Then Points.Text = "2"
+                    If OMContinent = "AS" Then Points.Text = "2"
+                    If OMContinent = "AF" Then Points.Text = "2"
 
                 End If
             Else
@@ -895,6 +903,15 @@ Partial Public Class FormworkDXcontest
                         If OMContinent = "OC" Then Points.Text = "2"
                         If OMContinent = "AS" Then Points.Text = "2"
                         If OMContinent = "AF" Then Points.Text = "1"
+
+                    End If
+                    If Continentx1 = "NA" Then
+                        If OMContinent = "EU" Then Points.Text = "2"
+                        If OMContinent = "NA" Then Points.Text = "1"
+                        If OMContinent = "SA" Then Points.Text = "2"
+                        If OMContinent = "OC" Then Points.Text = "2"
+                        If OMContinent = "AS" Then Points.Text = "2"
+                        If OMContinent = "AF" Then Points.Text = "2"
 
                     End If
                 End If

@@ -22,9 +22,9 @@ Partial Public Class FormworkDXcontest
             Try
 
             ' Each band query converts every txttime to seconds with STRFTIME('%s'), sums them and
-            ' formats the sum back as HH:MM:SS. TIME() keeps only the time of day, so a sum of
-            ' 90000 seconds shows as 01:00:00.
-            Dim truymcc40 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='40M' ", ketnoicontest)
+            ' formats the sum back as HH:MM:SS. The hours count the whole sum, less the date that a
+            ' time with no date takes, so a sum of 90000 seconds shows as 25:00:00.
+            Dim truymcc40 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='40M' ", ketnoicontest)
             ' The connection must be open before the first ExecuteScalar below. The command
             ' objects can be built while it is still closed.
             If Not (ketnoicontest.State = ConnectionState.Open) Then
@@ -43,7 +43,7 @@ Partial Public Class FormworkDXcontest
                 End If
             Else : DataGridView2.Rows(4).Cells(3).Value = String.Empty
             End If
-            Dim truymcc20 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='20M' ", ketnoicontest)
+            Dim truymcc20 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='20M' ", ketnoicontest)
             If IsDBNull(truymcc20.ExecuteScalar) = False AndAlso truymcc20.ExecuteScalar IsNot Nothing Then
                 If truymcc20.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(4).Value = String.Empty
@@ -53,7 +53,7 @@ Partial Public Class FormworkDXcontest
             Else
                 DataGridView2.Rows(4).Cells(4).Value = String.Empty
             End If
-            Dim truymcc160 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='160M' ", ketnoicontest)
+            Dim truymcc160 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='160M' ", ketnoicontest)
             If IsDBNull(truymcc160.ExecuteScalar) = False AndAlso truymcc160.ExecuteScalar IsNot Nothing Then
                 If truymcc160.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(1).Value = String.Empty
@@ -64,7 +64,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(1).Value = String.Empty
             End If
 
-            Dim truymcc80 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='80M' ", ketnoicontest)
+            Dim truymcc80 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='80M' ", ketnoicontest)
             If IsDBNull(truymcc80.ExecuteScalar) = False AndAlso truymcc80.ExecuteScalar IsNot Nothing Then
                 If truymcc80.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(2).Value = String.Empty
@@ -75,7 +75,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(2).Value = String.Empty
             End If
 
-            Dim truymcc15 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='15M' ", ketnoicontest)
+            Dim truymcc15 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='15M' ", ketnoicontest)
             If IsDBNull(truymcc15.ExecuteScalar) = False AndAlso truymcc15.ExecuteScalar IsNot Nothing Then
                 If truymcc15.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(5).Value = String.Empty
@@ -85,7 +85,7 @@ Partial Public Class FormworkDXcontest
             Else
                 DataGridView2.Rows(4).Cells(5).Value = String.Empty
             End If
-            Dim truymcc10 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='10M' ", ketnoicontest)
+            Dim truymcc10 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='10M' ", ketnoicontest)
             If IsDBNull(truymcc10.ExecuteScalar) = False AndAlso truymcc10.ExecuteScalar IsNot Nothing Then
                 If truymcc10.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(6).Value = String.Empty
@@ -96,7 +96,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(6).Value = String.Empty
             End If
             ' 6M and 2M have columns only in the VHF layout, in cells 7 and 8.
-            Dim truymcc6 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='6M' ", ketnoicontest)
+            Dim truymcc6 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='6M' ", ketnoicontest)
             If IsDBNull(truymcc6.ExecuteScalar) = False AndAlso truymcc6.ExecuteScalar IsNot Nothing Then
                 If truymcc6.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(7).Value = String.Empty
@@ -107,7 +107,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(7).Value = String.Empty
             End If
 
-            Dim truymcc2 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='2M' ", ketnoicontest)
+            Dim truymcc2 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='2M' ", ketnoicontest)
             If IsDBNull(truymcc2.ExecuteScalar) = False AndAlso truymcc2.ExecuteScalar IsNot Nothing Then
                 If truymcc2.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(8).Value = String.Empty
@@ -119,7 +119,7 @@ Partial Public Class FormworkDXcontest
             End If
             ' This query has no band filter, so the total covers every logged row, including bands
             ' without a column of their own.
-            Dim truymccall As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos ", ketnoicontest)
+            Dim truymccall As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos ", ketnoicontest)
             If IsDBNull(truymccall.ExecuteScalar) = False AndAlso truymccall.ExecuteScalar IsNot Nothing Then
                 If truymccall.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(9).Value = String.Empty
@@ -144,7 +144,7 @@ Partial Public Class FormworkDXcontest
             Dim ketnoicontest As New SQLite.SQLiteConnection(strsqlcontest)
             Try
 
-            Dim truymcc40 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='40M' ", ketnoicontest)
+            Dim truymcc40 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='40M' ", ketnoicontest)
             If Not (ketnoicontest.State = ConnectionState.Open) Then
                 ketnoicontest.Open()
             End If
@@ -156,7 +156,7 @@ Partial Public Class FormworkDXcontest
                 End If
             Else : DataGridView2.Rows(4).Cells(3).Value = String.Empty
             End If
-            Dim truymcc20 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='20M' ", ketnoicontest)
+            Dim truymcc20 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='20M' ", ketnoicontest)
             If IsDBNull(truymcc20.ExecuteScalar) = False AndAlso truymcc20.ExecuteScalar IsNot Nothing Then
                 If truymcc20.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(4).Value = String.Empty
@@ -166,7 +166,7 @@ Partial Public Class FormworkDXcontest
             Else
                 DataGridView2.Rows(4).Cells(4).Value = String.Empty
             End If
-            Dim truymcc160 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='160M' ", ketnoicontest)
+            Dim truymcc160 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='160M' ", ketnoicontest)
             If IsDBNull(truymcc160.ExecuteScalar) = False AndAlso truymcc160.ExecuteScalar IsNot Nothing Then
                 If truymcc160.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(1).Value = String.Empty
@@ -177,7 +177,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(1).Value = String.Empty
             End If
 
-            Dim truymcc80 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='80M' ", ketnoicontest)
+            Dim truymcc80 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='80M' ", ketnoicontest)
             If IsDBNull(truymcc80.ExecuteScalar) = False AndAlso truymcc80.ExecuteScalar IsNot Nothing Then
                 If truymcc80.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(2).Value = String.Empty
@@ -188,7 +188,7 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(2).Value = String.Empty
             End If
 
-            Dim truymcc15 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='15M' ", ketnoicontest)
+            Dim truymcc15 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='15M' ", ketnoicontest)
             If IsDBNull(truymcc15.ExecuteScalar) = False AndAlso truymcc15.ExecuteScalar IsNot Nothing Then
                 If truymcc15.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(5).Value = String.Empty
@@ -198,7 +198,7 @@ Partial Public Class FormworkDXcontest
             Else
                 DataGridView2.Rows(4).Cells(5).Value = String.Empty
             End If
-            Dim truymcc10 As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='10M' ", ketnoicontest)
+            Dim truymcc10 As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='10M' ", ketnoicontest)
             If IsDBNull(truymcc10.ExecuteScalar) = False AndAlso truymcc10.ExecuteScalar IsNot Nothing Then
                 If truymcc10.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(6).Value = String.Empty
@@ -212,7 +212,7 @@ Partial Public Class FormworkDXcontest
 
             ' Without the 6M and 2M columns, the total moves to cell 7. Rows logged on 6M or 2M
             ' still count toward it.
-            Dim truymccall As New SQLite.SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos ", ketnoicontest)
+            Dim truymccall As New SQLite.SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos ", ketnoicontest)
             If IsDBNull(truymccall.ExecuteScalar) = False AndAlso truymccall.ExecuteScalar IsNot Nothing Then
                 If truymccall.ExecuteScalar.ToString.Trim = String.Empty Then
                     DataGridView2.Rows(4).Cells(7).Value = String.Empty

@@ -82,11 +82,10 @@ Partial Public Class FormworkDXcontest
             strKetnoi = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
             Using conn As SQLiteConnection = New SQLiteConnection(strKetnoi)
             ' In this contest the cells hold summed operating time rather than points.
-            ' STRFTIME('%s') turns each txttime into seconds, and TIME(...,'unixepoch') turns the
-            ' total back into HH:MM:SS. A time with no date counts as 2000-01-01, which is a whole
-            ' number of days, so TIME drops that offset. For example, 00:05:30 and 00:10:00 give
-            ' 00:15:30. Totals of 24 hours or more wrap, so 23:00 and 02:00 show as 01:00.
-            dienthoai400 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='40M' ", conn)
+            ' STRFTIME('%s') turns each txttime into seconds, and the total is shown as HH:MM:SS. A
+            ' time with no date counts as 2000-01-01, so the hours take that offset off each time.
+            ' For example, 00:05:30 and 00:10:00 give 00:15:30, and 23:00 and 02:00 give 25:00:00.
+            dienthoai400 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='40M' ", conn)
             If conn.State <> ConnectionState.Open Then conn.Open()
             If IsDBNull(dienthoai400.ExecuteScalar) OrElse dienthoai400.ExecuteScalar Is Nothing OrElse dienthoai400.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(3).Value = String.Empty
@@ -94,35 +93,35 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(3).Value = dienthoai400.ExecuteScalar
             End If
 
-            dienthoai200 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='20M' ", conn)
+            dienthoai200 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='20M' ", conn)
             If IsDBNull(dienthoai200.ExecuteScalar) OrElse dienthoai200.ExecuteScalar Is Nothing OrElse dienthoai200.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(4).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(4).Value = dienthoai200.ExecuteScalar
             End If
 
-            dienthoai1600 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='160M' ", conn)
+            dienthoai1600 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='160M' ", conn)
             If IsDBNull(dienthoai1600.ExecuteScalar) OrElse dienthoai1600.ExecuteScalar Is Nothing OrElse dienthoai1600.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(1).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(1).Value = dienthoai1600.ExecuteScalar
             End If
 
-            dienthoai800 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='80M' ", conn)
+            dienthoai800 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='80M' ", conn)
             If IsDBNull(dienthoai800.ExecuteScalar) OrElse dienthoai800.ExecuteScalar Is Nothing OrElse dienthoai800.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(2).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(2).Value = dienthoai800.ExecuteScalar
             End If
 
-            dienthoai150 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='15M' ", conn)
+            dienthoai150 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='15M' ", conn)
             If IsDBNull(dienthoai150.ExecuteScalar) OrElse dienthoai150.ExecuteScalar Is Nothing OrElse dienthoai150.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(5).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(5).Value = dienthoai150.ExecuteScalar
             End If
 
-            dienthoai100 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='10M' ", conn)
+            dienthoai100 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='10M' ", conn)
             If IsDBNull(dienthoai100.ExecuteScalar) OrElse dienthoai100.ExecuteScalar Is Nothing OrElse dienthoai100.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(6).Value = String.Empty
             Else
@@ -131,20 +130,20 @@ Partial Public Class FormworkDXcontest
             ' This branch alone has 6M and 2M columns, so 6M takes cell 7, 2M takes cell 8, and
             ' the total moves to cell 9.
             Dim dienthoai6 As SQLiteCommand
-            dienthoai6 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='6M' ", conn)
+            dienthoai6 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='6M' ", conn)
             If IsDBNull(dienthoai6.ExecuteScalar) OrElse dienthoai6.ExecuteScalar Is Nothing OrElse dienthoai6.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(7).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(7).Value = dienthoai6.ExecuteScalar
             End If
             Dim dienthoai2 As SQLiteCommand
-            dienthoai2 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='2M' ", conn)
+            dienthoai2 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='2M' ", conn)
             If IsDBNull(dienthoai2.ExecuteScalar) OrElse dienthoai2.ExecuteScalar Is Nothing OrElse dienthoai2.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(8).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(8).Value = dienthoai2.ExecuteScalar
             End If
-            Dim dienthoaitotall As SQLiteCommand = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos ", conn)
+            Dim dienthoaitotall As SQLiteCommand = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos ", conn)
             If IsDBNull(dienthoaitotall.ExecuteScalar) OrElse dienthoaitotall.ExecuteScalar Is Nothing OrElse dienthoaitotall.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(9).Value = String.Empty
             Else
@@ -157,7 +156,7 @@ Partial Public Class FormworkDXcontest
             Dim dienthoai400, dienthoai200, dienthoai1600, dienthoai800, dienthoai150, dienthoai100 As SQLiteCommand
             strKetnoi = String.Format("Data Source= C:\BKHAMLOG\contest\{0}\DB{1}.s3db", strcallbk, bklogcontest)
             Using conn As SQLiteConnection = New SQLiteConnection(strKetnoi)
-            dienthoai400 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='40M' ", conn)
+            dienthoai400 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='40M' ", conn)
             If conn.State <> ConnectionState.Open Then conn.Open()
             If IsDBNull(dienthoai400.ExecuteScalar) OrElse dienthoai400.ExecuteScalar Is Nothing OrElse dienthoai400.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(3).Value = String.Empty
@@ -165,35 +164,35 @@ Partial Public Class FormworkDXcontest
                 DataGridView2.Rows(4).Cells(3).Value = dienthoai400.ExecuteScalar
             End If
 
-            dienthoai200 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='20M' ", conn)
+            dienthoai200 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='20M' ", conn)
             If IsDBNull(dienthoai200.ExecuteScalar) OrElse dienthoai200.ExecuteScalar Is Nothing OrElse dienthoai200.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(4).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(4).Value = dienthoai200.ExecuteScalar
             End If
 
-            dienthoai1600 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='160M' ", conn)
+            dienthoai1600 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='160M' ", conn)
             If IsDBNull(dienthoai1600.ExecuteScalar) OrElse dienthoai1600.ExecuteScalar Is Nothing OrElse dienthoai1600.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(1).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(1).Value = dienthoai1600.ExecuteScalar
             End If
 
-            dienthoai800 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='80M' ", conn)
+            dienthoai800 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='80M' ", conn)
             If IsDBNull(dienthoai800.ExecuteScalar) OrElse dienthoai800.ExecuteScalar Is Nothing OrElse dienthoai800.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(2).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(2).Value = dienthoai800.ExecuteScalar
             End If
 
-            dienthoai150 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='15M' ", conn)
+            dienthoai150 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='15M' ", conn)
             If IsDBNull(dienthoai150.ExecuteScalar) OrElse dienthoai150.ExecuteScalar Is Nothing OrElse dienthoai150.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(5).Value = String.Empty
             Else
                 DataGridView2.Rows(4).Cells(5).Value = dienthoai150.ExecuteScalar
             End If
 
-            dienthoai100 = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos where band='10M' ", conn)
+            dienthoai100 = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos where band='10M' ", conn)
             If IsDBNull(dienthoai100.ExecuteScalar) OrElse dienthoai100.ExecuteScalar Is Nothing OrElse dienthoai100.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(6).Value = String.Empty
             Else
@@ -201,7 +200,7 @@ Partial Public Class FormworkDXcontest
             End If
 
 
-            Dim dienthoaitotall As SQLiteCommand = New SQLiteCommand("select TIME(SUM(STRFTIME('%s',txttime)),'unixepoch') FROM DBqsos ", conn)
+            Dim dienthoaitotall As SQLiteCommand = New SQLiteCommand("select printf('%02d', SUM(STRFTIME('%s',txttime) - STRFTIME('%s','00:00')) / 3600) || STRFTIME(':%M:%S', SUM(STRFTIME('%s',txttime)), 'unixepoch') FROM DBqsos ", conn)
             If IsDBNull(dienthoaitotall.ExecuteScalar) OrElse dienthoaitotall.ExecuteScalar Is Nothing OrElse dienthoaitotall.ExecuteScalar.ToString().Trim() = String.Empty Then
                 DataGridView2.Rows(4).Cells(7).Value = String.Empty
             Else

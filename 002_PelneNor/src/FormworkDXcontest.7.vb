@@ -218,8 +218,8 @@ Partial Public Class FormworkDXcontest
             ' The score depends on which exchange fields are numeric. After all the steps below:
             ' an empty Exchange_r gives empty Points; a numeric Exchange_s with a non-numeric
             ' Exchange_r gives 10; both non-numeric gives 1; a numeric Exchange_r gives the
-            ' continent table, which is 1 for the same continent and 2 otherwise. The table rows
-            ' cover Continentx1 AS, SA, EU, OC and AF.
+            ' continent table, which is 1 for the same continent and 2 otherwise. The first table's
+            ' rows cover Continentx1 AS, SA, EU, OC and AF; the numeric one's NA too.
             If Not IsNumeric(Exchange_s.Text) Then
                 If Continentx1 = "AS" Then
                     If OMContinent = "EU" Then Points.Text = "2"
@@ -323,6 +323,14 @@ Partial Public Class FormworkDXcontest
                     If OMContinent = "OC" Then Points.Text = "2"
                     If OMContinent = "AS" Then Points.Text = "2"
                     If OMContinent = "AF" Then Points.Text = "1"
+                End If
+                If Continentx1 = "NA" Then
+                    If OMContinent = "EU" Then Points.Text = "2"
+                    If OMContinent = "NA" Then Points.Text = "1"
+                    If OMContinent = "SA" Then Points.Text = "2"
+                    If OMContinent = "OC" Then Points.Text = "2"
+                    If OMContinent = "AS" Then Points.Text = "2"
+                    If OMContinent = "AF" Then Points.Text = "2"
                 End If
             End If
 

@@ -2747,44 +2747,43 @@ Partial Public Class FormworkDXcontest
                         Points.Text = "1"
                     End If
                 End If
+            End If
 
-                ' This EU test is nested inside the 10M block, so for Continentx1 EU it runs on
-                ' 10M contacts only; on other bands those contacts keep the result from the
-                ' mycountryX blocks.
-                If Continentx1 = "EU" Then
-                    If OMcountry = "Svalbard" Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Jan Mayen" Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Market Reef" Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Norway" Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Finland" Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Aland Is." Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Greenland" Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Faroe Is." Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Denmark" Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Sweden" Then
-                        Points.Text = "1"
-                    End If
-                    If OMcountry = "Iceland" Then
-                        Points.Text = "1"
-                    End If
+            ' The EU test follows the band blocks, so for Continentx1 EU it runs on every band.
+            ' Contacts with one of the eleven countries score 1.
+            If Continentx1 = "EU" Then
+                If OMcountry = "Svalbard" Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Jan Mayen" Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Market Reef" Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Norway" Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Finland" Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Aland Is." Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Greenland" Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Faroe Is." Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Denmark" Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Sweden" Then
+                    Points.Text = "1"
+                End If
+                If OMcountry = "Iceland" Then
+                    Points.Text = "1"
                 End If
             End If
 

@@ -117,6 +117,11 @@ Public Class ContestTests
         Assert.Equal("yes", Sql(Info, "SELECT dxcontest FROM infoN0CALL"))
         Assert.Equal("1", w.DataGridView2.Rows(0).Cells(7).Value.ToString())
         Assert.Equal("6", w.DataGridView2.Rows(5).Cells(7).Value.ToString())
+        ' Operating time of more than a day: 23 h and 2 h, and the seconds before the next QSO.
+        Sql(contestDb, "UPDATE DBqsos SET txttime='23:00:00'; INSERT INTO DBqsos (CALLop, Band, txttime) VALUES ('K2XYZ', '20M', '02:00:00')")
+        Enter(w, "K3AA", "5")
+        Save(w)
+        Assert.StartsWith("25:00:", w.DataGridView2.Rows(4).Cells(7).Value.ToString())
     End Sub
 
     ' CQ WW from Germany: K1ABC in zone 5 is a new country and zone worth 3 points, score 3 x 2.
@@ -159,6 +164,14 @@ Public Class ContestTests
         Save(w)
         Enter(w, "K1ABC", "5", "40M")
         Assert.Equal("DOUBLE", w.Label14.Text)
+        ' Scandinavian Activity from Germany: 1 point for Sweden on every band.
+        w = Open("Scandinavian Activity Contest SSB", "Germany", "DL", "14")
+        Enter(w, "SM5ABC")
+        Assert.Equal("1", w.Points.Text)
+        ' TRC from the USA, a numeric exchange: 2 points for Europe.
+        w = Open("TRC DX Contest (Thracian Rose Club)", "United States of America", "K", "5", "NA")
+        Enter(w, "DL1ABC", "123")
+        Assert.Equal("2", w.Points.Text)
     End Sub
 
     ' WAE from the USA: Japan is on the same side of Europe's border, no point and no multiplier; Germany is both.
