@@ -59,27 +59,27 @@ err1:
                         ' written only when its element appears, so a reply without, for example,
                         ' "state" leaves the previous contact's state in place.
                         If reader.Name = "name" Then
-                            Lfullname.Text = reader.ReadInnerXml
+                            SetFromLookup(Lfullname, reader.ReadString)
                         End If
                         If reader.Name = "qth" Then
-                            Me.qth.Text = reader.ReadInnerXml
+                            SetFromLookup(Me.qth, reader.ReadString)
                         End If
 
                         If reader.Name = "locator" Then
-                            wkinfo.GRIDSQUARE.Text = reader.ReadInnerXml
+                            SetFromLookup(wkinfo.GRIDSQUARE, reader.ReadString)
                         End If
                         If reader.Name = "qsl_via" Then
-                            wkinfo.Lqslmgr.Text = reader.ReadInnerXml
+                            SetFromLookup(wkinfo.Lqslmgr, reader.ReadString)
                         End If
                         If reader.Name = "latitude" Then
-                            wkinfo.LAT.Text = reader.ReadInnerXml
+                            SetFromLookup(wkinfo.LAT, reader.ReadString)
                         End If
                         If reader.Name = "longitude" Then
-                            wkinfo.LON.Text = reader.ReadInnerXml
+                            SetFromLookup(wkinfo.LON, reader.ReadString)
 
                         End If
                         If reader.Name = "state" Then
-                            state.Text = reader.ReadInnerXml
+                            SetFromLookup(state, reader.ReadString)
                         End If
                 End Select
             End While
@@ -156,26 +156,26 @@ err1:
                 Select Case reader.NodeType
                     Case XmlNodeType.Element
                         If reader.Name = "adr_name" Then
-                            Lfullname.Text = reader.ReadInnerXml
+                            SetFromLookup(Lfullname, reader.ReadString)
                         End If
                         If reader.Name = "us_state" Then
-                            Me.state.Text = reader.ReadInnerXml
+                            SetFromLookup(Me.state, reader.ReadString)
                         End If
                         If reader.Name = "qth" Then
-                            Me.qth.Text = reader.ReadInnerXml
+                            SetFromLookup(Me.qth, reader.ReadString)
                         End If
                         If reader.Name = "grid" Then
-                            wkinfo.GRIDSQUARE.Text = reader.ReadInnerXml
+                            SetFromLookup(wkinfo.GRIDSQUARE, reader.ReadString)
 
                         End If
                         If reader.Name = "qsl_via" Then
-                            wkinfo.Lqslmgr.Text = reader.ReadInnerXml
+                            SetFromLookup(wkinfo.Lqslmgr, reader.ReadString)
                         End If
                         If reader.Name = "latitude" Then
-                            wkinfo.LAT.Text = reader.ReadInnerXml
+                            SetFromLookup(wkinfo.LAT, reader.ReadString)
                         End If
                         If reader.Name = "longitude" Then
-                            wkinfo.LON.Text = reader.ReadInnerXml
+                            SetFromLookup(wkinfo.LON, reader.ReadString)
 
                         End If
                 End Select

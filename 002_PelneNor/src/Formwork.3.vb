@@ -41,39 +41,39 @@ Partial Public Class Formwork
             While (reader.Read())
                 Select Case reader.NodeType
                     Case XmlNodeType.Element
-                        ' Only the listed elements are copied, and ReadInnerXml moves the reader
-                        ' past each one. A field missing from the reply keeps the value from the
-                        ' previous callsign.
+                        ' Only the listed elements are copied. ReadString leaves the reader on the
+                        ' element's end, so the next Read reaches the element after it. A field
+                        ' missing from the reply keeps the value from the previous callsign.
                         If (reader.Name = "fname") Then
-                            Me.Lfullname.Text = reader.ReadInnerXml.ToString
+                            SetFromLookup(Me.Lfullname, reader.ReadString)
                         End If
 
                         If (reader.Name = "addr2") Then
-                            Me.qth.Text = reader.ReadInnerXml.ToString
+                            SetFromLookup(Me.qth, reader.ReadString)
                         End If
 
                         If (reader.Name = "state") Then
-                            Me.state.Text = reader.ReadInnerXml.ToString
+                            SetFromLookup(Me.state, reader.ReadString)
                         End If
 
                         If (reader.Name = "grid") Then
-                            wkinfo.GRIDSQUARE.Text = reader.ReadInnerXml.ToString
+                            SetFromLookup(wkinfo.GRIDSQUARE, reader.ReadString)
                         End If
 
                         If (reader.Name = "qslmgr") Then
-                            wkinfo.Lqslmgr.Text = reader.ReadInnerXml.ToString
+                            SetFromLookup(wkinfo.Lqslmgr, reader.ReadString)
                         End If
 
                         If (reader.Name = "lat") Then
-                            wkinfo.LAT.Text = reader.ReadInnerXml.ToString
+                            SetFromLookup(wkinfo.LAT, reader.ReadString)
                         End If
 
                         If (reader.Name = "lon") Then
-                            wkinfo.LON.Text = reader.ReadInnerXml.ToString
+                            SetFromLookup(wkinfo.LON, reader.ReadString)
                         End If
 
                         If (reader.Name = "iota") Then
-                            wkinfo.Liota.Text = reader.ReadInnerXml.ToString
+                            SetFromLookup(wkinfo.Liota, reader.ReadString)
                         End If
 
                 End Select
@@ -82,6 +82,10 @@ Partial Public Class Formwork
         Exit Sub
 pooto:
         Resume Next
+    End Sub
+    ' The look-ups run on their own threads: the fields they fill are set on the window thread.
+    Private Sub SetFromLookup(c As Control, text As String)
+        Invoke(Sub() c.Text = text)
     End Sub
     Private Sub GetCallsign()
         ' The lookup runs off the UI thread so the window stays responsive. As a background thread

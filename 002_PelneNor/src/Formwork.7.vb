@@ -42,10 +42,10 @@ Partial Public Class Formwork
             QSOADIF = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strS + ":" + Convert.ToString(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strf + ":" + Convert.ToString(Len(Convert.ToString(freqMHz))) + ">" + Convert.ToString(freqMHz) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strg + ":" + Convert.ToString(Len(Convert.ToString(gridsq))) + ">" + Convert.ToString(gridsq) + "<" + strdx + ":" + Convert.ToString(Len(Convert.ToString(dxccno))) + ">" + Convert.ToString(dxccno) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
             Dim strHRD As String
 
-            strFormData = "Callsign=" & Uri.EscapeUriString(strcallbk) +
-                  "&Code=" & Uri.EscapeUriString(hrdcodeC) +
-                     "&App=" & Uri.EscapeUriString("PelneNor") +
-            "&ADIFData=" & Uri.EscapeUriString(QSOADIF)
+            strFormData = "Callsign=" & Uri.EscapeDataString(strcallbk) +
+                  "&Code=" & Uri.EscapeDataString(hrdcodeC) +
+                     "&App=" & Uri.EscapeDataString("PelneNor") +
+            "&ADIFData=" & Uri.EscapeDataString(QSOADIF)
 
 
             ' This is a process-wide setting, so it also applies to every later request in the
@@ -114,7 +114,7 @@ Partial Public Class Formwork
             ' Clublog receives fewer fields than HRDLog: no frequency, reports, grid or dxcc.
             adif = " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strS + ":" + Convert.ToString(Len(Convert.ToString(station_callsign))) + ">" + Convert.ToString(station_callsign) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>"
             Dim strclublog As String
-            strFormData = "email=" & Uri.EscapeUriString(clublogEX) + "&password=" & Uri.EscapeUriString(clublogPX) + "&callsign=" & Uri.EscapeUriString(strcallbk) + "&api=" & Uri.EscapeUriString("YOUR_CLUBLOG_API_KEY") + "&adif=" & Uri.EscapeUriString(adif)
+            strFormData = "email=" & Uri.EscapeDataString(clublogEX) + "&password=" & Uri.EscapeDataString(clublogPX) + "&callsign=" & Uri.EscapeDataString(strcallbk) + "&api=" & Uri.EscapeDataString("YOUR_CLUBLOG_API_KEY") + "&adif=" & Uri.EscapeDataString(adif)
             strclublog = strFormData
 
             Dim cookieJar As New CookieContainer()
@@ -156,9 +156,9 @@ Partial Public Class Formwork
             Dim strdx As String = Regex.Replace(qso_date.Text, "-", "/")
             qsoDateDigits = Regex.Replace(strdx, "/", "")
 
-            ' The declared lengths count characters: 8 for "PELNENOR" and 4 for "1.00". The whole
-            ' body goes out as raw form text, and only the user name and password are escaped.
-            adif = "ADIFData=Test upload <PROGRAMID:8>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strMSG + ":" + Convert.ToString(Len(Convert.ToString(eqslQSLMSGC))) + ">" + Convert.ToString(eqslQSLMSGC) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>" + "&EQSL_USER=" + Uri.EscapeUriString(eqslux) + "&EQSL_PSWD=" + Uri.EscapeUriString(eqslpx) + ""
+            ' The declared lengths count characters: 8 for "PELNENOR" and 4 for "1.00". Each form
+            ' value is escaped, so a "+" or "&" in a field reaches the log as typed.
+            adif = "ADIFData=" + Uri.EscapeDataString("Test upload <PROGRAMID:8>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strMSG + ":" + Convert.ToString(Len(Convert.ToString(eqslQSLMSGC))) + ">" + Convert.ToString(eqslQSLMSGC) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>") + "&EQSL_USER=" + Uri.EscapeDataString(eqslux) + "&EQSL_PSWD=" + Uri.EscapeDataString(eqslpx) + ""
             ServicePointManager.Expect100Continue = False
 
             Dim stradif As String
@@ -220,7 +220,7 @@ Partial Public Class Formwork
             Dim strhanqth As String
             ' HamQTH takes its credentials, callsign and record as separate form fields.
             ' cmd=insert adds the record.
-            strFormData = "u=" & Uri.EscapeUriString(hamqthux) + "&p=" & Uri.EscapeUriString(hamqthpx) + "&c=" & Uri.EscapeUriString(strcallbk) + "&adif=" & Uri.EscapeUriString(adif) + "&prg=" & Uri.EscapeUriString("PelneNor") + "&cmd=" & Uri.EscapeUriString("insert")
+            strFormData = "u=" & Uri.EscapeDataString(hamqthux) + "&p=" & Uri.EscapeDataString(hamqthpx) + "&c=" & Uri.EscapeDataString(strcallbk) + "&adif=" & Uri.EscapeDataString(adif) + "&prg=" & Uri.EscapeDataString("PelneNor") + "&cmd=" & Uri.EscapeDataString("insert")
             ServicePointManager.Expect100Continue = False
 
             strhanqth = strFormData
@@ -264,7 +264,7 @@ Partial Public Class Formwork
             qsoDateDigits = Regex.Replace(strdx, "/", "")
             ' This uses the same header layout as the eQSL body, with the record in adif_rt_import
             ' and the credentials appended as SH_USERNAME and SH_PWD.
-            adif = "adif_rt_import=Test upload <PROGRAMID:8>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>" + "&SH_USERNAME=" + Uri.EscapeUriString(socialhamsUC) + "&SH_PWD=" + Uri.EscapeUriString(socialhamsPC) + ""
+            adif = "adif_rt_import=" + Uri.EscapeDataString("Test upload <PROGRAMID:8>PELNENOR <PROGRAM VERSION:" + Convert.ToString(Len(ver)) + ">" + ver + " <ADIF_VER:4>1.00 <EOH> " + """" + " <" + str + ":" + Convert.ToString(Len(Convert.ToString(ccaall))) + ">" + Convert.ToString(ccaall) + "<" + strb + ":" + Convert.ToString(Len(Convert.ToString(bands.Text))) + ">" + Convert.ToString(bands.Text) + "<" + strM + ":" + Convert.ToString(Len(Convert.ToString(qsoMode))) + ">" + Convert.ToString(qsoMode) + "<" + stQ + ":" + Convert.ToString(Len(Convert.ToString(qsoDateDigits))) + ">" + Convert.ToString(qsoDateDigits) + "<" + strrs + ":" + Convert.ToString(Len(Convert.ToString(rstsent))) + ">" + Convert.ToString(rstsent) + "<" + strr + ":" + Convert.ToString(Len(Convert.ToString(rstrcvd))) + ">" + Convert.ToString(rstrcvd) + "<" + strT + ":" + Convert.ToString(Len(Convert.ToString(timk))) + ">" + Convert.ToString(timk) + "<eor>") + "&SH_USERNAME=" + Uri.EscapeDataString(socialhamsUC) + "&SH_PWD=" + Uri.EscapeDataString(socialhamsPC) + ""
 
             ServicePointManager.Expect100Continue = False
 

@@ -166,13 +166,13 @@ Public Class Infoadd
                 cmd.Parameters.AddWithValue("@clublog_qsl_sent", clublog_qsl_sent)
                 cmd.Parameters.AddWithValue("@hamqth_qsl_sent", hamqth_qsl_sent)
 
+                cmd.ExecuteNonQuery()
                 MsgBox(String.Format("{0}{1}  in Your log ", vbNewLine, calls.Text))
                 ' RunWorkerAsync throws if the worker is already running, so it is started only
                 ' when idle.
                 If Not Formwork.Bg10.IsBusy Then
                     Formwork.Bg10.RunWorkerAsync()
                 End If
-                cmd.ExecuteNonQuery()
 
                 cn.Close()
                 Close()

@@ -218,7 +218,7 @@ Public Class QsoWindowTests
     <Fact>
     Public Sub ShowsTheWorkedGridOfThePrefix()
         Station()
-        Sql(Log, "INSERT INTO DBN0CALL (CALLop,bands,modes) VALUES ('DL1ABC','20M','SSB'),('DL2XYZ','40M','CW')")
+        Sql(Log, "INSERT INTO DBN0CALL (CALLop,bands,modes) VALUES ('DL1ABC','20M','SSB'),('DL2XYZ','40M','CW'),('OZ1DLX','10M','CW')")
         Dim w = Work()
         w.calls.Text = "DL5ZZ"
         Raise(w.LinkLabel1, GetType(LinkLabel), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(w.LinkLabel1.Links(0)))
@@ -295,7 +295,7 @@ Public Class QsoWindowTests
             P.My.MySettings.Default.RIG1 = "Y"
             Dim w = Work(), rig = CreateObject("OmniRig.OmniRigX").Rig1
             Dim files = {"qrzlog", "hrdlog", "clublog", "eqsl", "hamqth", "socialhams"}.Select(Function(n) Path.Combine(Services.Store, n & ".txt"))
-            For Each q In {("DL1ABC", 14200000, "57"), ("JA1QRP", 7074000, "55"), ("OH2BH", 144174000, "59")}
+            For Each q In {("DL1ABC", 14200000, "57"), ("JA1QRP", 7074000, "55"), ("OH2BH", 144174000, "59+20")}
                 rig.SetSimplexMode(q.Item2)
                 w.calls.Text = q.Item1
                 w.rst_sent.Text = q.Item3
@@ -319,6 +319,10 @@ Public Class QsoWindowTests
             ' A 2 m frequency: the decimal point after the MHz.
             For Each f In {files(0), files(1), files(4)}
                 Assert.Contains("<FREQ:7>144.174", File.ReadAllLines(f)(2))
+            Next
+            ' A report with a "+" reaches each log as typed.
+            For Each f In {files(1), files(3), files(5)}
+                Assert.Contains("<RST_SENT:5>59+20", File.ReadAllLines(f)(2))
             Next
             Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55", File.ReadAllText(files(3)))
             Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55", File.ReadAllText(files(5)))
