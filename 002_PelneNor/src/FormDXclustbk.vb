@@ -89,23 +89,26 @@ Public Class FormDXclustbk
 
             ' Both loops leave out the last row of their grid. A watch entry matches when the
             ' first two characters of column 3 (the DX call) equal it, ignoring case, and the row
-            ' takes the DXWatchcls colour. The worker thread's own default instance of FormDXclust
-            ' is not the window shown, so the window thread's one is taken.
-            Dim FormDXclust As FormDXclust = Invoke(Function() My.Forms.FormDXclust)
-            For m As Integer = 0 To FormDXclust.DataGridView2.Rows.Count - 2
+            ' takes the DXWatchcls colour, handed in as watch. They run on the window thread, where
+            ' Timer1 rebinds the grid, and with that thread's default instance of FormDXclust, the
+            ' window shown.
+            Invoke(New Action(Of String)(Sub(watch)
+                Dim FormDXclust As FormDXclust = My.Forms.FormDXclust
+                For m As Integer = 0 To FormDXclust.DataGridView2.Rows.Count - 2
 
-                Dim wcallid As String = FormDXclust.DataGridView2.Rows(m).Cells(1).Value.ToString.ToUpper
+                    Dim wcallid As String = FormDXclust.DataGridView2.Rows(m).Cells(1).Value.ToString.ToUpper
 
-                For i As Integer = 0 To FormDXclust.DataGridView1.Rows.Count - 2
+                    For i As Integer = 0 To FormDXclust.DataGridView1.Rows.Count - 2
 
-                    If Strings.Left(FormDXclust.DataGridView1.Rows(i).Cells(3).Value, 2).ToUpper = wcallid Then
+                        If Strings.Left(FormDXclust.DataGridView1.Rows(i).Cells(3).Value, 2).ToUpper = wcallid Then
 
-                        FormDXclust.DataGridView1.Rows(i).DefaultCellStyle.BackColor = Color.FromName(DXWatchcls)
+                            FormDXclust.DataGridView1.Rows(i).DefaultCellStyle.BackColor = Color.FromName(watch)
 
-                    End If
+                        End If
 
+                    Next
                 Next
-            Next
+            End Sub), DXWatchcls)
 
             ' These strings are compared with the log's modes column and written to the mode
             ' column. Their spelling has to match what the log holds under the OmniRig setting.
@@ -1214,8 +1217,8 @@ Public Class FormDXclustbk
         End If
     End Sub
     Private Sub FormDXclustbk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' DoWork updates this form's controls and FormDXclust's grids from the worker thread. This
-        ' line turns off the exception WinForms would otherwise raise.
+        ' DoWork updates this form's controls from the worker thread. This line turns off the
+        ' exception WinForms would otherwise raise.
         Control.CheckForIllegalCrossThreadCalls = False
         Addtepal()
         ' An empty Stadd is replaced by strcallbk, so the login line is not left blank while

@@ -157,8 +157,8 @@ Public Class Formeqsldown
 
 
                 ' The lookbehind skips the ":length" part of the tag. The value runs to the next
-                ' "<", so date and time are trimmed because they take part in the UPDATE match.
-                Dim call1 As String = Regex.Match(ms(i), "(?<=<call.+?>).+?(?=<)", RegexOptions.IgnoreCase Or RegexOptions.Singleline).Value
+                ' "<", so call, date and time are trimmed because they take part in the UPDATE match.
+                Dim call1 As String = Trim(Regex.Match(ms(i), "(?<=<call.+?>).+?(?=<)", RegexOptions.IgnoreCase Or RegexOptions.Singleline).Value)
 
                 Dim dateq As String = Trim(Regex.Match(ms(i), "(?<=<qso_date.+?>).+?(?=<)", RegexOptions.IgnoreCase Or RegexOptions.Singleline).Value)
                 Dim timeon As String = Trim(Regex.Match(ms(i), "(?<=<time_on.+?>).+?(?=<)", RegexOptions.IgnoreCase Or RegexOptions.Singleline).Value)

@@ -141,7 +141,7 @@ Module Http
         Dim r = "eQSL inbox" & vbLf & "<PROGRAMID:4>eQSL<EOH>" & vbLf, n = $"downloadedfiles/{q("UserName")}{Date.UtcNow.Ticks}.adi"
         For Each t In Qsos("eqsl").Where(Function(e) UCase(V(e.Item3, "call")) = UCase(q("UserName")) AndAlso e.Item2 >= q("RcvdSince"))
             t.Item3("call") = t.Item1
-            r &= Adif(t.Item3, "")
+            r &= Adif(t.Item3, " ")
         Next
         Directory.CreateDirectory(Path.Combine(Store, "eqsl", "downloadedfiles"))
         File.WriteAllText(Path.Combine(Store, "eqsl", n), r)
