@@ -30,7 +30,7 @@ Partial Public Class FormworkDXcontest
                         ' Element names match case-sensitively, so only lowercase "name" is taken;
                         ' if several appear, the last one read wins.
                         If verbindung.Name = "name" Then
-                            Label11.Text = verbindung.ReadInnerXml()
+                            SetFromLookup(Label11, verbindung.ReadInnerXml())
                         End If
                 End Select
             End While
@@ -88,7 +88,7 @@ Partial Public Class FormworkDXcontest
                 Select Case verbindung.NodeType
                     Case Xml.XmlNodeType.Element
                         If verbindung.Name = "adr_name" Then
-                            Label11.Text = verbindung.ReadInnerXml()
+                            SetFromLookup(Label11, verbindung.ReadInnerXml())
                         End If
                 End Select
             End While

@@ -515,13 +515,18 @@ Partial Public Class FormworkDXcontest
             Dim verbindung As Xml.XmlReader = New Xml.XmlTextReader(url) With {.DtdProcessing = Xml.DtdProcessing.Ignore}
             While verbindung.Read()
                 If verbindung.NodeType = Xml.XmlNodeType.Element AndAlso verbindung.Name = "fname" Then
-                    Label11.Text = verbindung.ReadInnerXml()
+                    SetFromLookup(Label11, verbindung.ReadInnerXml())
                 End If
             End While
         End If
         Exit Sub
 1:
         Resume Next
+    End Sub
+
+    ' The look-ups run on their own threads: the name they find is set on the window thread.
+    Private Sub SetFromLookup(c As Control, text As String)
+        Invoke(Sub() c.Text = text)
     End Sub
 
     Private Sub GetCallsign()
