@@ -320,9 +320,9 @@ Public Class QsoWindowTests
             For Each f In {files(0), files(1), files(4)}
                 Assert.Contains("<FREQ:7>144.174", File.ReadAllLines(f)(2))
             Next
-            ' A report with a "+" reaches each log as typed.
+            ' A report with a "+" reaches each log as typed (eqsl.txt is also the eQSL inbox of other tests).
             For Each f In {files(1), files(3), files(5)}
-                Assert.Contains("<RST_SENT:5>59+20", File.ReadAllLines(f)(2))
+                Assert.Contains("<RST_SENT:5>59+20", File.ReadAllLines(f).Last())
             Next
             Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55", File.ReadAllText(files(3)))
             Assert.Contains("<RST_SENT:2>57<RST_RCVD:2>55", File.ReadAllText(files(5)))
