@@ -203,6 +203,7 @@ Public Class FrmExport
             For jj As Integer = 0 To DataGridView2.Columns.Count - 1
                 If Not DataGridView2.Rows(i).IsNewRow Then
                     strRowData(jj) = Me.DataGridView2(jj, i).Value.ToString()
+                    If strRowData(jj).IndexOfAny({","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then strRowData(jj) = """" & strRowData(jj).Replace("""", """""") & """"
                 End If
             Next
             If Not DataGridView2.Rows(i).IsNewRow Then

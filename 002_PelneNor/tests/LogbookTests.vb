@@ -178,7 +178,7 @@ Public Class LogbookTests
     <Fact>
     Public Sub ExportWritesTheDateRangeToAdifAndCsv()
         NewStation($"K1XYZ {Y}/03/04 11:00", $"DL1ABC {Y}/01/02 10:00")
-        Sql(Db, $"UPDATE DBN0CALL SET freq='7.012', qsl_sent_date='{Y}/03/09'")
+        Sql(Db, $"UPDATE DBN0CALL SET freq='7.012', qsl_sent_date='{Y}/03/09', nameop='Smith, John'")
         For Each b In {"Button1", "Button3"}
             Dim f = Forms.FrmExport
             f.Show()
@@ -196,6 +196,7 @@ Public Class LogbookTests
         Assert.Contains($"<CALL:5>K1XYZ <band:3>20M <mode:3>SSB <station_callsign:6>N0CALL <qsl_sent_date:8>{Y}0309 <freq:5>7.012 <qso_date:8>{Y}0304 <bk_qsl_sent:1>N", adi)
         Assert.DoesNotContain("DL1ABC", adi)
         Assert.Equal({"CALLop", "K1XYZ"}, File.ReadAllLines("ADI.csv").Select(Function(l) l.Split(","c)(0)))
+        Assert.Contains(",""Smith, John"",", File.ReadAllLines("ADI.csv")(1))
     End Sub
 
     <Fact>
